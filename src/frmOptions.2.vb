@@ -1,0 +1,135 @@
+Imports System.ComponentModel
+Imports NorthernApex.FTDI
+Imports NorthernApex.Windows.Forms
+Imports NorthernApex.CabineTRACK.AWC
+
+Partial Public Class frmOptions
+    Inherits Form
+
+#Region "Form Events"
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+
+        For Each ctrl As Control In Me.pnlNavigation.Controls
+            ' Navigation buttons are usable only while the dialog is not locked.
+            ctrl.Enabled = (_controlsLocked = False)
+        Next
+
+        ' Cleared so the first SelectTab call starts with no page active.
+        _activeTabPage = Nothing
+        Call HighlightSelectedButton(Me.btnGeneral)
+        Call SelectTab(Me.btnGeneral)
+
+        ' Populate Scale drop-down list with FTDI devices
+        Me.cboScaleSerialPort.Items.Clear()
+        Dim ftdiDevices As List(Of FTDI.DeviceInfo) = Nothing
+        Dim ftdiStatus As FTDI.StatusCode = FTDI.StatusCode.DeviceNotFound
+        ' If the device query fails, the scale list stays empty.
+        If FTDI.TryGetDevices(ftdiDevices, ftdiStatus) Then
+            For Each ftdiDevice As FTDI.DeviceInfo In ftdiDevices
+                If ftdiDevice.ID = FTDI.Device.FT232 Then
+                    ' Only FT232 devices are listed, and each one added is selected, so the last
+                    ' one found stays selected.
+                    Me.cboScaleSerialPort.SelectedIndex = Me.cboScaleSerialPort.Items.Add(ftdiDevice.SerialNumber)
+                End If
+            Next
+        End If
+
+        ' Populate filter drop-downs
+        Me.cbxFilter.Items.Clear()
+        For Each FilterVal As FilterValues In [Enum].GetValues(GetType(FilterValues))
+            ' The PasswordDecrypt value is never offered as a filter choice.
+            If Not FilterVal.ToString.Equals("PasswordDecrypt") Then
+                Me.cbxFilter.Items.Add(String.Format("", FilterVal))
+            End If
+        Next
+        Me.cbxDefaultFilter.SelectedIndex = 0
+
+        ' Validation
+        _formValidator = New FormValidator
+        Call _formValidator.SetMovingFocusAttr(AddressOf mValidator_MovingFocusToControl)
+
+        Call LoadSettings()
+
+        ' The label text is a format string filled with major, minor and build. For example,
+        ' "Version {0}.{1}.{2}" with 2.3.41 gives "Version 2.3.41".
+        Me.lblVersion.Text = String.Format(Trim(Me.lblVersion.Text), My.Application.Info.Version.Major.ToString, My.Application.Info.Version.Minor.ToString, My.Application.Info.Version.Build.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' Asks per connection when its built string differs from the stored one and no test result was
+    ''' recorded. "No" keeps the form open. Any exception is swallowed, so closing goes ahead.
+    ''' </summary>
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As CancelEventArgs)
+        Try
+            If Globals.BuildSqlConnectionString(Me.txtServerName.Text.Trim, Me.txtDatabaseName.Text.Trim, Me.chkTrustedConnection.Checked, Me.txtUserId.Text.Trim, Me.txtUserPassword.Text.Trim) <> _draftText1 And _draftText3 = "" Then
+                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+                    e.Cancel = True
+                End If
+            End If
+            If Globals.BuildSqlConnectionString(Me.txtServerName2.Text.Trim, Me.txtDatabaseName2.Text.Trim, Me.chkTrustedConnection2.Checked, Me.txtUserId2.Text.Trim, Me.txtUserPassword2.Text.Trim) <> _draftText2 And _draftText4 = "" Then
+                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+                    e.Cancel = True
+                End If
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub HandleSaveClick(ByVal sender As Object, ByVal e As EventArgs)
+        ' Only hashes are compared and stored. The new password must match its confirmation
+        ' exactly.
+        If Crypto.HashPassword(Me.txtCurrentPassword.Text) = App.Configuration.OptionsPassword Then
+            If Me.txtNewPassword.Text = Me.txtConfirmPassword.Text Then
+                App.Configuration.OptionsPassword = Crypto.HashPassword(Me.txtNewPassword.Text)
+                My.Settings.Save()
+                ' Cleared so the entered passwords do not stay in the form.
+                Me.txtCurrentPassword.Text = Nothing
+                Me.txtNewPassword.Text = Nothing
+                Me.txtConfirmPassword.Text = Nothing
+                Return
+            End If
+            Dim mismatchResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+            Return
+        End If
+        Dim invalidResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+    End Sub
+
+    Private Sub HandleFirstCheckChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Me.btnTestConnection.Enabled = False
+        ' _draftText3 is passed to the test and read again by the closing check.
+        Dim connected As Boolean = DatabaseUtils.TestConnection(Globals.BuildSqlConnectionString(Me.txtServerName.Text.Trim, Me.txtDatabaseName.Text.Trim, Me.chkTrustedConnection.Checked, Me.txtUserId.Text.Trim, Me.txtUserPassword.Text.Trim), _draftText3)
+        Me.btnTestConnection.Enabled = True
+    End Sub
+
+    Private Sub HandleSecondCheckChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Me.btnTestConnection2.Enabled = False
+        DatabaseUtils.TestConnection(Globals.BuildSqlConnectionString(Me.txtServerName2.Text.Trim, Me.txtDatabaseName2.Text.Trim, Me.chkTrustedConnection2.Checked, Me.txtUserId2.Text.Trim, Me.txtUserPassword2.Text.Trim), _draftText4)
+        Me.btnTestConnection2.Enabled = True
+    End Sub
+
+    Private Sub HandleOkClick(ByVal sender As Object, ByVal e As EventArgs)
+        ' Settings are applied only when validation passes; otherwise the dialog stays open.
+        If ValidateInputs() Then
+            Call LoadSettings2()
+            Me.DialogResult = DialogResult.OK
+        End If
+    End Sub
+
+    Private Sub HandleCancelClick(ByVal sender As Object, ByVal e As EventArgs)
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
+#End Region
+
+
+#Region "Delegates"
+
+    Public Sub mValidator_MovingFocusToControl(ByVal Ctrl As Control)
+        ' Shows the tab holding the control the validator focuses. A parent that is not a TabPage
+        ' gives Nothing.
+        Call SelectTab(TryCast(Ctrl.Parent, TabPage), Nothing)
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,27 @@
+Imports NorthernApex.CabineTRACK.CWS.Comm
+
+Partial Public Class frmRFIDVerification
+    Inherits System.Windows.Forms.Form
+
+    ' CWS DATA
+
+    Private Sub VerifyButtonClick(sender As System.Object, e As System.EventArgs)
+        Try
+            ' Tags are read again first so the check sees the latest result.
+            RunReadTags()
+
+            ' With no master row loaded, the check is skipped and the result is still saved.
+            If (Not _currentMasterRow Is Nothing) AndAlso Not ValidResultIsAcceptable(_currentMasterRow.ValidResult) Then
+                Dim lngResult As MsgBoxResult = MsgBox(My.Resources.MessageNoVerification, MsgBoxStyle.Exclamation)
+                ' Nothing is saved and the window stays open.
+                Exit Sub
+            End If
+
+            SaveVerificationOffline()
+            Me.Close()
+        Catch ex As Exception
+            LogException(ex, String.Format("frmRVB {0}", System.Reflection.MethodBase.GetCurrentMethod.Name))
+        End Try
+    End Sub
+
+End Class
