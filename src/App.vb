@@ -426,8 +426,8 @@ Public Class AppConfig
             Dim Appdir = Directory.CreateDirectory(UserAppFolder)
         End If
 
-        ' The section name passed in becomes the provider's ApplicationName.
-        provider.ApplicationName = sectionName
+        ' The section name passed in becomes the provider's ConfigurationSection.
+        provider.ConfigurationSection = sectionName
 
         With provider
             ' Windows accepts "/" as a path separator, so the file goes inside UserAppFolder.
@@ -446,6 +446,24 @@ Public Class AppConfig
         Return provider
     End Function
 
+    ''' <summary>
+    ''' The folder that holds this user's settings file. Not public, so the provider does not
+    ''' write it to the file.
+    ''' </summary>
+    Protected Shared ReadOnly Property UserAppFolder As String
+        Get
+            Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Reads an appSettings value from the application's .config file, or DefaultValue when the
+    ''' file does not name it.
+    ''' </summary>
+    Public Function AppSetting(Name As String, DefaultValue As Object) As Object
+        Dim value = System.Configuration.ConfigurationManager.AppSettings(Name)
+        Return If(value Is Nothing, DefaultValue, value)
+    End Function
 
 End Class
 

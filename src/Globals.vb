@@ -132,7 +132,7 @@ Public Module Globals
     ' Purpose:  Build the connection string for the primary database from the configuration
     '---------------------------------------------------------------------------------------------------------
     Friend Function GetPrimaryConnectionString() As String
-        Return BuildSqlConnectionString(App.Configuration.PrimaryServerName, App.Configuration.PrimaryDatabaseName, App.Configuration.PrimaryUseIntegratedSecurity, App.Configuration.PrimaryUserName, App.Configuration.PrimaryPassword)
+        Return BuildSqlConnectionString(App.Configuration.SnapShtServer, App.Configuration.SnapShtDatabase, App.Configuration.SnapShtIntegratedSecurity, App.Configuration.SnapShtUserId, App.Configuration.SnapShtPassword)
     End Function
 
     '---------------------------------------------------------------------------------------------------------
@@ -140,7 +140,7 @@ Public Module Globals
     ' Purpose:  Build the connection string for the secondary database from the configuration
     '---------------------------------------------------------------------------------------------------------
     Friend Function GetSecondaryConnectionString() As String
-        Return BuildSqlConnectionString(App.Configuration.SecondaryServerName, App.Configuration.SecondaryDatabaseName, App.Configuration.SecondaryUseIntegratedSecurity, App.Configuration.SecondaryUserName, App.Configuration.SecondaryPassword)
+        Return BuildSqlConnectionString(App.Configuration.CabineTRACKServer, App.Configuration.CabineTRACKDatabase, App.Configuration.CabineTRACKIntegratedSecurity, App.Configuration.CabineTRACKUserId, App.Configuration.CabineTRACKPassword)
     End Function
 
     '---------------------------------------------------------------------------------------------------------

@@ -182,3 +182,12 @@ Public Class RFIDTagManager
 #End Region
 
 End Class
+
+''' <summary>
+''' What UpsertTag returns: 0 for a duplicate read or an error, not 0 for a tag to count.
+''' </summary>
+Public Enum TagManagerRetCode
+  DupOrError = 0
+  NewTag
+  TagExpired
+End Enum

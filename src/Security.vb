@@ -119,7 +119,7 @@ Public Module Security
   Public Function EncryptStringHMACRIPEMD160(PlainTextString As String, Salt As String) As String
 
     Dim ByteSourceText As Byte() = Encoding.UTF8.GetBytes(PlainTextString)
-    Dim Ripemd160 As HMACSHA1 = New HMACSHA1(Encoding.UTF8.GetBytes(Salt))
+    Dim Ripemd160 As HMACRIPEMD160 = New HMACRIPEMD160(Encoding.UTF8.GetBytes(Salt))
     Dim ByteHash As Byte() = Ripemd160.ComputeHash(ByteSourceText)
 
     Return Convert.ToBase64String(ByteHash)

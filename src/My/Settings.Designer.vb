@@ -69,7 +69,7 @@ Namespace My
     End Class
 End Namespace
 
-Namespace Global.App.Singletons
+Namespace My
     
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
