@@ -79,6 +79,14 @@ Public Class AppConfig
     Private cvSnapShot_UserId As String
     Private cvSnapShot_Password As String
 
+    Private cvLiveMode As Boolean
+    Private cvAutoStartAntenna As Boolean
+    Private cvAdministratorPassword As String
+    Private cvRFIDNearZoneTransitionFrequency As String
+    Private cvRFIDFarZoneTransitionFrequency As String
+    Private cvInputLevelLoggingInterval As Integer
+    Private cvUseAlternateToolUI As Boolean
+
     ''' <summary>
     ''' Defaults are set before Initialize loads the file. These are the values an instance holds
     ''' until the file is read.
@@ -372,6 +380,84 @@ Public Class AppConfig
     End Property
 
     ''' <summary>
+    ''' True on a production line, False on a test station; picks the start-up log level.
+    ''' </summary>
+    Public Property LiveMode As Boolean
+        Get
+            Return cvLiveMode
+        End Get
+        Set(value As Boolean)
+            cvLiveMode = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Whether the reader turns its antenna on when it starts.
+    ''' </summary>
+    Public Property AutoStartAntenna As Boolean
+        Get
+            Return cvAutoStartAntenna
+        End Get
+        Set(value As Boolean)
+            cvAutoStartAntenna = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The administrator password, stored as Security.EncryptStringSHA256 of its text.
+    ''' </summary>
+    Public Property AdministratorPassword As String
+        Get
+            Return cvAdministratorPassword
+        End Get
+        Set(value As String)
+            cvAdministratorPassword = value
+        End Set
+    End Property
+
+    Public Property RFIDNearZoneTransitionFrequency As String
+        Get
+            Return cvRFIDNearZoneTransitionFrequency
+        End Get
+        Set(value As String)
+            cvRFIDNearZoneTransitionFrequency = value
+        End Set
+    End Property
+
+    Public Property RFIDFarZoneTransitionFrequency As String
+        Get
+            Return cvRFIDFarZoneTransitionFrequency
+        End Get
+        Set(value As String)
+            cvRFIDFarZoneTransitionFrequency = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Whole seconds between connection status log entries.
+    ''' </summary>
+    Public Property InputLevelLoggingInterval As Integer
+        Get
+            Return cvInputLevelLoggingInterval
+        End Get
+        Set(value As Integer)
+            cvInputLevelLoggingInterval = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' False for the simple tool screen, True for the advanced one.
+    ''' </summary>
+    Public Property UseAlternateToolUI As Boolean
+        Get
+            Return cvUseAlternateToolUI
+        End Get
+        Set(value As Boolean)
+            cvUseAlternateToolUI = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Most values here are literals, not the constants above. Changing a constant does not change
     ''' the default, except InactivityTimeout and Location, which use INACTIVITY_TIMEOUT and
     ''' DEFAULT_LOCATION.
@@ -410,6 +496,14 @@ Public Class AppConfig
         Me.CoreEndPointName = "netTcp_Core_bvrfid"
         Me.PlantName = "Riverside Plant"
         Me.StationName = "Verification Station 1"
+
+        Me.LiveMode = False
+        Me.AutoStartAntenna = True
+        Me.AdministratorPassword = Security.EncryptStringSHA256("admin")
+        Me.RFIDNearZoneTransitionFrequency = String.Empty
+        Me.RFIDFarZoneTransitionFrequency = String.Empty
+        Me.InputLevelLoggingInterval = 30
+        Me.UseAlternateToolUI = False
 
     End Sub
 

@@ -1,11 +1,11 @@
-Imports RenleTro
-Imports RenleTro.CabineTRACK.CWS
-Imports RenleTro.RFID
-Imports RenleTro.RTFID
-Imports RenleTro.CabineTRACK.CWS.WS
-Imports RenleTro.CabineTRACK.CWS.Comm
-Imports RenleTro.ItemMaint
-Imports RenleTro.CabineTRACK
+Imports NorthernApex
+Imports NorthernApex.CabineTRACK.CWS
+Imports NorthernApex.RFID
+Imports NorthernApex.RTFID
+Imports NorthernApex.CabineTRACK.CWS.WS
+Imports NorthernApex.CabineTRACK.CWS.Comm
+Imports NorthernApex.ItemMaint
+Imports NorthernApex.CabineTRACK
 
 Partial Public Class frmRFIDVerification
     Inherits Form
@@ -32,7 +32,7 @@ Partial Public Class frmRFIDVerification
                 _rfidP1L1Row.WareHouse = rfidPkt.WareHouse
                 _rfidP1L1Row.EndEdit()
 
-                SetRunMode(RunModes.RunVerify)
+                SetRunMode(RunModes.Verify)
 
                 _masterTableAdapter.FillByMasterRunNumber(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.MasterRunNumber)
 
@@ -44,8 +44,8 @@ Partial Public Class frmRFIDVerification
 
                     ' Empty when there is no reader or no logged-in user. After Trim this matches
                     ' only a run whose UserID is blank.
-                    If _readerControl IsNot Nothing AndAlso _readerControl.IsUserLoggedIn Then
-                        tempStr = _readerControl.UserID
+                    If _readerControl IsNot Nothing AndAlso Not String.IsNullOrEmpty(Globals.mEmployeeNbr) Then
+                        tempStr = Globals.mEmployeeNbr
                     End If
 
                     If UCase(Trim(_currentMasterRow.Status)) = "OPEN" Then
@@ -85,9 +85,9 @@ Partial Public Class frmRFIDVerification
 
                     _detailTableAdapter.FillByRunVerifyID(DsCWSSnapshot1.RunVerifyDetail, _currentMasterRow.RunVerifyID)
 
-                    ' The label text is the format string: {0} is the detail row count and {1} the
+                    ' The label Tag holds the format string: {0} is the detail row count and {1} the
                     ' tag quantity. With 3 rows and quantity 10, "{0} / {1}" becomes "3 / 10".
-                    lblCount.Text = String.Format(lblCount.Text, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _rfidP1L1Row.Quantity)
+                    lblCount.Text = String.Format(lblCount.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _rfidP1L1Row.Quantity)
 
                     ' The detail rows are the source of truth for VerifiedQuantity. With 5 rows
                     ' and a stored 3, 5 is saved.
@@ -106,10 +106,10 @@ Partial Public Class frmRFIDVerification
                         ' Yes continues verifying. No and Cancel both drop the run and reset the
                         ' form.
                         Using response As New frmUserResponse()
-                            response.Quest = "This run has already been verified. Verify it again?"
-                            response.MsgType = frmUserResponse.MessageType.YesNoCancel
-                            response.ResponseType = frmUserResponse.ResponseType.Yes_No_Cancel
-                            If response.ShowDialog() = frmUserResponse.eButtonClicked.YesResponse Then
+                            response.Message = "This run has already been verified. Verify it again?"
+                            response.MessageLevel = frmUserResponse.MessageType.Information
+                            response.ScreenType = frmUserResponse.ResponseType.YesNo
+                            If response.ShowDialog() = DialogResult.Yes Then
                                 VerifyMaster()
                                 lblStatus.Text = "Verifying..."
                                 System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -141,8 +141,8 @@ Partial Public Class frmRFIDVerification
                     newRow.UserID = ""
 
                     If _readerControl IsNot Nothing Then
-                        If _readerControl.IsUserLoggedIn Then
-                            newRow.UserID = _readerControl.UserID
+                        If Not String.IsNullOrEmpty(Globals.mEmployeeNbr) Then
+                            newRow.UserID = Globals.mEmployeeNbr
                         End If
                     End If
 
@@ -161,7 +161,7 @@ Partial Public Class frmRFIDVerification
 
                     If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                         _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)
-                        lblCount.Text = String.Format(Trim(lblCount.Text), "0", _rfidP1L1Row.Quantity)
+                        lblCount.Text = String.Format(Trim(lblCount.Tag), "0", _rfidP1L1Row.Quantity)
                         lblStatus.Text = "Verifying..."
                     End If
                 End If

@@ -9,12 +9,6 @@ Imports Westwind.Utilities
 Partial Public Class frmRFIDVerification
     Inherits Form
 
-    Private _barcodeEngine As BarcodeEngine
-    Private _masterTableAdapter As dsCWSSnapshotTableAdapters.RunVerifyMasterTableAdapter
-    Private _detailTableAdapter As dsCWSSnapshotTableAdapters.RunVerifyDetailTableAdapter
-    Private _currentMasterRow As dsCWSSnapshot.RunVerifyMasterRow
-    Private _andonError As AndonError
-
     ''' <summary>
     ''' Loads the verify details recorded for the passed in RunID and reports
     ''' whether any of them exist.
@@ -107,7 +101,8 @@ Partial Public Class frmRFIDVerification
             End If
 
             Using lReadBadge As New frmReadBadge
-                lReadBadge.BadgeRead(_barcodeEngine)
+                lReadBadge.RequestType = "IDU_LOGON"
+                lReadBadge.BCScanner = _barcodeEngine
 
                 lReadBadge.ShowDialog()
             End Using

@@ -142,7 +142,7 @@ Partial Public Class frmRFIDVerification
                                     e As EventArgs)
         Try
             Dim tIdleTime As TimeSpan = GetIdleTime()
-            Dim tTimeout As TimeSpan = App.Configuration.IdleTimeout
+            Dim tTimeout As TimeSpan = App.Configuration.InactivityTimeout
             ' Globals.mEmployeeNbr must not be Nothing, because Trim is called before the empty
             ' check; with no employee signed in, idle time never times out.
             If Not String.IsNullOrEmpty(Globals.mEmployeeNbr.Trim()) Then

@@ -12,6 +12,7 @@ Partial Public Class frmRFIDVerification
         ReadTags = 4             'We are reading tags
         KillTags = 5             'Kill mode to change the EPC.
         ReadTagForKill = 6       'Read Tag with UserMemory 16B
+        Verify = 7               'A run is loaded and read tags are verified against it
     End Enum
 
     ''' <summary>
@@ -30,6 +31,12 @@ Partial Public Class frmRFIDVerification
         MultipleTags = 3
         TagError = 4
         BlankTag = 5
+        ' Andon reasons an operator raises
+        Material_Hold = 6
+        Production_Delayed = 7
+        No_shipping_documents = 8
+        Process_Complete = 9
+        Quality_Hold = 10
     End Enum
 
 End Class

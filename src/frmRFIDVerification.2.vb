@@ -27,13 +27,13 @@ Partial Public Class frmRFIDVerification
 
             ' The label's Tag holds a format string that receives the server name. The label is
             ' filled only when a Core server is configured.
-            If Not DataAdapterFunctions.IsBlank(App.Configuration.CoreServer) Then
-                tslblCore.Text = String.Format(tslblCore.Tag.ToString(), App.Configuration.CoreServer)
-                tslblCore.Image = My.Resources.CoreDisconnected__Small_
+            If Not DataAdapterFunctions.IsBlank(App.Configuration.CoreEndPointName) Then
+                tsslHostControl.Text = String.Format(tsslHostControl.Tag.ToString(), App.Configuration.CoreEndPointName)
+                tsslHostControl.Image = My.Resources.CoreDisconnected__Small_
             End If
 
             ' The core client is created and started even when no Core server is configured.
-            _coreClient = New CoreClientControl(App.Configuration.CoreServer, Globals.GetSecondaryConnectionString(), _hostAddress)
+            _coreClient = New CoreClientControl(App.Configuration.CoreEndPointName, Globals.GetSecondaryConnectionString(), _hostAddress)
             ' The handler is attached before Startup so that a status change raised during startup
             ' still reaches the label.
             AddHandler _coreClient.ConnectionStatusChanged, AddressOf HandleConnectionStatusChanged
@@ -47,7 +47,7 @@ Partial Public Class frmRFIDVerification
 
             ' Without a configured database server, both adapters keep their default connection
             ' strings.
-            If Not DataAdapterFunctions.IsBlank(App.Configuration.DatabaseServer) Then
+            If Not DataAdapterFunctions.IsBlank(App.Configuration.SnapShtServer) Then
                 _masterTableAdapter.Connection.ConnectionString = Globals.GetPrimaryConnectionString()
                 _detailTableAdapter.Connection.ConnectionString = Globals.GetPrimaryConnectionString()
             End If
@@ -83,11 +83,11 @@ Partial Public Class frmRFIDVerification
             '-- Setup Mode
             _runMode = CType(EmbeddedResourceReader.ReadInt32(18868), RunModes)
 
-            ' Timer.Interval must be at least 1, so a zero ResetTIMER setting throws here. An
+            ' Timer.Interval must be at least 1, so a zero InactiveTimer_Minutes setting throws here. An
             ' overflowing product also throws. Either way the handler jumps to the Catch and the
             ' remaining startup steps never run.
-            tmrResetList.Interval = App.Configuration.ResetTIMER * EmbeddedResourceReader.ReadInt32(18872) * EmbeddedResourceReader.ReadInt32(18876)
-            tmrResultDisplay.Interval = App.Configuration.TIMER * EmbeddedResourceReader.ReadInt32(18880)
+            tmrResetList.Interval = App.Configuration.InactiveTimer_Minutes * EmbeddedResourceReader.ReadInt32(18872) * EmbeddedResourceReader.ReadInt32(18876)
+            tmrResultDisplay.Interval = App.Configuration.AndonTimer_Seconds * EmbeddedResourceReader.ReadInt32(18880)
             tmrResultDisplay.Enabled = EmbeddedResourceReader.ReadInt32(18884) <> 0
 
             ' -- create variable for reader
@@ -96,18 +96,18 @@ Partial Public Class frmRFIDVerification
             ' All reader events are wired, and the reader options below are set, before Startup is
             ' called.
             AddHandler _readerControl.ConnectionStatusChanged, AddressOf OnConnectionStatusChanged
-            AddHandler _readerControl.ReaderInformationChanged, AddressOf OnReaderInformationChanged
-            AddHandler _readerControl.StatusChanged, AddressOf OnReaderStatusChanged
-            AddHandler _readerControl.TagsRead, AddressOf OnRfidTagsRead
+            AddHandler _readerControl.ReaderInformationChange, AddressOf OnReaderInformationChanged
+            AddHandler _readerControl.StatusChange, AddressOf OnReaderStatusChanged
+            AddHandler _readerControl.RFIDTagsRead, AddressOf OnRfidTagsRead
 
-            _readerControl.UseDebugMode = App.Configuration.DebugMode
-            _readerControl.AntennaPorts = CType(App.Configuration.Antennas, NorthernApex.RFID.ThingMagic.Antennas)
+            _readerControl.UseDebugMode = App.Configuration.VerboseLoggingEnabled
+            _readerControl.Antenna = CType(App.Configuration.RG900_Antenna, NorthernApex.RFID.ThingMagic.Antennas)
             _readerControl.AutoStartAntenna = App.Configuration.AutoStartAntenna
 
             _readerControl.Startup()
 
             ' -- setup Tag Manager for Verification
-            _tagManager = RFIDTagManager.GetManager(EmbeddedResourceReader.ReadInt32(18888))
+            _tagManager = New RFIDTagManager(EmbeddedResourceReader.ReadInt32(18888))
 
             ' Control states are refreshed only after the reader and tag manager exist, since both
             ' are assigned above.
@@ -161,9 +161,9 @@ Partial Public Class frmRFIDVerification
                 If _readerControl.IsConnected Then
                     _readerControl.Shutdown(EmbeddedResourceReader.ReadInt32(18916))
                     RemoveHandler _readerControl.ConnectionStatusChanged, AddressOf OnConnectionStatusChanged
-                    RemoveHandler _readerControl.ReaderInformationChanged, AddressOf OnReaderInformationChanged
-                    RemoveHandler _readerControl.StatusChanged, AddressOf OnReaderStatusChanged
-                    RemoveHandler _readerControl.TagsRead, AddressOf OnRfidTagsRead
+                    RemoveHandler _readerControl.ReaderInformationChange, AddressOf OnReaderInformationChanged
+                    RemoveHandler _readerControl.StatusChange, AddressOf OnReaderStatusChanged
+                    RemoveHandler _readerControl.RFIDTagsRead, AddressOf OnRfidTagsRead
                 End If
             End If
 
@@ -193,9 +193,9 @@ Partial Public Class frmRFIDVerification
             If InvokeRequired Then
                 BeginInvoke(New CoreClientControl.ConnectionStatusChangedDelegate(AddressOf HandleConnectionStatusChanged), sender, status)
             ElseIf status Then
-                tslblCore.Image = My.Resources.Core__Small_
+                tsslHostControl.Image = My.Resources.Core__Small_
             Else
-                tslblCore.Image = My.Resources.CoreDisconnected__Small_
+                tsslHostControl.Image = My.Resources.CoreDisconnected__Small_
             End If
         Catch ex As Exception
             Logger.WriteErrorToLog(CType(EmbeddedResourceReader.ReadInt32(18952), Logger.LogLevel), CompressedStringTable.ReadString(45066), Me.Name, ex.Message)

@@ -65,12 +65,12 @@ Partial Public Class frmRFIDVerification
   Protected Sub SaveWindowState()
     Try
       If (Me.WindowState = FormWindowState.Normal) Then
-        App.Configuration.SplashWindowLocation = (Me.Location)
+        App.Configuration.Location = (Me.Location)
       Else
-        App.Configuration.SplashWindowLocation = (Me.RestoreBounds.Location)
+        App.Configuration.Location = (Me.RestoreBounds.Location)
       End If
 
-      App.Configuration.SplashWindowState = Me.WindowState
+      App.Configuration.WindowState = Me.WindowState
       App.Configuration.Write()
     Catch ex As Exception
       Log.Write(LogLevel.Critical, "{0} - Error saving window state. {1}", Me.Name, ex.Message)
@@ -79,15 +79,15 @@ Partial Public Class frmRFIDVerification
 
   Protected Sub RestoreWindowState()
     Try
-      Dim loc As Point = App.Configuration.SplashWindowLocation
+      Dim loc As Point = App.Configuration.Location
 
       ' An empty point means no position was saved, so the default placement is kept. A saved
       ' position of exactly (0,0) is also skipped.
       If (Not loc.IsEmpty) Then
-        Me.Location = App.Configuration.SplashWindowLocation
+        Me.Location = App.Configuration.Location
       End If
 
-      Me.WindowState = App.Configuration.SplashWindowState
+      Me.WindowState = App.Configuration.WindowState
     Catch ex As Exception
       Log.Write(LogLevel.Critical, "{0} - Error restoring window state. {1}", Me.Name, ex.Message)
     End Try
@@ -122,7 +122,7 @@ Partial Public Class frmRFIDVerification
 
   Private Sub UpdateButtonText()
     ' The button shows the action to take, which is the opposite of the current mode.
-    btnRunMode.Text = If(_runMode = RunModes.On, "Turn System Off", "Turn System On")
+    btnRunMode.Text = If(_runMode = RunModes.ReadTags, "Turn System Off", "Turn System On")
     UpdateControlStates()
   End Sub
 
@@ -136,12 +136,12 @@ Partial Public Class frmRFIDVerification
       Dim readerName As String = "Not Connected"
       If _readerControl IsNot Nothing Then
         connected = IsReaderConnected
-        readerName = _readerControl.ReaderName
+        readerName = _readerControl.Name
       End If
 
-      lblReaderStatus.Text = "Reader: " & readerName
-      lblReaderStatus.BackColor = If(connected, Color.Green, Color.Red)
-      lblReaderStatus.ForeColor = If(connected, Color.White, Color.Black)
+      tsslRG900Status.Text = "Reader: " & readerName
+      tsslRG900Status.BackColor = If(connected, Color.Green, Color.Red)
+      tsslRG900Status.ForeColor = If(connected, Color.White, Color.Black)
     Catch ex As Exception
       Log.Write(LogLevel.Critical, "{0} - Error updating reader status on User Interface. {1}", Me.Name, ex.Message)
     End Try
@@ -161,7 +161,7 @@ Partial Public Class frmRFIDVerification
         btnRunMode.Enabled = False
         btnSave.Enabled = False
         btnPrint.Enabled = False
-        btnReadTags.Enabled = False
+        btnReadTagsStartStop.Enabled = False
         btnLogout.Enabled = False
         Return
       End If
@@ -171,10 +171,10 @@ Partial Public Class frmRFIDVerification
         ' Run mode and tag reading need both a run ID and a connected reader.
         If Not String.IsNullOrEmpty(_currentMasterRow.RunID) AndAlso _readerControl IsNot Nothing AndAlso _readerControl.IsConnected Then
           btnRunMode.Enabled = True
-          btnReadTags.Enabled = True
+          btnReadTagsStartStop.Enabled = True
         Else
           btnRunMode.Enabled = False
-          btnReadTags.Enabled = False
+          btnReadTagsStartStop.Enabled = False
         End If
 
         If Not String.IsNullOrEmpty(_currentMasterRow.RunID) Then
@@ -193,7 +193,7 @@ Partial Public Class frmRFIDVerification
         btnRunMode.Enabled = False
         btnSave.Enabled = False
         btnPrint.Enabled = False
-        btnReadTags.Enabled = False
+        btnReadTagsStartStop.Enabled = False
       End If
     Catch ex As Exception
       Log.Write(LogLevel.Critical, "{0} - Error updating controls on User Interface. {1}", Me.Name, ex.Message)

@@ -15,7 +15,7 @@ Partial Public Class frmRFIDVerification
     ''' Centers the options menu on the logo and opens it below and to the left of that point.
     ''' </summary>
     Private Sub ShowDropDownMenu(sender As Object, e As EventArgs)
-        Me.contextMenuInputLevel.Show(Me.CabineTrackLogo.PointToScreen(New Point(Me.CabineTrackLogo.Width \ 2, Me.CabineTrackLogo.Height \ 2)), ToolStripDropDownDirection.BelowLeft)
+        Me.cmsMenu.Show(Me.CabineTrackLogo.PointToScreen(New Point(Me.CabineTrackLogo.Width \ 2, Me.CabineTrackLogo.Height \ 2)), ToolStripDropDownDirection.BelowLeft)
     End Sub
 
     ''' <summary>
@@ -63,7 +63,7 @@ Partial Public Class frmRFIDVerification
                         End If
                     End If
                     _coreClient = Nothing
-                    _coreClient = New CoreClientControl(App.Configuration.RFIDNearZoneTransitionFrequency, Globals.GetSecondaryConnectionString(), _hostAddress)
+                    _coreClient = New CoreClientControl(App.Configuration.CoreEndPointName, Globals.GetSecondaryConnectionString(), _hostAddress)
                     _coreClient.Start()
                 End If
 
@@ -71,18 +71,18 @@ Partial Public Class frmRFIDVerification
                 ' seconds to stop. If it is still running after that, the port change below is not
                 ' applied.
                 If _readerControl.IsRunning Then
-                    If Not IsReaderConnected OrElse _readerControl.PortName <> App.Configuration.RFIDReaderPortName Then
+                    If Not IsReaderConnected OrElse _readerControl.SerialNumber <> App.Configuration.RG900_SerialNumber Then
                         Dim readerStopped As Boolean = _readerControl.WaitForStop(5000)
                     End If
                 End If
 
                 If Not _readerControl.IsRunning Then
-                    _readerControl.PortName = App.Configuration.RFIDReaderPortName
+                    _readerControl.SerialNumber = App.Configuration.RG900_SerialNumber
                     _readerControl.Start()
                 End If
 
                 ' Antennas are reassigned after every dialog, whether or not they changed.
-                _readerControl.InventoryAntennas = App.Configuration.RFIDInventoryAntennas
+                _readerControl.Antenna = App.Configuration.RG900_Antenna
 
                 If loggingInterval <> App.Configuration.InputLevelLoggingInterval Then
                     ' The setting is in seconds and the timer uses milliseconds, so 30 becomes
@@ -151,7 +151,7 @@ Partial Public Class frmRFIDVerification
             Me.heartbeatTimer.Interval = 500
             Me.heartbeatTimer.Enabled = True
             Me.btnToggleRunStatus.Enabled = True
-            _readerControl.StopInventory(1000)
+            _readerControl.StopReadTagWithWait(1000)
             Me.cmdAdministration.Enabled = True
 
         Catch ex As Exception
@@ -174,7 +174,7 @@ Partial Public Class frmRFIDVerification
             ' The heartbeat is disabled so that later ticks do not dispatch again while inventory
             ' runs.
             Me.heartbeatTimer.Enabled = False
-            _readerControl.StartInventory(1000)
+            _readerControl.StartReadTag(1000)
             Me.lblConnectionStatus.BackColor = Color.LimeGreen
             Me.lblConnectionStatus.ForeColor = Color.Black
 
@@ -200,13 +200,13 @@ Partial Public Class frmRFIDVerification
                 UpdateControlStates()
                 UpdateStatusDisplay()
                 UpdateButtonText()
-                Dim state As M5eControl.CtrlState = M5eControl.CtrlState.Disconnected
+                Dim state As M5eControl.CtrlState = M5eControl.CtrlState.Stopped
                 ' The labels default to the disconnected colors and are overridden only when the
                 ' reader is connected.
                 Me.lblConnectionStatus.BackColor = Color.Red
                 Me.lblConnectionStatus.ForeColor = Color.White
                 If connected Then
-                    state = M5eControl.CtrlState.Connected
+                    state = M5eControl.CtrlState.Idle
                     ShowReaderState(state)
                     Me.lblConnectionStatus.BackColor = Color.LimeGreen
                     Me.lblConnectionStatus.ForeColor = Color.Black

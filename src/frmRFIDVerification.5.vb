@@ -1,4 +1,4 @@
-Imports RenleTro
+Imports NorthernApex
 
 Partial Public Class frmRFIDVerification
     Inherits System.Windows.Forms.Form
@@ -20,7 +20,7 @@ Partial Public Class frmRFIDVerification
         Catch ex As System.Exception
             ' Exceptions are logged and swallowed so they never reach the RFID reader's event
             ' caller.
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
@@ -44,12 +44,12 @@ Partial Public Class frmRFIDVerification
             End Select
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
 
-    Private Sub OnReaderInformationChanged(reader As M5eControl, info As RenleTro.RFID.ThingMagic.ReaderInformation)
+    Private Sub OnReaderInformationChanged(reader As M5eControl, info As NorthernApex.RFID.ThingMagic.ReaderInformation)
 
         Try
 
@@ -58,12 +58,12 @@ Partial Public Class frmRFIDVerification
             End If
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
 
-    Private Sub OnRfidTagsRead(reader As M5eControl, tags As List(Of RenleTro.RFID.ThingMagic.C1G2.RFIDTag))
+    Private Sub OnRfidTagsRead(reader As M5eControl, tags As List(Of NorthernApex.RFID.ThingMagic.C1G2.RFIDTag))
 
         Try
 
@@ -80,17 +80,17 @@ Partial Public Class frmRFIDVerification
             End If
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
 
-    Private Sub OnScannerConnectionChanged(scanner As RenleTro.Zebra.BarcodeEngine.scanner, blConnected As Boolean)
+    Private Sub OnScannerConnectionChanged(scanner As NorthernApex.Zebra.BarcodeEngine.scanner, blConnected As Boolean)
 
         Try
 
             If InvokeRequired Then
-                BeginInvoke(New RenleTro.Zebra.BarcodeEngine.BarcodeEngine.ScannerConnectionChangeDelegate(AddressOf OnScannerConnectionChanged), New Object() {scanner, blConnected})
+                BeginInvoke(New NorthernApex.Zebra.BarcodeEngine.BarcodeEngine.ScannerConnectionChangeDelegate(AddressOf OnScannerConnectionChanged), New Object() {scanner, blConnected})
             Else
                 ' Scanner Change
                 _connectOnStart = blConnected
@@ -104,7 +104,7 @@ Partial Public Class frmRFIDVerification
             End If
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
@@ -126,30 +126,30 @@ Partial Public Class frmRFIDVerification
                 End If
             End If
 
-            Me.lblScannerStatus.Text = "Scanner: " & sScanner
+            Me.tsslBCScanner.Text = "Scanner: " & sScanner
             ' Connected shows black on lime green. Otherwise it shows white on red.
-            Me.lblScannerStatus.BackColor = If(blConnected, Color.LimeGreen, Color.Red)
-            Me.lblScannerStatus.ForeColor = If(blConnected, Color.Black, Color.White)
+            Me.tsslBCScanner.BackColor = If(blConnected, Color.LimeGreen, Color.Red)
+            Me.tsslBCScanner.ForeColor = If(blConnected, Color.Black, Color.White)
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub
 
-    Private Sub OnBarcodeRead(scanner As RenleTro.Zebra.BarcodeEngine.scanner, ByVal scanData As RenleTro.Zebra.BarcodeEngine.BarcodeScanData)
+    Private Sub OnBarcodeRead(scanner As NorthernApex.Zebra.BarcodeEngine.scanner, ByVal scanData As NorthernApex.Zebra.BarcodeEngine.BarcodeScanData)
 
         Try
 
             If InvokeRequired Then
-                BeginInvoke(New RenleTro.Zebra.BarcodeEngine.BarcodeEngine.BarcodeReadDelegate(AddressOf OnBarcodeRead), New Object() {scanner, scanData})
-            ElseIf _runMode = RunModes.SelectOrder Then
+                BeginInvoke(New NorthernApex.Zebra.BarcodeEngine.BarcodeEngine.BarcodeReadDelegate(AddressOf OnBarcodeRead), New Object() {scanner, scanData})
+            ElseIf _runMode = RunModes.WaitingForRunNbr Then
                 For Each frm As System.Windows.Forms.Form In My.Application.OpenForms
                 Next
             End If
 
         Catch ex As System.Exception
-            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", RenleTro.BOC.GetLogPrefix(Me), ex.Message)
+            Logger.AddLog(Logger.LogLevel.Warning, "{0} Failed. {1}", NorthernApex.BOC.GetLogPrefix(Me), ex.Message)
         End Try
 
     End Sub

@@ -1,5 +1,5 @@
-Imports RenleTro.CabineTRACK.CWS.Comm
-Imports RenleTro.Logger
+Imports NorthernApex.CabineTRACK.CWS.Comm
+Imports NorthernApex.Logger
 Imports Westwind.Utilities
 
 Partial Public Class frmRFIDVerification
@@ -10,7 +10,7 @@ Partial Public Class frmRFIDVerification
     ''' non-AWC tag, a run badge, wrong item, quantity mismatch, or a plain record check. Each case
     ''' sets its own alarm panel and andon error.
     ''' </summary>
-    Private Sub VerifyTags(ByVal tags As List(Of RenleTro.RFID.ThingMagic.C1G2.RFIDTag))
+    Private Sub VerifyTags(ByVal tags As List(Of NorthernApex.RFID.ThingMagic.C1G2.RFIDTag))
         Try
 
             ' An empty batch returns before the read timeout is restarted, so that timer keeps
@@ -26,16 +26,16 @@ Partial Public Class frmRFIDVerification
 
                 lblApresTagRead.Text = "Total: " & tags.Count.ToString()
                 lblVerificationStatus.Text = "Multiple Tags in Field"
-                pnlMultipleTags.BackColor = Color.Black
-                pnlMultipleTags.ForeColor = Color.White
+                lblMultipleTags.BackColor = Color.Black
+                lblMultipleTags.ForeColor = Color.White
 
-                Me._andonError = AndonError.SensorError
+                Me._andonError = AndonError.MultipleTags
 
-                For Each pTag As RenleTro.RFID.ThingMagic.C1G2.RFIDTag In tags
+                For Each pTag As NorthernApex.RFID.ThingMagic.C1G2.RFIDTag In tags
 
                     ' TryCast gives Nothing for non-AWC data. Such tags are listed by their EPC
                     ' text in the first column only.
-                    Dim zebraTag As RenleTro.CabineTRACK.AWC.IAWCTag = TryCast(pTag.EPCData, RenleTro.CabineTRACK.AWC.IAWCTag)
+                    Dim zebraTag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(pTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
 
                     If Me._lastListItem IsNot Nothing Then
 
@@ -56,7 +56,7 @@ Partial Public Class frmRFIDVerification
                     If Me._lastListItem IsNot Nothing Then
 
                         ' add listview item
-                        Dim addedItem As ListViewItem = lvApresTagList.Items.Add(Me._lastListItem)
+                        Dim addedItem As ListViewItem = lvMultiTags.Items.Add(Me._lastListItem)
 
                     End If
 
@@ -81,16 +81,16 @@ Partial Public Class frmRFIDVerification
                 tmrReadTimeout.Enabled = False
                 tmrReadTimeout.Enabled = True
 
-                Dim tmpTag As RenleTro.RFID.ThingMagic.C1G2.RFIDTag = tags(0)
+                Dim tmpTag As NorthernApex.RFID.ThingMagic.C1G2.RFIDTag = tags(0)
 
-                Dim tag As RenleTro.CabineTRACK.AWC.IAWCTag = TryCast(tmpTag.EPCData, RenleTro.CabineTRACK.AWC.IAWCTag)
+                Dim tag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(tmpTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
 
                 If tag Is Nothing Then
 
                     lblApresTagRead.Text = "No Awc Tag found"
                     lblVerificationStatus.Text = "Tag is not an AWC tag"
-                    pnlNoAWCTag.BackColor = Color.Black
-                    pnlNoAWCTag.ForeColor = Color.White
+                    lblBlankTag.BackColor = Color.Black
+                    lblBlankTag.ForeColor = Color.White
 
                     VerifyMasterRow()
 
@@ -98,7 +98,7 @@ Partial Public Class frmRFIDVerification
 
                     RunReadTags()
 
-                    Me._andonError = AndonError.SensorError
+                    Me._andonError = AndonError.BlankTag
 
                 ElseIf Me._autoResetEnabled Then
 
@@ -129,12 +129,12 @@ Partial Public Class frmRFIDVerification
                     If tag.EPC_WMNumber.Trim().ToUpper() <> Me._rfidP1L1Row.WMNumber.Trim().ToUpper() Then
 
                         lblVerificationStatus.Text = "Item does not belong to the current run"
-                        pnlWrongItem.BackColor = Color.Black
-                        pnlWrongItem.ForeColor = Color.White
+                        lblIncorrectDoor.BackColor = Color.Black
+                        lblIncorrectDoor.ForeColor = Color.White
 
                         VerifyMasterRow()
 
-                        Me._andonError = AndonError.WrongItem
+                        Me._andonError = AndonError.IncorrectDoor
 
                         tmrAutoReset.Enabled = True
 
@@ -149,7 +149,7 @@ Partial Public Class frmRFIDVerification
                         If Me._lastListItem IsNot Nothing Then
 
                             ' add listview item
-                            Dim addedItem As ListViewItem = lvApresTagList.Items.Add(Me._lastListItem)
+                            Dim addedItem As ListViewItem = lvMultiTags.Items.Add(Me._lastListItem)
 
                         End If
 
@@ -168,10 +168,10 @@ Partial Public Class frmRFIDVerification
                         ' For example, Quantity 3 and ExpectedQuantity 4 show "EOT Mismatch: RFID
                         ' read 3 of 4 - please verify".
                         lblVerificationStatus.Text = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity.ToString(), tag.ExpectedQuantity.ToString()) & " - please verify"
-                        pnlMismatch.BackColor = Color.Black
-                        pnlMismatch.ForeColor = Color.White
+                        lblTagError.BackColor = Color.Black
+                        lblTagError.ForeColor = Color.White
 
-                        Me._andonError = AndonError.EOTMismatch
+                        Me._andonError = AndonError.TagError
 
                         RunReadTags()
 
@@ -188,9 +188,9 @@ Partial Public Class frmRFIDVerification
                         ' ShowDialog blocks until the operator answers. The answer is not used
                         ' afterwards.
                         Using uRes As New frmUserResponse
-                            uRes.UserMessage = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity.ToString(), tag.ExpectedQuantity.ToString()) & " - please verify"
-                            uRes.MsgType = frmUserResponse.MessageType.AlarmNoFlash
-                            uRes.RespType = frmUserResponse.ResponseType.YesNo
+                            uRes.Message = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity.ToString(), tag.ExpectedQuantity.ToString()) & " - please verify"
+                            uRes.MessageLevel = frmUserResponse.MessageType.Critical
+                            uRes.ScreenType = frmUserResponse.ResponseType.YesNo
                             Dim oResponse As DialogResult = uRes.ShowDialog()
                         End Using
 
@@ -207,14 +207,14 @@ Partial Public Class frmRFIDVerification
                         If Me._lastListItem IsNot Nothing Then
 
                             ' add listview item
-                            lvApresTagList.Items.Add(Me._lastListItem)
+                            lvMultiTags.Items.Add(Me._lastListItem)
 
                         End If
 
-                    ElseIf Me._tagManager.getLastTimeout_MS(CStr(tag.SerialNumber)) < 5000 Then
+                    ElseIf Me._tagManager.UpsertTag(CStr(tag.SerialNumber)) <> TagManagerRetCode.DupOrError Then
 
-                        ' The record is only checked when getLastTimeout_MS for this serial is
-                        ' below 5000. Otherwise a matching tag changes nothing.
+                        ' The record is only checked when the tag manager counts this serial (a new
+                        ' tag or a re-read after its timeout). Otherwise a matching tag changes nothing.
                         Dim verified As Boolean = VerifyTagRecord(tag)
 
                     End If
@@ -227,7 +227,7 @@ Partial Public Class frmRFIDVerification
 
             ' Only the message is logged. Labels and panels already changed in this batch stay as
             ' they are.
-            Logger.Log(RenleTro.Logger.LogLevel.Critical, "A Critical Exception Occurred in {0}: {1}", Me.ToString, ex.Message)
+            Logger.Log(NorthernApex.Logger.LogLevel.Critical, "A Critical Exception Occurred in {0}: {1}", Me.ToString, ex.Message)
 
         End Try
     End Sub

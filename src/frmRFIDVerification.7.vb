@@ -5,7 +5,7 @@ Partial Class frmRFIDVerification
     ''' Returns True only when both the detail row and the run's count are saved. Any exception is
     ''' logged and gives False.
     ''' </summary>
-    Private Function VerifyTagRecord(ByVal tag As RenleTro.CabineTRACK.AWC.IAWCTag) As Boolean
+    Private Function VerifyTagRecord(ByVal tag As NorthernApex.CabineTRACK.AWC.IAWCTag) As Boolean
         VerifyTagRecord = False
         Try
             'Function returns True if tag is verified
@@ -25,14 +25,14 @@ Partial Class frmRFIDVerification
             If HasDetailRecords(CLng(tag.SerialNumber)) Then
 
                 lblStatus.Text = "Tag has already been verified"
-                pnlStatus.BackColor = Color.Red
-                pnlStatus.ForeColor = Color.White
+                lblTagPreviouslyRead.BackColor = Color.Red
+                lblTagPreviouslyRead.ForeColor = Color.White
 
                 Dim ReturnPass As Boolean = VerifyMasterRow()
 
-                _andonError = AndonError.DuplicateTag
+                _andonError = AndonError.TagReRead
 
-                tmrAndon.Enabled = True
+                tmrResetAndon.Enabled = True
 
                 RunReadTags()
 
@@ -46,7 +46,7 @@ Partial Class frmRFIDVerification
 
             Else
 
-                Dim EpcDetailRow As dsCWSSnapshot.RunVerifyDetailRow = Me.DsCWSSnapshot.RunVerifyDetail.NewRunVerifyDetailRow()
+                Dim EpcDetailRow As dsCWSSnapshot.RunVerifyDetailRow = Me.DsCWSSnapshot1.RunVerifyDetail.NewRunVerifyDetailRow()
                 EpcDetailRow.BeginEdit()
                 EpcDetailRow.RunVerifyMasterID = _currentMasterRow.RunVerifyMasterID
                 EpcDetailRow.Model = _currentMasterRow.Model
@@ -63,7 +63,7 @@ Partial Class frmRFIDVerification
                 EpcDetailRow.UserID = CInt(Globals.mEmployeeNbr)
                 EpcDetailRow.VerifyDate = Now
                 EpcDetailRow.EndEdit()
-                Me.DsCWSSnapshot.RunVerifyDetail.Rows.Add(EpcDetailRow)
+                Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Add(EpcDetailRow)
 
                 ' Update returns the number of rows written. Anything but 1 skips the chime and
                 ' the count increment.
@@ -71,14 +71,14 @@ Partial Class frmRFIDVerification
                     'should never happen
                     MsgBox("Error updating database", MsgBoxStyle.Critical, "Error")
                 Else
-                    Me.DsCWSSnapshot.RunVerifyDetail.AcceptChanges()
-                    If Me.DsCWSSnapshot.RunVerifyDetail.Rows.Count > 0 Then
+                    Me.DsCWSSnapshot1.RunVerifyDetail.AcceptChanges()
+                    If Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count > 0 Then
                         UpdateControlStates()
                     End If
 
                     ' lblCount.Tag holds the format string. With 5 loaded detail rows and a
                     ' TagCount of 20, {0} becomes "5" and {1} becomes "20".
-                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot.RunVerifyDetail.Rows.Count.ToString, _currentMasterRow.TagCount.ToString)
+                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count.ToString, _currentMasterRow.TagCount.ToString)
 
                     ' Background playback keeps the chime from blocking the next scan.
                     My.Computer.Audio.Play(My.Resources.Pass, AudioPlayMode.Background)
@@ -98,7 +98,7 @@ Partial Class frmRFIDVerification
 
             End If
         Catch ex As Exception
-            RenleTro.Logger.Write(RenleTro.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
         End Try
     End Function
 
@@ -112,17 +112,17 @@ Partial Class frmRFIDVerification
                 HasDetailRecords = True
             End If
         Catch ex As Exception
-            RenleTro.Logger.Write(RenleTro.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
         End Try
 
     End Function
 
 
-    Private Sub FillDetailRows(ByVal tag As RenleTro.CabineTRACK.AWC.IAWCTag)
+    Private Sub FillDetailRows(ByVal tag As NorthernApex.CabineTRACK.AWC.IAWCTag)
         Try
-            Dim detailRows As Integer = _detailTableAdapter.Fill_ByEPC(Me.DsCWSSnapshot.RunVerifyDetail, CLng(tag.SerialNumber))
+            Dim detailRows As Integer = _detailTableAdapter.Fill_ByEPC(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
         Catch ex As Exception
-            RenleTro.Logger.Write(RenleTro.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
         End Try
 
     End Sub

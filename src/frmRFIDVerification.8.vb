@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 Imports Westwind.Utilities
-Imports RenleTro
-Imports RenleTro.CabineTRACK
-Imports RenleTro.Zebra.BarcodeEngine
+Imports NorthernApex
+Imports NorthernApex.CabineTRACK
+Imports NorthernApex.Zebra.BarcodeEngine
 
 Partial Public Class frmRFIDVerification
     Inherits System.Windows.Forms.Form
@@ -82,7 +82,7 @@ Partial Public Class frmRFIDVerification
 
     Private Sub PromptForEmployeeNumber(ByVal sender As Object, ByVal e As EventArgs)
         mEmployeeNbr = ""
-        tstxtEmployee.Text = String.Format(tstxtEmployee.Tag, mEmployeeNbr)
+        mnutxtEmployee.Text = String.Format(mnutxtEmployee.Tag, mEmployeeNbr)
         UpdateControlStates()
         ReadEmployeeBadge()
     End Sub
@@ -93,11 +93,11 @@ Partial Public Class frmRFIDVerification
             ' The check uses ToUpper, so verify mode is matched whatever the case.
             If Not _currentMasterRow Is Nothing AndAlso
                _currentMasterRow.CabinetAction.ToUpper() = "VERIFY" Then
-                lblMessage.Text = "Cannot use Barcode device when running in verify mode!"
+                lblMessages.Text = "Cannot use Barcode device when running in verify mode!"
                 Exit Sub
             End If
 
-            _runMode = RunModes.Barcode
+            _runMode = RunModes.WaitingForRunNbr
             If Not _barcodeEngine Is Nothing Then
                 If _barcodeEngine.Scanners.Count > 1 Then
                     _barcodeEngine.ResetScanner(_scanner.ScannerId)
@@ -108,8 +108,9 @@ Partial Public Class frmRFIDVerification
 
             Using f As New frmReadBadge
                 f.Text = "Verify Using Barcode"
-                f.ReadBadgeResult = frmReadBadge.ReadBadgeStatus.Barcode
-                f.BarcodeEngine = _barcodeEngine
+                f.ReadBadgeResult = frmReadBadge.ReadBadgeStatus.WaitingForRunNbr
+                f.RequestType = "IDU_GETRUN"
+                f.BCScanner = _barcodeEngine
                 f.ShowDialog()
                 scan = f.mRunNbr
                 ' A blank or whitespace-only result is ignored.
@@ -128,11 +129,11 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     Private Sub ShowConfirmationDialog()
-        lblMessage.Text = "More items were read than expected."
+        lblMessages.Text = "More items were read than expected."
         Using f As New frmUserResponse
-            f.Text = "More items were read than expected."
-            f.UserMessageType = frmUserResponse.MessageType.Question
-            f.UserResponseType = frmUserResponse.ResponseType.YesNo
+            f.Message = "More items were read than expected."
+            f.MessageLevel = frmUserResponse.MessageType.Information
+            f.ScreenType = frmUserResponse.ResponseType.YesNo
             If f.ShowDialog() = DialogResult.Yes Then
                 Call SubmitVerification()
                 tmrReadBadge.Start()
@@ -145,11 +146,11 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     Private Sub ShowWarningDialog()
-        lblMessage.Text = "Fewer items were read than expected."
+        lblMessages.Text = "Fewer items were read than expected."
         Using f As New frmUserResponse
-            f.Text = "Fewer items were read than expected."
-            f.UserMessageType = frmUserResponse.MessageType.Warning
-            f.UserResponseType = frmUserResponse.ResponseType.YesNo
+            f.Message = "Fewer items were read than expected."
+            f.MessageLevel = frmUserResponse.MessageType.Warning
+            f.ScreenType = frmUserResponse.ResponseType.YesNo
             ' Yes saves the run for later, and No submits it as it stands.
             If f.ShowDialog() = DialogResult.Yes Then
                 Call SaveVerificationOffline()

@@ -74,6 +74,78 @@ Partial Class frmRFIDVerification
         Me.tmrModeSelect = New System.Windows.Forms.Timer(Me._components)
         Me.AssemblyDiagram1 = New System.Windows.Forms.TabPage()
         Me.AssemblyDiagram2 = New System.Windows.Forms.TabPage()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.tsslVersion = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tsslHostControl = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tsslRG900Status = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tsslBCScanner = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tsOperator = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.cmsMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.mnuSignInOut = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnutxtEmployee = New System.Windows.Forms.ToolStripTextBox()
+        Me.mnuSignOut = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSep1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuOpenRuns = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuOptions = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSep2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DsCWSSnapshot1 = New RFIDVerification.dsCWSSnapshot()
+        Me.CabineTrackLogo = New System.Windows.Forms.PictureBox()
+        Me.CabineImageHeadingTextBox = New NorthernApex.UIComponents.ImageHeadingTextBox()
+        Me.btnMenu = New System.Windows.Forms.Button()
+        Me.lblConnectionStatus = New System.Windows.Forms.Label()
+        Me.lblReaderState = New System.Windows.Forms.Label()
+        Me.lblReadIndicator = New System.Windows.Forms.Label()
+        Me.lblApresTagRead = New System.Windows.Forms.Label()
+        Me.lblVerificationStatus = New System.Windows.Forms.Label()
+        Me.lblSerialNbr = New System.Windows.Forms.Label()
+        Me.lblWorkOrder = New System.Windows.Forms.Label()
+        Me.lblPartNbr = New System.Windows.Forms.Label()
+        Me.lblCount = New System.Windows.Forms.Label()
+        Me.lblIncorrectDoor = New System.Windows.Forms.Label()
+        Me.lblTagPreviouslyRead = New System.Windows.Forms.Label()
+        Me.lblMultipleTags = New System.Windows.Forms.Label()
+        Me.lblTagError = New System.Windows.Forms.Label()
+        Me.lblBlankTag = New System.Windows.Forms.Label()
+        Me.lvMultiTags = New System.Windows.Forms.ListView()
+        Me.chWMNumber = New System.Windows.Forms.ColumnHeader()
+        Me.chBlank = New System.Windows.Forms.ColumnHeader()
+        Me.chAWC96 = New System.Windows.Forms.ColumnHeader()
+        Me.lstAndons = New System.Windows.Forms.ListView()
+        Me.pnlAndon = New System.Windows.Forms.Panel()
+        Me.lstAndonErrors = New System.Windows.Forms.ListBox()
+        Me.lblAndonMaterialHold = New System.Windows.Forms.Label()
+        Me.lblAndonProductionDelayed = New System.Windows.Forms.Label()
+        Me.lblAndonNoShipDocs = New System.Windows.Forms.Label()
+        Me.lblAndonProcessComplete = New System.Windows.Forms.Label()
+        Me.lblAndonQualityHold = New System.Windows.Forms.Label()
+        Me.ucTagInitialization = New RFIDVerification.TagInitializationControl()
+        Me.btnRunMode = New System.Windows.Forms.Button()
+        Me.btnToggleRunStatus = New System.Windows.Forms.Button()
+        Me.btnStart = New System.Windows.Forms.Button()
+        Me.btnRun = New System.Windows.Forms.Button()
+        Me.btnReadTagsStartStop = New System.Windows.Forms.Button()
+        Me.btnReadBadge = New System.Windows.Forms.Button()
+        Me.btnVerify = New System.Windows.Forms.Button()
+        Me.btnScanCount = New System.Windows.Forms.Button()
+        Me.btnReaderEnable = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.btnPrint = New System.Windows.Forms.Button()
+        Me.btnLogout = New System.Windows.Forms.Button()
+        Me.cmdAdministration = New System.Windows.Forms.Button()
+        Me.lblStatus = New System.Windows.Forms.Label()
+        Me.lblMessages = New System.Windows.Forms.Label()
+        Me.lblErrorMessage = New System.Windows.Forms.Label()
+        Me.heartbeatTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrResetList = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrResultDisplay = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrConnectionStatusLogger = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrReadTimeout = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrAutoReset = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrReadBadge = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrResetAndon = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrInactive = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrInventoryColorUpdate = New System.Windows.Forms.Timer(Me._components)
         Me.msRFIDVerification.SuspendLayout()
         Me.tkbModeSelect.SuspendLayout()
         Me.SplitContainerVerify.Panel1.SuspendLayout()
@@ -92,6 +164,11 @@ Partial Class frmRFIDVerification
         Me.gbxLastRead.SuspendLayout()
         Me.Panel3.SuspendLayout()
         Me.msContext.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
+        Me.cmsMenu.SuspendLayout()
+        Me.pnlAndon.SuspendLayout()
+        CType(Me.CabineTrackLogo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsCWSSnapshot1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'msRFIDVerification
@@ -705,15 +782,614 @@ Partial Class frmRFIDVerification
         Me.AssemblyDiagram2.Text = "Diagram 2"
         Me.AssemblyDiagram2.UseVisualStyleBackColor = True
         '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsslVersion, Me.tsslHostControl, Me.tsslRG900Status, Me.tsslBCScanner, Me.tsOperator})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 938)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(1024, 22)
+        Me.StatusStrip1.TabIndex = 101
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'tsslVersion
+        '
+        Me.tsslVersion.Name = "tsslVersion"
+        Me.tsslVersion.Size = New System.Drawing.Size(60, 17)
+        Me.tsslVersion.Text = "Version"
+        '
+        'tsslHostControl
+        '
+        Me.tsslHostControl.Name = "tsslHostControl"
+        Me.tsslHostControl.Size = New System.Drawing.Size(120, 17)
+        Me.tsslHostControl.Tag = "Core: {0}"
+        Me.tsslHostControl.Text = "Core: none"
+        '
+        'tsslRG900Status
+        '
+        Me.tsslRG900Status.Name = "tsslRG900Status"
+        Me.tsslRG900Status.Size = New System.Drawing.Size(160, 17)
+        Me.tsslRG900Status.Text = "Reader: Not Connected"
+        '
+        'tsslBCScanner
+        '
+        Me.tsslBCScanner.Name = "tsslBCScanner"
+        Me.tsslBCScanner.Size = New System.Drawing.Size(120, 17)
+        Me.tsslBCScanner.Text = "Scanner: None"
+        '
+        'tsOperator
+        '
+        Me.tsOperator.Name = "tsOperator"
+        Me.tsOperator.Size = New System.Drawing.Size(120, 17)
+        Me.tsOperator.Tag = "Operator: {0}"
+        Me.tsOperator.Text = "Operator:"
+        '
+        'cmsMenu
+        '
+        Me.cmsMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSignInOut, Me.mnutxtEmployee, Me.mnuSignOut, Me.mnuSep1, Me.mnuOpenRuns, Me.mnuOptions, Me.mnuSep2, Me.mnuExit})
+        Me.cmsMenu.Name = "cmsMenu"
+        Me.cmsMenu.Size = New System.Drawing.Size(181, 170)
+        '
+        'mnuSignInOut
+        '
+        Me.mnuSignInOut.Name = "mnuSignInOut"
+        Me.mnuSignInOut.Size = New System.Drawing.Size(180, 22)
+        Me.mnuSignInOut.Text = "Sign In / Out"
+        '
+        'mnutxtEmployee
+        '
+        Me.mnutxtEmployee.Name = "mnutxtEmployee"
+        Me.mnutxtEmployee.ReadOnly = True
+        Me.mnutxtEmployee.Size = New System.Drawing.Size(150, 23)
+        Me.mnutxtEmployee.Tag = "Employee: {0}"
+        Me.mnutxtEmployee.Text = "Employee:"
+        '
+        'mnuSignOut
+        '
+        Me.mnuSignOut.Name = "mnuSignOut"
+        Me.mnuSignOut.Size = New System.Drawing.Size(180, 22)
+        Me.mnuSignOut.Text = "Sign Out"
+        '
+        'mnuSep1
+        '
+        Me.mnuSep1.Name = "mnuSep1"
+        Me.mnuSep1.Size = New System.Drawing.Size(177, 6)
+        '
+        'mnuOpenRuns
+        '
+        Me.mnuOpenRuns.Name = "mnuOpenRuns"
+        Me.mnuOpenRuns.Size = New System.Drawing.Size(180, 22)
+        Me.mnuOpenRuns.Text = "Open Runs..."
+        '
+        'mnuOptions
+        '
+        Me.mnuOptions.Name = "mnuOptions"
+        Me.mnuOptions.Size = New System.Drawing.Size(180, 22)
+        Me.mnuOptions.Text = "Options..."
+        '
+        'mnuSep2
+        '
+        Me.mnuSep2.Name = "mnuSep2"
+        Me.mnuSep2.Size = New System.Drawing.Size(177, 6)
+        '
+        'mnuExit
+        '
+        Me.mnuExit.Name = "mnuExit"
+        Me.mnuExit.Size = New System.Drawing.Size(180, 22)
+        Me.mnuExit.Text = "Exit"
+        '
+        'DsCWSSnapshot1
+        '
+        Me.DsCWSSnapshot1.DataSetName = "dsCWSSnapshot"
+        Me.DsCWSSnapshot1.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'CabineTrackLogo
+        '
+        Me.CabineTrackLogo.Location = New System.Drawing.Point(548, 43)
+        Me.CabineTrackLogo.Name = "CabineTrackLogo"
+        Me.CabineTrackLogo.Size = New System.Drawing.Size(64, 64)
+        Me.CabineTrackLogo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.CabineTrackLogo.TabStop = False
+        '
+        'CabineImageHeadingTextBox
+        '
+        Me.CabineImageHeadingTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CabineImageHeadingTextBox.Location = New System.Drawing.Point(620, 43)
+        Me.CabineImageHeadingTextBox.Name = "CabineImageHeadingTextBox"
+        Me.CabineImageHeadingTextBox.Size = New System.Drawing.Size(300, 30)
+        Me.CabineImageHeadingTextBox.TabIndex = 102
+        Me.CabineImageHeadingTextBox.TextContent = "RFID Verification"
+        '
+        'btnMenu
+        '
+        Me.btnMenu.Location = New System.Drawing.Point(930, 43)
+        Me.btnMenu.Name = "btnMenu"
+        Me.btnMenu.Size = New System.Drawing.Size(80, 30)
+        Me.btnMenu.TabIndex = 103
+        Me.btnMenu.Text = "Menu (F8)"
+        Me.btnMenu.UseVisualStyleBackColor = True
+        '
+        'lblConnectionStatus
+        '
+        Me.lblConnectionStatus.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblConnectionStatus.Location = New System.Drawing.Point(16, 120)
+        Me.lblConnectionStatus.Name = "lblConnectionStatus"
+        Me.lblConnectionStatus.Size = New System.Drawing.Size(160, 24)
+        Me.lblConnectionStatus.TabIndex = 104
+        Me.lblConnectionStatus.Text = "Reader"
+        Me.lblConnectionStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblReaderState
+        '
+        Me.lblReaderState.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblReaderState.Location = New System.Drawing.Point(184, 120)
+        Me.lblReaderState.Name = "lblReaderState"
+        Me.lblReaderState.Size = New System.Drawing.Size(120, 24)
+        Me.lblReaderState.TabIndex = 105
+        Me.lblReaderState.Text = "Stopped"
+        Me.lblReaderState.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblReadIndicator
+        '
+        Me.lblReadIndicator.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblReadIndicator.Location = New System.Drawing.Point(312, 120)
+        Me.lblReadIndicator.Name = "lblReadIndicator"
+        Me.lblReadIndicator.Size = New System.Drawing.Size(90, 24)
+        Me.lblReadIndicator.TabIndex = 106
+        Me.lblReadIndicator.Text = "Read"
+        Me.lblReadIndicator.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblApresTagRead
+        '
+        Me.lblApresTagRead.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblApresTagRead.Location = New System.Drawing.Point(410, 120)
+        Me.lblApresTagRead.Name = "lblApresTagRead"
+        Me.lblApresTagRead.Size = New System.Drawing.Size(250, 24)
+        Me.lblApresTagRead.TabIndex = 107
+        Me.lblApresTagRead.Text = ""
+        Me.lblApresTagRead.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblVerificationStatus
+        '
+        Me.lblVerificationStatus.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblVerificationStatus.Location = New System.Drawing.Point(668, 120)
+        Me.lblVerificationStatus.Name = "lblVerificationStatus"
+        Me.lblVerificationStatus.Size = New System.Drawing.Size(340, 24)
+        Me.lblVerificationStatus.TabIndex = 108
+        Me.lblVerificationStatus.Text = ""
+        Me.lblVerificationStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblSerialNbr
+        '
+        Me.lblSerialNbr.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblSerialNbr.Location = New System.Drawing.Point(16, 150)
+        Me.lblSerialNbr.Name = "lblSerialNbr"
+        Me.lblSerialNbr.Size = New System.Drawing.Size(200, 24)
+        Me.lblSerialNbr.TabIndex = 109
+        Me.lblSerialNbr.Text = ""
+        Me.lblSerialNbr.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblWorkOrder
+        '
+        Me.lblWorkOrder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblWorkOrder.Location = New System.Drawing.Point(224, 150)
+        Me.lblWorkOrder.Name = "lblWorkOrder"
+        Me.lblWorkOrder.Size = New System.Drawing.Size(200, 24)
+        Me.lblWorkOrder.TabIndex = 110
+        Me.lblWorkOrder.Text = ""
+        Me.lblWorkOrder.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblPartNbr
+        '
+        Me.lblPartNbr.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblPartNbr.Location = New System.Drawing.Point(432, 150)
+        Me.lblPartNbr.Name = "lblPartNbr"
+        Me.lblPartNbr.Size = New System.Drawing.Size(200, 24)
+        Me.lblPartNbr.TabIndex = 111
+        Me.lblPartNbr.Text = ""
+        Me.lblPartNbr.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblCount
+        '
+        Me.lblCount.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCount.Location = New System.Drawing.Point(640, 150)
+        Me.lblCount.Name = "lblCount"
+        Me.lblCount.Size = New System.Drawing.Size(200, 24)
+        Me.lblCount.TabIndex = 112
+        Me.lblCount.Tag = "{0} of {1}"
+        Me.lblCount.Text = "0 of 0"
+        Me.lblCount.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblIncorrectDoor
+        '
+        Me.lblIncorrectDoor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblIncorrectDoor.Location = New System.Drawing.Point(16, 180)
+        Me.lblIncorrectDoor.Name = "lblIncorrectDoor"
+        Me.lblIncorrectDoor.Size = New System.Drawing.Size(190, 40)
+        Me.lblIncorrectDoor.TabIndex = 113
+        Me.lblIncorrectDoor.Text = "Wrong Item"
+        Me.lblIncorrectDoor.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblTagPreviouslyRead
+        '
+        Me.lblTagPreviouslyRead.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTagPreviouslyRead.Location = New System.Drawing.Point(214, 180)
+        Me.lblTagPreviouslyRead.Name = "lblTagPreviouslyRead"
+        Me.lblTagPreviouslyRead.Size = New System.Drawing.Size(190, 40)
+        Me.lblTagPreviouslyRead.TabIndex = 114
+        Me.lblTagPreviouslyRead.Text = "Already Verified"
+        Me.lblTagPreviouslyRead.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblMultipleTags
+        '
+        Me.lblMultipleTags.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblMultipleTags.Location = New System.Drawing.Point(412, 180)
+        Me.lblMultipleTags.Name = "lblMultipleTags"
+        Me.lblMultipleTags.Size = New System.Drawing.Size(190, 40)
+        Me.lblMultipleTags.TabIndex = 115
+        Me.lblMultipleTags.Text = "Multiple Tags"
+        Me.lblMultipleTags.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblTagError
+        '
+        Me.lblTagError.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTagError.Location = New System.Drawing.Point(610, 180)
+        Me.lblTagError.Name = "lblTagError"
+        Me.lblTagError.Size = New System.Drawing.Size(190, 40)
+        Me.lblTagError.TabIndex = 116
+        Me.lblTagError.Text = "Quantity Mismatch"
+        Me.lblTagError.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblBlankTag
+        '
+        Me.lblBlankTag.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblBlankTag.Location = New System.Drawing.Point(808, 180)
+        Me.lblBlankTag.Name = "lblBlankTag"
+        Me.lblBlankTag.Size = New System.Drawing.Size(190, 40)
+        Me.lblBlankTag.TabIndex = 117
+        Me.lblBlankTag.Text = "Not an AWC Tag"
+        Me.lblBlankTag.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lvMultiTags
+        '
+        Me.lvMultiTags.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.chWMNumber, Me.chBlank, Me.chAWC96})
+        Me.lvMultiTags.FullRowSelect = True
+        Me.lvMultiTags.HideSelection = False
+        Me.lvMultiTags.Location = New System.Drawing.Point(16, 230)
+        Me.lvMultiTags.Name = "lvMultiTags"
+        Me.lvMultiTags.Size = New System.Drawing.Size(500, 180)
+        Me.lvMultiTags.TabIndex = 118
+        Me.lvMultiTags.UseCompatibleStateImageBehavior = False
+        Me.lvMultiTags.View = System.Windows.Forms.View.Details
+        '
+        'chWMNumber
+        '
+        Me.chWMNumber.Text = "WM #"
+        Me.chWMNumber.Width = 200
+        '
+        'chBlank
+        '
+        Me.chBlank.Text = ""
+        Me.chBlank.Width = 60
+        '
+        'chAWC96
+        '
+        Me.chAWC96.Text = "AWC"
+        Me.chAWC96.Width = 200
+        '
+        'lstAndons
+        '
+        Me.lstAndons.Location = New System.Drawing.Point(524, 230)
+        Me.lstAndons.Name = "lstAndons"
+        Me.lstAndons.Size = New System.Drawing.Size(240, 180)
+        Me.lstAndons.TabIndex = 119
+        Me.lstAndons.UseCompatibleStateImageBehavior = False
+        Me.lstAndons.View = System.Windows.Forms.View.List
+        '
+        'pnlAndon
+        '
+        Me.pnlAndon.Controls.Add(Me.lstAndonErrors)
+        Me.pnlAndon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnlAndon.Location = New System.Drawing.Point(772, 230)
+        Me.pnlAndon.Name = "pnlAndon"
+        Me.pnlAndon.Size = New System.Drawing.Size(240, 180)
+        Me.pnlAndon.TabIndex = 120
+        Me.pnlAndon.Visible = False
+        '
+        'lstAndonErrors
+        '
+        Me.lstAndonErrors.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lstAndonErrors.FormattingEnabled = True
+        Me.lstAndonErrors.Name = "lstAndonErrors"
+        Me.lstAndonErrors.TabIndex = 121
+        '
+        'lblAndonMaterialHold
+        '
+        Me.lblAndonMaterialHold.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAndonMaterialHold.Location = New System.Drawing.Point(540, 420)
+        Me.lblAndonMaterialHold.Name = "lblAndonMaterialHold"
+        Me.lblAndonMaterialHold.Size = New System.Drawing.Size(230, 30)
+        Me.lblAndonMaterialHold.TabIndex = 122
+        Me.lblAndonMaterialHold.Text = "Material Hold"
+        Me.lblAndonMaterialHold.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAndonProductionDelayed
+        '
+        Me.lblAndonProductionDelayed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAndonProductionDelayed.Location = New System.Drawing.Point(540, 456)
+        Me.lblAndonProductionDelayed.Name = "lblAndonProductionDelayed"
+        Me.lblAndonProductionDelayed.Size = New System.Drawing.Size(230, 30)
+        Me.lblAndonProductionDelayed.TabIndex = 123
+        Me.lblAndonProductionDelayed.Text = "Production Delayed"
+        Me.lblAndonProductionDelayed.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAndonNoShipDocs
+        '
+        Me.lblAndonNoShipDocs.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAndonNoShipDocs.Location = New System.Drawing.Point(540, 492)
+        Me.lblAndonNoShipDocs.Name = "lblAndonNoShipDocs"
+        Me.lblAndonNoShipDocs.Size = New System.Drawing.Size(230, 30)
+        Me.lblAndonNoShipDocs.TabIndex = 124
+        Me.lblAndonNoShipDocs.Text = "No Shipping Documents"
+        Me.lblAndonNoShipDocs.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAndonProcessComplete
+        '
+        Me.lblAndonProcessComplete.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAndonProcessComplete.Location = New System.Drawing.Point(540, 528)
+        Me.lblAndonProcessComplete.Name = "lblAndonProcessComplete"
+        Me.lblAndonProcessComplete.Size = New System.Drawing.Size(230, 30)
+        Me.lblAndonProcessComplete.TabIndex = 125
+        Me.lblAndonProcessComplete.Text = "Process Complete"
+        Me.lblAndonProcessComplete.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAndonQualityHold
+        '
+        Me.lblAndonQualityHold.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAndonQualityHold.Location = New System.Drawing.Point(540, 564)
+        Me.lblAndonQualityHold.Name = "lblAndonQualityHold"
+        Me.lblAndonQualityHold.Size = New System.Drawing.Size(230, 30)
+        Me.lblAndonQualityHold.TabIndex = 126
+        Me.lblAndonQualityHold.Text = "Quality Hold"
+        Me.lblAndonQualityHold.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'ucTagInitialization
+        '
+        Me.ucTagInitialization.Location = New System.Drawing.Point(780, 420)
+        Me.ucTagInitialization.Name = "ucTagInitialization"
+        Me.ucTagInitialization.Size = New System.Drawing.Size(230, 190)
+        Me.ucTagInitialization.TabIndex = 127
+        Me.ucTagInitialization.Visible = False
+        '
+        'btnRunMode
+        '
+        Me.btnRunMode.Location = New System.Drawing.Point(289, 470)
+        Me.btnRunMode.Name = "btnRunMode"
+        Me.btnRunMode.Size = New System.Drawing.Size(112, 32)
+        Me.btnRunMode.TabIndex = 128
+        Me.btnRunMode.Text = "Turn System On"
+        Me.btnRunMode.UseVisualStyleBackColor = True
+        '
+        'btnToggleRunStatus
+        '
+        Me.btnToggleRunStatus.Location = New System.Drawing.Point(409, 470)
+        Me.btnToggleRunStatus.Name = "btnToggleRunStatus"
+        Me.btnToggleRunStatus.Size = New System.Drawing.Size(112, 32)
+        Me.btnToggleRunStatus.TabIndex = 129
+        Me.btnToggleRunStatus.Text = "Start / Stop"
+        Me.btnToggleRunStatus.UseVisualStyleBackColor = True
+        '
+        'btnStart
+        '
+        Me.btnStart.Location = New System.Drawing.Point(289, 508)
+        Me.btnStart.Name = "btnStart"
+        Me.btnStart.Size = New System.Drawing.Size(112, 32)
+        Me.btnStart.TabIndex = 130
+        Me.btnStart.Text = "Start"
+        Me.btnStart.UseVisualStyleBackColor = True
+        '
+        'btnRun
+        '
+        Me.btnRun.Location = New System.Drawing.Point(409, 508)
+        Me.btnRun.Name = "btnRun"
+        Me.btnRun.Size = New System.Drawing.Size(112, 32)
+        Me.btnRun.TabIndex = 131
+        Me.btnRun.Text = "Run (F1)"
+        Me.btnRun.UseVisualStyleBackColor = True
+        '
+        'btnReadTagsStartStop
+        '
+        Me.btnReadTagsStartStop.Location = New System.Drawing.Point(289, 546)
+        Me.btnReadTagsStartStop.Name = "btnReadTagsStartStop"
+        Me.btnReadTagsStartStop.Size = New System.Drawing.Size(112, 32)
+        Me.btnReadTagsStartStop.TabIndex = 132
+        Me.btnReadTagsStartStop.Text = "Read Tags"
+        Me.btnReadTagsStartStop.UseVisualStyleBackColor = True
+        '
+        'btnReadBadge
+        '
+        Me.btnReadBadge.Location = New System.Drawing.Point(409, 546)
+        Me.btnReadBadge.Name = "btnReadBadge"
+        Me.btnReadBadge.Size = New System.Drawing.Size(112, 32)
+        Me.btnReadBadge.TabIndex = 133
+        Me.btnReadBadge.Text = "Barcode (F3)"
+        Me.btnReadBadge.UseVisualStyleBackColor = True
+        '
+        'btnVerify
+        '
+        Me.btnVerify.Location = New System.Drawing.Point(289, 584)
+        Me.btnVerify.Name = "btnVerify"
+        Me.btnVerify.Size = New System.Drawing.Size(112, 32)
+        Me.btnVerify.TabIndex = 134
+        Me.btnVerify.Text = "Verify (F4)"
+        Me.btnVerify.UseVisualStyleBackColor = True
+        '
+        'btnScanCount
+        '
+        Me.btnScanCount.Location = New System.Drawing.Point(409, 584)
+        Me.btnScanCount.Name = "btnScanCount"
+        Me.btnScanCount.Size = New System.Drawing.Size(112, 32)
+        Me.btnScanCount.TabIndex = 135
+        Me.btnScanCount.Text = "Scan Count (F5)"
+        Me.btnScanCount.UseVisualStyleBackColor = True
+        '
+        'btnReaderEnable
+        '
+        Me.btnReaderEnable.Location = New System.Drawing.Point(289, 622)
+        Me.btnReaderEnable.Name = "btnReaderEnable"
+        Me.btnReaderEnable.Size = New System.Drawing.Size(112, 32)
+        Me.btnReaderEnable.TabIndex = 136
+        Me.btnReaderEnable.Text = "Reader Reset (F10)"
+        Me.btnReaderEnable.UseVisualStyleBackColor = True
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(409, 622)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(112, 32)
+        Me.btnSave.TabIndex = 137
+        Me.btnSave.Text = "Save"
+        Me.btnSave.UseVisualStyleBackColor = True
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Location = New System.Drawing.Point(289, 660)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(112, 32)
+        Me.btnPrint.TabIndex = 138
+        Me.btnPrint.Text = "Print"
+        Me.btnPrint.UseVisualStyleBackColor = True
+        '
+        'btnLogout
+        '
+        Me.btnLogout.Location = New System.Drawing.Point(409, 660)
+        Me.btnLogout.Name = "btnLogout"
+        Me.btnLogout.Size = New System.Drawing.Size(112, 32)
+        Me.btnLogout.TabIndex = 139
+        Me.btnLogout.Text = "Logout"
+        Me.btnLogout.UseVisualStyleBackColor = True
+        '
+        'cmdAdministration
+        '
+        Me.cmdAdministration.Location = New System.Drawing.Point(289, 698)
+        Me.cmdAdministration.Name = "cmdAdministration"
+        Me.cmdAdministration.Size = New System.Drawing.Size(112, 32)
+        Me.cmdAdministration.TabIndex = 140
+        Me.cmdAdministration.Text = "Administration"
+        Me.cmdAdministration.UseVisualStyleBackColor = True
+        '
+        'lblStatus
+        '
+        Me.lblStatus.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblStatus.Location = New System.Drawing.Point(540, 620)
+        Me.lblStatus.Name = "lblStatus"
+        Me.lblStatus.Size = New System.Drawing.Size(470, 30)
+        Me.lblStatus.TabIndex = 141
+        Me.lblStatus.Tag = "{0} of {1} verified"
+        Me.lblStatus.Text = ""
+        Me.lblStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblMessages
+        '
+        Me.lblMessages.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblMessages.Location = New System.Drawing.Point(540, 656)
+        Me.lblMessages.Name = "lblMessages"
+        Me.lblMessages.Size = New System.Drawing.Size(470, 30)
+        Me.lblMessages.TabIndex = 142
+        Me.lblMessages.Text = ""
+        Me.lblMessages.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblErrorMessage
+        '
+        Me.lblErrorMessage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblErrorMessage.Location = New System.Drawing.Point(540, 692)
+        Me.lblErrorMessage.Name = "lblErrorMessage"
+        Me.lblErrorMessage.Size = New System.Drawing.Size(470, 30)
+        Me.lblErrorMessage.TabIndex = 143
+        Me.lblErrorMessage.Text = ""
+        Me.lblErrorMessage.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'heartbeatTimer
+        '
+        '
+        'tmrResetList
+        '
+        '
+        'tmrResultDisplay
+        '
+        '
+        'tmrConnectionStatusLogger
+        '
+        '
+        'tmrReadTimeout
+        '
+        '
+        'tmrAutoReset
+        '
+        '
+        'tmrReadBadge
+        '
+        '
+        'tmrResetAndon
+        '
+        '
+        'tmrInactive
+        '
+        '
+        'tmrInventoryColorUpdate
+        '
+        '
         'frmRFIDVerification
         '
-        Me.ClientSize = New System.Drawing.Size(10, 10)
+        Me.ClientSize = New System.Drawing.Size(1024, 960)
         Me.Controls.Add(Me.btnSyncComputers)
         Me.Controls.Add(Me.btnLightRF)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.gbxLastRead)
         Me.Controls.Add(Me.gbxInventory)
         Me.Controls.Add(Me.msRFIDVerification)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.Controls.Add(Me.CabineTrackLogo)
+        Me.Controls.Add(Me.CabineImageHeadingTextBox)
+        Me.Controls.Add(Me.btnMenu)
+        Me.Controls.Add(Me.lblConnectionStatus)
+        Me.Controls.Add(Me.lblReaderState)
+        Me.Controls.Add(Me.lblReadIndicator)
+        Me.Controls.Add(Me.lblApresTagRead)
+        Me.Controls.Add(Me.lblVerificationStatus)
+        Me.Controls.Add(Me.lblSerialNbr)
+        Me.Controls.Add(Me.lblWorkOrder)
+        Me.Controls.Add(Me.lblPartNbr)
+        Me.Controls.Add(Me.lblCount)
+        Me.Controls.Add(Me.lblIncorrectDoor)
+        Me.Controls.Add(Me.lblTagPreviouslyRead)
+        Me.Controls.Add(Me.lblMultipleTags)
+        Me.Controls.Add(Me.lblTagError)
+        Me.Controls.Add(Me.lblBlankTag)
+        Me.Controls.Add(Me.lvMultiTags)
+        Me.Controls.Add(Me.lstAndons)
+        Me.Controls.Add(Me.pnlAndon)
+        Me.Controls.Add(Me.lblAndonMaterialHold)
+        Me.Controls.Add(Me.lblAndonProductionDelayed)
+        Me.Controls.Add(Me.lblAndonNoShipDocs)
+        Me.Controls.Add(Me.lblAndonProcessComplete)
+        Me.Controls.Add(Me.lblAndonQualityHold)
+        Me.Controls.Add(Me.ucTagInitialization)
+        Me.Controls.Add(Me.btnRunMode)
+        Me.Controls.Add(Me.btnToggleRunStatus)
+        Me.Controls.Add(Me.btnStart)
+        Me.Controls.Add(Me.btnRun)
+        Me.Controls.Add(Me.btnReadTagsStartStop)
+        Me.Controls.Add(Me.btnReadBadge)
+        Me.Controls.Add(Me.btnVerify)
+        Me.Controls.Add(Me.btnScanCount)
+        Me.Controls.Add(Me.btnReaderEnable)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnLogout)
+        Me.Controls.Add(Me.cmdAdministration)
+        Me.Controls.Add(Me.lblStatus)
+        Me.Controls.Add(Me.lblMessages)
+        Me.Controls.Add(Me.lblErrorMessage)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.msRFIDVerification
         Me.Name = "frmRFIDVerification"
@@ -743,6 +1419,13 @@ Partial Class frmRFIDVerification
         Me.Panel3.ResumeLayout(False)
         Me.msContext.ResumeLayout(False)
         Me.msContext.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.cmsMenu.ResumeLayout(False)
+        Me.cmsMenu.PerformLayout()
+        Me.pnlAndon.ResumeLayout(False)
+        CType(Me.CabineTrackLogo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsCWSSnapshot1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -812,4 +1495,48 @@ Partial Class frmRFIDVerification
     Friend WithEvents btnSendItemToMe As Button
     Friend WithEvents AssemblyDiagram1 As TabPage
     Friend WithEvents AssemblyDiagram2 As TabPage
+    Friend WithEvents tsOperator As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents CabineTrackLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents CabineImageHeadingTextBox As NorthernApex.UIComponents.ImageHeadingTextBox
+    Friend WithEvents lblConnectionStatus As System.Windows.Forms.Label
+    Friend WithEvents lblReaderState As System.Windows.Forms.Label
+    Friend WithEvents lblReadIndicator As System.Windows.Forms.Label
+    Friend WithEvents lblApresTagRead As System.Windows.Forms.Label
+    Friend WithEvents lblVerificationStatus As System.Windows.Forms.Label
+    Friend WithEvents lblSerialNbr As System.Windows.Forms.Label
+    Friend WithEvents lblWorkOrder As System.Windows.Forms.Label
+    Friend WithEvents lblPartNbr As System.Windows.Forms.Label
+    Friend WithEvents lblCount As System.Windows.Forms.Label
+    Friend WithEvents chWMNumber As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chBlank As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lstAndons As System.Windows.Forms.ListView
+    Friend WithEvents pnlAndon As System.Windows.Forms.Panel
+    Friend WithEvents lstAndonErrors As System.Windows.Forms.ListBox
+    Friend WithEvents lblAndonMaterialHold As System.Windows.Forms.Label
+    Friend WithEvents lblAndonProductionDelayed As System.Windows.Forms.Label
+    Friend WithEvents lblAndonNoShipDocs As System.Windows.Forms.Label
+    Friend WithEvents lblAndonProcessComplete As System.Windows.Forms.Label
+    Friend WithEvents lblAndonQualityHold As System.Windows.Forms.Label
+    Friend WithEvents ucTagInitialization As RFIDVerification.TagInitializationControl
+    Friend WithEvents btnRunMode As System.Windows.Forms.Button
+    Friend WithEvents btnToggleRunStatus As System.Windows.Forms.Button
+    Friend WithEvents btnStart As System.Windows.Forms.Button
+    Friend WithEvents btnRun As System.Windows.Forms.Button
+    Friend WithEvents btnReadBadge As System.Windows.Forms.Button
+    Friend WithEvents btnVerify As System.Windows.Forms.Button
+    Friend WithEvents btnScanCount As System.Windows.Forms.Button
+    Friend WithEvents btnReaderEnable As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnLogout As System.Windows.Forms.Button
+    Friend WithEvents cmdAdministration As System.Windows.Forms.Button
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents lblErrorMessage As System.Windows.Forms.Label
+    Friend WithEvents heartbeatTimer As System.Windows.Forms.Timer
+    Friend WithEvents tmrResetList As System.Windows.Forms.Timer
+    Friend WithEvents tmrResultDisplay As System.Windows.Forms.Timer
+    Friend WithEvents tmrConnectionStatusLogger As System.Windows.Forms.Timer
+    Friend WithEvents tmrReadTimeout As System.Windows.Forms.Timer
+    Friend WithEvents tmrAutoReset As System.Windows.Forms.Timer
+    Friend WithEvents tmrReadBadge As System.Windows.Forms.Timer
 End Class
