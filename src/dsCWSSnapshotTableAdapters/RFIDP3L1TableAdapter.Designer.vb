@@ -170,7 +170,7 @@ Namespace dsCWSSnapshotTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.RFIDVerification.My.MySettings.Default.CabineTRACK_CWSOneProConnectionString
+            Me._connection.ConnectionString = Global.RFIDVerification.My.MySettings.Default.connstringCWS_CWSSnapshot
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -1,0 +1,74 @@
+-- Database schema for the typed DataSet dsCWSSnapshot (database CWS_CWSSnapshot, SQL Server).
+-- One CREATE TABLE per DataTable, with the DataTable's columns, keys, NOT NULL columns and lengths.
+-- Where no SQL type is given in the code, the type follows the column's .NET type.
+
+CREATE TABLE RFIDP1L1 (
+    R1WH VARCHAR(4) NOT NULL,
+    R1RN11 VARCHAR(20) NOT NULL,
+    R1ONLL DECIMAL(18,4) NULL,
+    R1ONHL DECIMAL(18,4) NULL,
+    R1CUST VARCHAR(50) NULL,
+    R1COMP VARCHAR(50) NULL,
+    R1MODL VARCHAR(50) NULL,
+    R1BTPN VARCHAR(20) NOT NULL,
+    R1QTY DECIMAL(18,4) NULL,
+    R1PNWD DECIMAL(18,4) NULL,
+    R1PNLN DECIMAL(18,4) NULL,
+    R1PNWA VARCHAR(50) NULL,
+    R1PNLA VARCHAR(50) NULL,
+    R1DRWD DECIMAL(18,4) NULL,
+    R1DRLN DECIMAL(18,4) NULL,
+    R1JOB DECIMAL(18,4) NULL,
+    R1CRDT DECIMAL(18,4) NULL,
+    R1CRTM DECIMAL(18,4) NULL,
+    LoadTimestamp DATETIME NULL,
+    PRIMARY KEY (R1WH, R1RN11, R1BTPN)
+);
+
+CREATE TABLE RFIDP3L1 (
+    WH VARCHAR(4) NOT NULL,
+    RunNumber VARCHAR(8) NOT NULL,
+    CreateDate DECIMAL(18,0) NULL,
+    CreateTime DECIMAL(18,0) NULL,
+    QtyOnRun DECIMAL(18,0) NULL,
+    GoodScans DECIMAL(18,0) NULL,
+    BadScans DECIMAL(18,0) NULL,
+    CreateUser DECIMAL(18,0) NULL,
+    PRIMARY KEY (WH, RunNumber)
+);
+
+CREATE TABLE RunVerifyMaster (
+    Ident INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    R1RN11 NVARCHAR(11) NOT NULL,
+    Status NVARCHAR(255) NULL,
+    OpenedBy INT NULL,
+    OpenDateTime DATETIME NULL,
+    ClosedBy INT NULL,
+    CloseDateTime DATETIME NULL,
+    R1WH NVARCHAR(255) NULL,
+    R1BTPN NVARCHAR(255) NULL,
+    QtyNeeded INT NULL,
+    GoodScans INT NULL,
+    BadScans INT NULL,
+    TimeStamp DATETIME NULL,
+    ReaderID NVARCHAR(255) NULL
+);
+
+CREATE TABLE RunVerifyDetail (
+    Ident INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MstrIdent INT NOT NULL,
+    R1RN11 NVARCHAR(15) NOT NULL,
+    ProcCode TINYINT NULL,
+    ItemNumber NVARCHAR(30) NULL,
+    ProcCheckCode TINYINT NULL,
+    MfrCode TINYINT NULL,
+    PlantCode TINYINT NULL,
+    StationID TINYINT NULL,
+    ShiftDate DATETIME NULL,
+    Shift TINYINT NULL,
+    SerialNumber INT NULL,
+    UniqueID BIGINT NULL,
+    UserID INT NULL,
+    TimeStamp DATETIME NULL,
+    TagID NVARCHAR(4000) NULL
+);
