@@ -33,7 +33,7 @@ Public Class SqliteStore
         Dim s = Regex.Replace(batch, "/\*.*?\*/|--[^\r\n]*", "", RegexOptions.Singleline).Trim()
         s = Regex.Replace(s, "^(?:IF\b.*?)?\bCREATE\s+(UNIQUE\s+)?(?:(?:NON)?CLUSTERED\s+)?(TABLE|INDEX)\s+(?!IF\b)", "CREATE $1$2 IF NOT EXISTS ", RegexOptions.Singleline Or Ignore)
         s = Regex.Replace(s, "\b(?:NON)?CLUSTERED\b|\bON\s+\[?PRIMARY\]?(?!\s*KEY)|\(\s*MAX\s*\)", "", Ignore)
-        Dim identity As New Regex("\b\w+\s+IDENTITY\b\s*(?:\(\s*\d+\s*,\s*\d+\s*\))?(?:\s+NOT\s+NULL)?", Ignore)
+        Dim identity As New Regex("\b\w+\s+IDENTITY\b\s*(?:\(\s*\d+\s*,\s*\d+\s*\))?(?:\s+NOT\s+NULL)?(?:\s+PRIMARY\s+KEY)?", Ignore)
         If identity.IsMatch(s) Then
             s = identity.Replace(s, "INTEGER PRIMARY KEY AUTOINCREMENT")
             s = Regex.Replace(s, ",\s*(?:CONSTRAINT\s+\S+\s+)?PRIMARY\s+KEY\s*\([^)]*\)", "", Ignore)
