@@ -26,15 +26,15 @@ Partial Public Class frmRFIDVerification
             If (cvtCWSToRFIDPacket(_coreClient, RFIDBuffer, rfidPkt, RFIDExpired, RFIDLifeCycle)) Then
                 _rfidP1L1Row = DsCWSSnapshot1.RFIDP1L1.NewRFIDP1L1Row()
                 _rfidP1L1Row.BeginEdit()
-                _rfidP1L1Row.MasterRunNumber = rfidPkt.MasterRunNumber
-                _rfidP1L1Row.ItemNumber = rfidPkt.ItemNumber
-                _rfidP1L1Row.Quantity = CDec(rfidPkt.Quantity)
-                _rfidP1L1Row.WareHouse = rfidPkt.WareHouse
+                _rfidP1L1Row.ReelNumber = rfidPkt.MasterRunNumber
+                _rfidP1L1Row.BatchPartNumber = rfidPkt.ItemNumber
+                _rfidP1L1Row.R1QTY = CDec(rfidPkt.Quantity)
+                _rfidP1L1Row.WarehouseCode = rfidPkt.WareHouse
                 _rfidP1L1Row.EndEdit()
 
                 SetRunMode(RunModes.Verify)
 
-                _masterTableAdapter.FillByMasterRunNumber(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.MasterRunNumber)
+                _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
 
                 ' Only exactly one or zero rows are handled. Any other count leaves the master
                 ' untouched.
@@ -50,13 +50,13 @@ Partial Public Class frmRFIDVerification
 
                     If UCase(Trim(_currentMasterRow.Status)) = "OPEN" Then
                         ' An OPEN run with a null UserID is not moved to VERIFYING here.
-                        If Not _currentMasterRow.IsUserIDNull() Then
-                            If Trim(tempStr) <> Trim(_currentMasterRow.UserID) Then
+                        If Not _currentMasterRow.IsOpenedByNull() Then
+                            If Trim(tempStr) <> Trim(_currentMasterRow.OpenedBy) Then
                                 ' the run is already being verified by another user
                                 DsCWSSnapshot1.RunVerifyMaster.Clear()
                                 _currentMasterRow = Nothing
                                 ResetControlStates()
-                                lblStatus.Text = String.Concat("Run is being verified by another user: ", _rfidP1L1Row.MasterRunNumber)
+                                lblStatus.Text = String.Concat("Run is being verified by another user: ", _rfidP1L1Row.ReelNumber)
                                 Return
                             End If
 
@@ -66,7 +66,7 @@ Partial Public Class frmRFIDVerification
                             _masterTableAdapter.Update(_currentMasterRow)
                             ' Reloaded after the save so the current row reflects the stored
                             ' record.
-                            _masterTableAdapter.FillByMasterRunNumber(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.MasterRunNumber)
+                            _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
 
                             If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                                 _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)
@@ -75,24 +75,24 @@ Partial Public Class frmRFIDVerification
                     End If
 
                     ' Null counts are set to 0 so the typed accessors below don't throw on DBNull.
-                    If _currentMasterRow.IsErrorCountNull() Then
-                        _currentMasterRow.ErrorCount = 0
+                    If _currentMasterRow.IsBadScansNull() Then
+                        _currentMasterRow.BadScans = 0
                     End If
 
-                    If _currentMasterRow.IsVerifiedQuantityNull() Then
-                        _currentMasterRow.VerifiedQuantity = 0
+                    If _currentMasterRow.IsGoodScansNull() Then
+                        _currentMasterRow.GoodScans = 0
                     End If
 
-                    _detailTableAdapter.FillByRunVerifyID(DsCWSSnapshot1.RunVerifyDetail, _currentMasterRow.RunVerifyID)
+                    _detailTableAdapter.FillByMstrIdent(DsCWSSnapshot1.RunVerifyDetail, _currentMasterRow.Ident)
 
                     ' The label Tag holds the format string: {0} is the detail row count and {1} the
                     ' tag quantity. With 3 rows and quantity 10, "{0} / {1}" becomes "3 / 10".
-                    lblCount.Text = String.Format(lblCount.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _rfidP1L1Row.Quantity)
+                    lblCount.Text = String.Format(lblCount.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _rfidP1L1Row.R1QTY)
 
                     ' The detail rows are the source of truth for VerifiedQuantity. With 5 rows
                     ' and a stored 3, 5 is saved.
-                    If DsCWSSnapshot1.RunVerifyDetail.Rows.Count <> _currentMasterRow.VerifiedQuantity Then
-                        _currentMasterRow.VerifiedQuantity = DsCWSSnapshot1.RunVerifyDetail.Rows.Count
+                    If DsCWSSnapshot1.RunVerifyDetail.Rows.Count <> _currentMasterRow.GoodScans Then
+                        _currentMasterRow.GoodScans = DsCWSSnapshot1.RunVerifyDetail.Rows.Count
                         _masterTableAdapter.Update(_currentMasterRow)
                         _currentMasterRow.AcceptChanges()
                     End If
@@ -127,22 +127,21 @@ Partial Public Class frmRFIDVerification
                     ' no master record for this run yet, so create one
                     Dim newRow As dsCWSSnapshot.RunVerifyMasterRow = DsCWSSnapshot1.RunVerifyMaster.NewRunVerifyMasterRow()
                     newRow.BeginEdit()
-                    newRow.MasterRunNumber = _rfidP1L1Row.MasterRunNumber
-                    newRow.ItemNumber = _rfidP1L1Row.ItemNumber
+                    newRow.R1RN11 = _rfidP1L1Row.ReelNumber
+                    newRow.R1BTPN = _rfidP1L1Row.BatchPartNumber
                     ' CInt rounds to even, so a quantity of 2.5 is stored as 2.
-                    newRow.Quantity = CInt(_rfidP1L1Row.Quantity)
-                    newRow.VerifiedQuantity = 0
-                    newRow.ErrorCount = 0
-                    newRow.WareHouse = _rfidP1L1Row.WareHouse
+                    newRow.QtyNeeded = CInt(_rfidP1L1Row.R1QTY)
+                    newRow.GoodScans = 0
+                    newRow.BadScans = 0
+                    newRow.R1WH = _rfidP1L1Row.WarehouseCode
                     newRow.Status = "OPEN"
-                    newRow.EmployeeNbr = CStr(Globals.mEmployeeNbr)
-                    newRow.CreatedDate = Now
-                    newRow.ModifiedDate = Now
-                    newRow.UserID = ""
+                    newRow.SetOpenedByNull()
+                    newRow.OpenDateTime = Now
+                    newRow.TimeStamp = Now
 
                     If _readerControl IsNot Nothing Then
                         If Not String.IsNullOrEmpty(Globals.mEmployeeNbr) Then
-                            newRow.UserID = Globals.mEmployeeNbr
+                            newRow.OpenedBy = Globals.mEmployeeNbr
                         End If
                     End If
 
@@ -157,11 +156,11 @@ Partial Public Class frmRFIDVerification
 
                     ' Reloaded so the current row carries the stored values, including the
                     ' RunVerifyID used for detail lookups.
-                    _masterTableAdapter.FillByMasterRunNumber(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.MasterRunNumber)
+                    _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
 
                     If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                         _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)
-                        lblCount.Text = String.Format(Trim(lblCount.Tag), "0", _rfidP1L1Row.Quantity)
+                        lblCount.Text = String.Format(Trim(lblCount.Tag), "0", _rfidP1L1Row.R1QTY)
                         lblStatus.Text = "Verifying..."
                     End If
                 End If

@@ -23,7 +23,7 @@ Partial Public Class frmRFIDVerification
             ' A new table on each call keeps rows from an earlier RunID out of the count.
             Dim lPrevVerifyDetailTable = New dsCWSSnapshot.RunVerifyDetailDataTable
             lPrevVerifyDetailTable.Clear()
-            _detailTableAdapter.GetPrevData(lPrevVerifyDetailTable, RunID)
+            _detailTableAdapter.FillByMstrIdent(lPrevVerifyDetailTable, RunID)
 
             ' This succeeds only when the row count is greater than DEFAULT_ENABLE_VALUE, not
             ' simply when it is above zero.
@@ -57,10 +57,10 @@ Partial Public Class frmRFIDVerification
 
                 ' A typed row throws when a null column is read, so a null counter is set to the
                 ' start value rather than added to.
-                If _currentMasterRow.IsNumOfFirstVerifyNull Then
-                    _currentMasterRow.NumOfFirstVerify = DBConstants.DEFAULT_ENABLE_VALUE
+                If _currentMasterRow.IsBadScansNull Then
+                    _currentMasterRow.BadScans = DBConstants.DEFAULT_ENABLE_VALUE
                 Else
-                    _currentMasterRow.NumOfFirstVerify = CInt(_currentMasterRow.NumOfFirstVerify +
+                    _currentMasterRow.BadScans = CInt(_currentMasterRow.BadScans +
                         DBConstants.DEFAULT_ENABLE_VALUE)
                 End If
 
@@ -119,7 +119,7 @@ Partial Public Class frmRFIDVerification
                 RefreshScannerStatus()
 
                 If Not _currentMasterRow Is Nothing AndAlso
-                    Not String.IsNullOrEmpty(_currentMasterRow.VerifiedOperatorNbr) Then
+                    Not String.IsNullOrEmpty(_currentMasterRow.OpenedBy) Then
                     lblErrorMessage.Text = "Switched Operators"
                 Else
                     lblErrorMessage.Text = "Opps are still the same"

@@ -25,13 +25,12 @@ Partial Public Class frmRFIDVerification
                 With _currentMasterRow
                     .BeginEdit()
                     'Set all not set fields
-                    .CreateDate = Date.Now
-                    .StationNbr = 36832
-                    .SerialNbr = ""
+                    .OpenDateTime = Date.Now
+                    .ReaderID = ""
                     ' The serial number is read only from a connected reader; otherwise the value
                     ' set above is saved.
                     If _readerControl IsNot Nothing Then
-                        If _readerControl.IsConnected Then .SerialNbr = _readerControl.SerialNumber
+                        If _readerControl.IsConnected Then .ReaderID = _readerControl.SerialNumber
                     End If
                     .EndEdit()
                 End With
@@ -76,12 +75,9 @@ Partial Public Class frmRFIDVerification
                 With _currentMasterRow
                     .BeginEdit()
                     'Set all not set fields to save
-                    .CreateDate = Date.Now
-                    .StationNbr = 36652
-                    .DataEntrySystemID = 4002
-                    .ExportInd = 0
+                    .OpenDateTime = Date.Now
                     If _readerControl IsNot Nothing Then
-                        If _readerControl.IsConnected Then .SerialNbr = _readerControl.SerialNumber
+                        If _readerControl.IsConnected Then .ReaderID = _readerControl.SerialNumber
                     End If
 
                     For Each tRunVerifyDetail As dsCWSSnapshot.RunVerifyDetailRow In Me.DsCWSSnapshot1.RunVerifyDetail.Rows
@@ -102,7 +98,7 @@ Partial Public Class frmRFIDVerification
                     iUpdateCount = Me._masterTableAdapter.Update(_currentMasterRow)
 
                     'reload the saved master record
-                    Me._masterTableAdapter.FillByRunVerifyMasterID(Me.DsCWSSnapshot1.RunVerifyMaster, _currentMasterRow.RunVerifyMasterID)
+                    Me._masterTableAdapter.FillByIdent(Me.DsCWSSnapshot1.RunVerifyMaster, _currentMasterRow.Ident)
                     ' The master row is replaced by the stored copy only when exactly one row
                     ' comes back; otherwise the in-memory row stays current.
                     If Me.DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then

@@ -141,8 +141,8 @@ Partial Public Class frmRFIDVerification
             ' The current run is saved offline only when it has a run number and the record count
             ' for it is zero.
             If _currentMasterRow IsNot Nothing Then
-                If Not DataAdapterFunctions.IsBlank(_currentMasterRow.RunNbr.ToString) Then
-                    If CWSSnapshotFunctions.RunVerifyMaster_GetRecordCount(Trim(_currentMasterRow.RunNbr.ToString), CompressedStringTable.ReadString(36832), EmbeddedResourceReader.ReadInt32(18912) <> 0) = 0 Then
+                If Not DataAdapterFunctions.IsBlank(_currentMasterRow.R1RN11.ToString) Then
+                    If CWSSnapshotFunctions.RunVerifyMaster_GetRecordCount(Trim(_currentMasterRow.R1RN11.ToString), CompressedStringTable.ReadString(36832), EmbeddedResourceReader.ReadInt32(18912) <> 0) = 0 Then
                         SaveVerificationOffline()
                     End If
                 End If

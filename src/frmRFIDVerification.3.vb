@@ -169,7 +169,7 @@ Partial Public Class frmRFIDVerification
       btnLogout.Enabled = True
       If _currentMasterRow IsNot Nothing Then
         ' Run mode and tag reading need both a run ID and a connected reader.
-        If Not String.IsNullOrEmpty(_currentMasterRow.RunID) AndAlso _readerControl IsNot Nothing AndAlso _readerControl.IsConnected Then
+        If Not String.IsNullOrEmpty(_currentMasterRow.R1RN11) AndAlso _readerControl IsNot Nothing AndAlso _readerControl.IsConnected Then
           btnRunMode.Enabled = True
           btnReadTagsStartStop.Enabled = True
         Else
@@ -177,8 +177,8 @@ Partial Public Class frmRFIDVerification
           btnReadTagsStartStop.Enabled = False
         End If
 
-        If Not String.IsNullOrEmpty(_currentMasterRow.RunID) Then
-          If Trim(_currentMasterRow.VerifyStatus.ToString()) = "Complete" Then
+        If Not String.IsNullOrEmpty(_currentMasterRow.R1RN11) Then
+          If Trim(_currentMasterRow.Status.ToString()) = "Complete" Then
             btnPrint.Enabled = True
           End If
         End If

@@ -16,7 +16,7 @@ Partial Class frmRFIDVerification
             End If
 
             ' Detail rows need a positive run ID, so a zero or negative ID records nothing.
-            If _currentMasterRow.RunVerifyMasterID <= 0 Then
+            If _currentMasterRow.Ident <= 0 Then
                 Exit Function
             End If
 
@@ -48,20 +48,16 @@ Partial Class frmRFIDVerification
 
                 Dim EpcDetailRow As dsCWSSnapshot.RunVerifyDetailRow = Me.DsCWSSnapshot1.RunVerifyDetail.NewRunVerifyDetailRow()
                 EpcDetailRow.BeginEdit()
-                EpcDetailRow.RunVerifyMasterID = _currentMasterRow.RunVerifyMasterID
-                EpcDetailRow.Model = _currentMasterRow.Model
-                EpcDetailRow.TagAntenna = CByte(tag.Antenna)
-                EpcDetailRow.EPC = tag.EPC.Trim
-                EpcDetailRow.TagStatus = CByte(tag.Status)
-                EpcDetailRow.EpcCity = tag.City
-                EpcDetailRow.EpcLine = tag.Line
-                EpcDetailRow.EPCPlant = tag.Plant
-                EpcDetailRow.EpcModel = tag.Model
-                EpcDetailRow.EpcColor = tag.Color
-                EpcDetailRow.EpcSequence = tag.Sequence
-                EpcDetailRow.EPCNumber = CLng(tag.SerialNumber)
+                EpcDetailRow.MstrIdent = _currentMasterRow.Ident
+                EpcDetailRow.ItemNumber = _currentMasterRow.R1BTPN
+                EpcDetailRow.StationID = CByte(tag.Antenna)
+                EpcDetailRow.TagID = tag.EPC.Trim
+                EpcDetailRow.ProcCode = CByte(tag.Status)
+                EpcDetailRow.PlantCode = tag.Plant
+                EpcDetailRow.SerialNumber = tag.Sequence
+                EpcDetailRow.UniqueID = CLng(tag.SerialNumber)
                 EpcDetailRow.UserID = CInt(Globals.mEmployeeNbr)
-                EpcDetailRow.VerifyDate = Now
+                EpcDetailRow.TimeStamp = Now
                 EpcDetailRow.EndEdit()
                 Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Add(EpcDetailRow)
 
@@ -78,7 +74,7 @@ Partial Class frmRFIDVerification
 
                     ' lblCount.Tag holds the format string. With 5 loaded detail rows and a
                     ' TagCount of 20, {0} becomes "5" and {1} becomes "20".
-                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count.ToString, _currentMasterRow.TagCount.ToString)
+                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count.ToString, _currentMasterRow.QtyNeeded.ToString)
 
                     ' Background playback keeps the chime from blocking the next scan.
                     My.Computer.Audio.Play(My.Resources.Pass, AudioPlayMode.Background)
@@ -86,7 +82,7 @@ Partial Class frmRFIDVerification
                     _currentMasterRow.BeginEdit()
                     ' This runs only after the detail save. If the master save fails, the detail
                     ' stays stored but the function returns False.
-                    _currentMasterRow.VerifiedCount += 1
+                    _currentMasterRow.GoodScans += 1
                     _currentMasterRow.EndEdit()
 
                     If _masterTableAdapter.Update(_currentMasterRow) <> 1 Then
@@ -105,7 +101,7 @@ Partial Class frmRFIDVerification
     Private Function HasDetailRecords(ByVal epcNumber As Long) As Boolean
         HasDetailRecords = False
         Try
-            Dim detailRows As Integer? = _detailTableAdapter.Count_ByEPC(epcNumber)
+            Dim detailRows As Integer? = _detailTableAdapter.ScalarQueryUniqueID(epcNumber)
 
             ' A null count is treated as zero, meaning no duplicate.
             If detailRows.GetValueOrDefault > 0 Then
@@ -120,7 +116,7 @@ Partial Class frmRFIDVerification
 
     Private Sub FillDetailRows(ByVal tag As NorthernApex.CabineTRACK.AWC.IAWCTag)
         Try
-            Dim detailRows As Integer = _detailTableAdapter.Fill_ByEPC(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
+            Dim detailRows As Integer = _detailTableAdapter.FillByUniqueID(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
         Catch ex As Exception
             NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
         End Try

@@ -20,7 +20,7 @@ Partial Public Class frmRFIDVerification
 
             'Find the order detail for this product
             For Each row As dsCWSSnapshot.RunVerifyDetailRow In DsCWSSnapshot1.RunVerifyDetail.Rows
-                If row.RFID = rfid Then
+                If row.UniqueID = rfid Then
                     rowDetail = row
                     Exit For
                 End If
@@ -35,13 +35,13 @@ Partial Public Class frmRFIDVerification
             If _detailTableAdapter.Update(DsCWSSnapshot1.RunVerifyDetail) = 1 Then
                 ' lblStatus.Tag holds the format string. {0} is the number of detail rows left and
                 ' {1} is the run's expected quantity.
-                lblStatus.Text = String.Format(lblStatus.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _currentMasterRow.Quantity)
+                lblStatus.Text = String.Format(lblStatus.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _currentMasterRow.QtyNeeded)
 
                 My.Computer.Audio.Play(My.Resources.audError, AudioPlayMode.BackgroundLoop)
 
                 _currentMasterRow.BeginEdit()
                 ' Each matched badge lowers the balance by one, for example from 10 to 9.
-                _currentMasterRow.Balance = _currentMasterRow.Balance - 1
+                _currentMasterRow.GoodScans = _currentMasterRow.GoodScans - 1
                 _currentMasterRow.EndEdit()
 
                 ' The balance change is accepted locally only after the database reports one row
@@ -92,7 +92,7 @@ Partial Public Class frmRFIDVerification
         Try
             ' The check uses ToUpper, so verify mode is matched whatever the case.
             If Not _currentMasterRow Is Nothing AndAlso
-               _currentMasterRow.CabinetAction.ToUpper() = "VERIFY" Then
+               _currentMasterRow.Status.ToUpper() = "VERIFYING" Then
                 lblMessages.Text = "Cannot use Barcode device when running in verify mode!"
                 Exit Sub
             End If
@@ -172,9 +172,9 @@ Partial Public Class frmRFIDVerification
         Call RunReadTags()
         ' Nothing is decided when no run is loaded.
         If _currentMasterRow IsNot Nothing Then
-            If _currentMasterRow.Quantity < DsCWSSnapshot1.RunVerifyDetail.Rows.Count Then
+            If _currentMasterRow.QtyNeeded < DsCWSSnapshot1.RunVerifyDetail.Rows.Count Then
                 Call ShowConfirmationDialog()
-            ElseIf _currentMasterRow.Quantity > DsCWSSnapshot1.RunVerifyDetail.Rows.Count Then
+            ElseIf _currentMasterRow.QtyNeeded > DsCWSSnapshot1.RunVerifyDetail.Rows.Count Then
                 Call ShowWarningDialog()
             Else
                 Call SubmitVerification()
