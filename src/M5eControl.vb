@@ -282,6 +282,29 @@ Public Class M5eControl
 #End Region
 
 #Region "Public Control Functions"
+  Public Sub New()
+    mEventQueue = New BlockingQueue(Of CtrlEvent)()
+    mKillTagEvent = New ManualResetEvent(False)
+    mRecodeTagEvent = New ManualResetEvent(False)
+    mFinishRecodeTagEvent = New ManualResetEvent(False)
+    mWriteTagEvent = New ManualResetEvent(False)
+    mPollReaderEvent = New ManualResetEvent(False)
+    mReadTagStopped = New AutoResetEvent(False)
+    mWriteTagStopped = New AutoResetEvent(False)
+    mKillTagStopped = New AutoResetEvent(False)
+    mProcessTimeOutTimer = New System.Threading.Timer(AddressOf tmrWakeup_Elapsed, Nothing,
+                                                      Timeout.Infinite, Timeout.Infinite)
+    ' InitComm switches a reader found at any other rate to 115200, so that rate is tried first.
+    BaudRateList = New List(Of Integer) From {115200, 9600, 19200, 38400, 57600, 230400, 460800, 921600}
+    mWakeupInterval = DEFAULT_WAKEUP_INTERVAL_MS
+    ' InitComm reads the region through the reader object before ConnectBy* opens it.
+    mMercuryComm = New MercuryComm()
+    mAntenna = Antennas.Antenna1
+    mTxPower_dBm = 20.0
+    mProcessTimeOut_ms = 5000
+    mCurrentState = CtrlState.Stopped
+  End Sub
+
   ''' <summary>
   ''' Only one connection method is kept: setting the port clears the serial number, and setting the
   ''' serial number clears the port.
@@ -760,6 +783,7 @@ Public Class M5eControl
         RaiseEvent ConnectionStatusChanged(True)
         RaiseEvent ReaderInformationChange(Me, mMercuryComm.ReaderInformation)
         mIsIdle = True
+        SetState(CtrlState.Idle)
         Return
       Else ' Connect
         If mMercuryComm.IsConnected Then
@@ -891,7 +915,7 @@ Public Class M5eControl
         ' The state changes to Faulted only when the reader reports an error code; a failed read
         ' with LastError 0 still returns an empty list.
         If (mMercuryComm.LastError <> 0) Then
-          logError("Error = {0:X8}", mMercuryComm.LastError.ToString())
+          logError("Error = {0:X8}", mMercuryComm.LastError)
           SetState(CtrlState.Faulted)
         End If ' mMercuryComm.LastError <> 0
       End If ' !ReadStatus
