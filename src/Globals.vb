@@ -69,6 +69,50 @@ Public Module Globals
     End Function
 
     '---------------------------------------------------------------------------------------------------------
+    ' Name:     ReadSettings
+    ' Purpose:  Read the saved settings again into App.Configuration
+    '---------------------------------------------------------------------------------------------------------
+    Public Sub ReadSettings()
+        App.Configuration.Read()
+    End Sub
+
+    '---------------------------------------------------------------------------------------------------------
+    ' Name:     InitializeDatabase
+    ' Purpose:  Point the database manager at the primary (snapshot) database from the settings
+    '---------------------------------------------------------------------------------------------------------
+    Public Sub InitializeDatabase()
+        clsDBManager.DBConnectionString(App.Configuration.SnapShtServer, App.Configuration.SnapShtDatabase, App.Configuration.SnapShtIntegratedSecurity, App.Configuration.SnapShtUserId, App.Configuration.SnapShtPassword)
+    End Sub
+
+    '---------------------------------------------------------------------------------------------------------
+    ' Name:     GetConnection
+    ' Purpose:  A new, not yet opened, SQL Server connection for a connection string
+    '---------------------------------------------------------------------------------------------------------
+    Public Function GetConnection(ByVal connectionString As String) As SqlConnection
+        Return New SqlConnection(connectionString)
+    End Function
+
+    '---------------------------------------------------------------------------------------------------------
+    ' Name:     SetupLogging
+    ' Purpose:  Start the logger and log in detail when verbose logging is turned on
+    '---------------------------------------------------------------------------------------------------------
+    Public Sub SetupLogging()
+        If Not NorthernApex.Logger.Logger.Initialized Then
+            NorthernApex.Logger.Logger.Initialize()
+        End If
+        NorthernApex.Logger.Logger.EnableLogging = True
+        NorthernApex.Logger.Logger.SetLoggingLevel(If(App.Configuration.VerboseLoggingEnabled, NorthernApex.Logger.LogLevel.Debug, NorthernApex.Logger.LogLevel.Info))
+    End Sub
+
+    '---------------------------------------------------------------------------------------------------------
+    ' Name:     GetHostAddress
+    ' Purpose:  The name this computer is known by on the network
+    '---------------------------------------------------------------------------------------------------------
+    Public Function GetHostAddress() As String
+        Return Net.Dns.GetHostName()
+    End Function
+
+    '---------------------------------------------------------------------------------------------------------
     ' Name: GetCommonAppDataPath
     ' Purpose: Get the "Common Application Data" path
     '---------------------------------------------------------------------------------------------------------

@@ -137,7 +137,7 @@ Partial Public Class frmRFIDVerification
     Private Sub CheckSessionTimeout(sender As Object,
                                     e As EventArgs)
         Try
-            Dim tIdleTime As TimeSpan = GetIdleTime()
+            Dim tIdleTime As TimeSpan = GetIdleTimeSpan()
             Dim tTimeout As TimeSpan = App.Configuration.InactivityTimeout
             ' Globals.mEmployeeNbr must not be Nothing, because Trim is called before the empty
             ' check; with no employee signed in, idle time never times out.

@@ -56,11 +56,11 @@ Partial Public Class frmRFIDVerification
             Dim sqlConn As SqlClient.SqlConnection = Globals.GetConnection(Globals.GetPrimaryConnectionString())
 
             '-- Load Launch Window Size 
-            Globals.LoadFormPosition(Me)
+            RestoreWindowState()
             App.Configuration.WindowState = CType(EmbeddedResourceReader.ReadInt32(18808), FormWindowState)
 
             'Setup Misc. Form Capabilities/Object
-            Globals.ApplyCommonFormAttributes(Me)
+            WinFormsAppHost.ApplyFormDefaults(Me)
 
             '-- Set Initial Logging Type
             Globals.SetupLogging()

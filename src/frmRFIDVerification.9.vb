@@ -1,4 +1,5 @@
 Imports NorthernApex.CabineTRACK.CWS.Comm
+Imports NorthernApex.Logger
 
 Partial Public Class frmRFIDVerification
     Inherits System.Windows.Forms.Form

@@ -82,8 +82,8 @@ Namespace Global.App.Singletons
         ''' </summary>
         ''' <remarks></remarks>
         Protected Overrides Sub OnCreateMainForm()
-            ' The main form is the shared frmMain_RFIDVerification instance.
-            Me.MainForm = frmMain_RFIDVerification.Instance
+            ' The main form is the shared frmRFIDVerification instance.
+            Me.MainForm = frmRFIDVerification.Instance
         End Sub
 
         ''' <summary>
@@ -91,7 +91,7 @@ Namespace Global.App.Singletons
         ''' </summary>
         ''' <remarks></remarks>
         Protected Overrides Sub OnCreateSplashScreen()
-            If Not NSMain.ShowSplash Then
+            If NSMain.ShowSplash Then
                 ' Keeps the splash screen up for at least 2000 ms (2 seconds), even if startup
                 ' finishes sooner.
                 Me.MinimumSplashScreenDisplayTime = 2000
@@ -147,6 +147,26 @@ Namespace Global.App.Singletons
             ' unchanged.
             Return MyBase.OnUnhandledException(e)
         End Function
+
+        ''' <summary>
+        ''' Names the program publishes while it runs: its module name and the handle of the CAD
+        ''' host window (Revit) it may run inside; standing alone, that handle stays zero.
+        ''' </summary>
+        Friend NotInheritable Class Application
+            Private Sub New()
+            End Sub
+
+            Public Shared MODULE_NAME As String = String.Empty
+            Public Shared ReadOnly Revit As New RevitHost()
+        End Class
+
+        ''' <summary>
+        ''' Stand-in for the CAD host program (Revit) the program can run inside: only the handle of
+        ''' its main window, which owns the program's windows there.
+        ''' </summary>
+        Friend NotInheritable Class RevitHost
+            Public RevitHandle As IntPtr = IntPtr.Zero
+        End Class
     End Class
 
 End Namespace
