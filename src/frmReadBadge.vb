@@ -1,14 +1,14 @@
-Imports RenleTro.Logger
-Imports RenleTro
-Imports RenleTro.Zebra.BarcodeEngine
+Imports NorthernApex.Logger
+Imports NorthernApex
+Imports NorthernApex.Zebra.BarcodeEngine
 
 Public Class frmReadBadge
-    Dim _BadgeScanner As RenleTro.Zebra.BarcodeEngine.BarcodeEngine
-    Dim _MiscScanner As RenleTro.Zebra.BarcodeEngine.scanner
-    Dim _hostMode As RenleTro.Zebra.BarcodeEngine.USBHostMode
+    Dim _BadgeScanner As NorthernApex.Zebra.BarcodeEngine.BarcodeEngine
+    Dim _MiscScanner As NorthernApex.Zebra.BarcodeEngine.scanner
+    Dim _hostMode As NorthernApex.Zebra.BarcodeEngine.USBHostMode
     Dim _BarcodeScannerConnected As Boolean = False
     Public ReadBadgeResult As ReadBadgeStatus
-    Public mParentForm As frmRFIDVerification
+    Public mParentForm As Form
     Private _strRequestType As String
     Public mRunNbr As String = String.Empty
     Public Enum ReadBadgeStatus
@@ -72,7 +72,7 @@ Public Class frmReadBadge
                 End If
             End If
         Catch ex As Exception
-            Log(LogLevel.Error, "Error activating ReadBadge Form", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error activating ReadBadge Form", Me.Name, NorthernApex.GetError(ex))
         Finally
             Me.txtBadgeNumber.Focus()
             ' Kept in Finally so that text preset to "BadgeInput" is still submitted through OK
@@ -104,26 +104,26 @@ Public Class frmReadBadge
                 _BadgeScanner.Disconnect()
             End If
         Catch ex As Exception
-            Log(LogLevel.Error, "Error activating ReadBadge Form", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error activating ReadBadge Form", Me.Name, NorthernApex.GetError(ex))
         End Try
 
     End Sub
 
     Private Sub RegisterEventHandlers()
-        AddHandler _BadgeScanner.evScannerConnectionChange, AddressOf evScanner_evScannerConnectionChange
-        AddHandler _BadgeScanner.evBarcodeRead, AddressOf evScanner_evBarcodeRead
+        AddHandler _BadgeScanner.ScannerConnectionChange, AddressOf evScanner_evScannerConnectionChange
+        AddHandler _BadgeScanner.BarcodeRead, AddressOf evScanner_evBarcodeRead
     End Sub
 
     Private Sub UnregisterEventHandlers()
-        RemoveHandler _BadgeScanner.evScannerConnectionChange, AddressOf evScanner_evScannerConnectionChange
-        RemoveHandler _BadgeScanner.evBarcodeRead, AddressOf evScanner_evBarcodeRead
+        RemoveHandler _BadgeScanner.ScannerConnectionChange, AddressOf evScanner_evScannerConnectionChange
+        RemoveHandler _BadgeScanner.BarcodeRead, AddressOf evScanner_evBarcodeRead
     End Sub
 
     ''' <summary>
     ''' Scanner events can arrive off the UI thread. BeginInvoke re-posts this same handler to the
     ''' UI thread without blocking the scanner, and controls are only touched on that second pass.
     ''' </summary>
-    Private Sub evScanner_evScannerConnectionChange(ByVal iSender As RenleTro.Zebra.BarcodeEngine.scanner, ByVal connected As Boolean)
+    Private Sub evScanner_evScannerConnectionChange(ByVal iSender As NorthernApex.Zebra.BarcodeEngine.scanner, ByVal connected As Boolean)
         If Me.InvokeRequired Then
             Me.BeginInvoke(New BarcodeEngine.ScannerConnectionChangeDelegate(AddressOf evScanner_evScannerConnectionChange), iSender, connected)
         Else
@@ -146,7 +146,7 @@ Public Class frmReadBadge
     ''' A scan is only taken while the form is waiting. The state moves to Received before OK runs,
     ''' and scans arriving in any other state are dropped.
     ''' </summary>
-    Private Sub evScanner_evBarcodeRead(ByVal iSender As RenleTro.Zebra.BarcodeEngine.scanner, ByVal data As RenleTro.Zebra.BarcodeEngine.BarcodeScanData)
+    Private Sub evScanner_evBarcodeRead(ByVal iSender As NorthernApex.Zebra.BarcodeEngine.scanner, ByVal data As NorthernApex.Zebra.BarcodeEngine.BarcodeScanData)
         Try
             If Me.InvokeRequired Then
                 Me.BeginInvoke(New BarcodeEngine.BarcodeReadDelegate(AddressOf evScanner_evBarcodeRead), iSender, data)
@@ -160,7 +160,7 @@ Public Class frmReadBadge
                 Me.btnOK.PerformClick()
             End If
         Catch ex As Exception
-            Log(LogLevel.Error, "Error Reading Scanner Data", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error Reading Scanner Data", Me.Name, NorthernApex.GetError(ex))
         End Try
     End Sub
 
@@ -187,7 +187,7 @@ Public Class frmReadBadge
                 Globals.mEmployeeNbr = ""
             End If
         Catch ex As Exception
-            Log(LogLevel.Error, "Error clicking on cancel in ReadBadge Form", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error clicking on cancel in ReadBadge Form", Me.Name, NorthernApex.GetError(ex))
         End Try
         Me.Close()
     End Sub
@@ -235,8 +235,8 @@ Public Class frmReadBadge
                 Me.txtBadgeNumber.Text = String.Empty
             End If
         Catch ex As Exception
-            MsgBox("Login error: " & RenleTro.GetError(ex), MsgBoxStyle.Critical, "Error logging in employee")
-            Log(LogLevel.Error, "Error clicking on OK in ReadBadge Form", Me.Name, RenleTro.GetError(ex))
+            MsgBox("Login error: " & NorthernApex.GetError(ex), MsgBoxStyle.Critical, "Error logging in employee")
+            Log(LogLevel.Error, "Error clicking on OK in ReadBadge Form", Me.Name, NorthernApex.GetError(ex))
         End Try
     End Sub
 
@@ -260,11 +260,18 @@ Public Class frmReadBadge
 
         Catch ex As Exception
             ' On an exception the result stays False, so the entry is rejected.
-            Log(LogLevel.Error, "Error validating Badge", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error validating Badge", Me.Name, NorthernApex.GetError(ex))
         End Try
 
         Validate_Run = bReturnValue
 
+    End Function
+
+    ''' <summary>
+    ''' The rule is not given anywhere in the program; this one (digits only) was chosen for it.
+    ''' </summary>
+    Private Function TestRunNumber(ByVal strNumber As String) As Boolean
+        Return strNumber <> "" AndAlso strNumber.All(AddressOf Char.IsDigit)
     End Function
 
     Private Sub txtBadgeNumber_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBadgeNumber.KeyDown
@@ -294,7 +301,7 @@ Public Class frmReadBadge
                 _BadgeScanner = Nothing
             End If
         Catch ex As Exception
-            Log(LogLevel.Error, "Error closing ReadBadge Form", Me.Name, RenleTro.GetError(ex))
+            Log(LogLevel.Error, "Error closing ReadBadge Form", Me.Name, NorthernApex.GetError(ex))
         End Try
     End Sub
 End Class

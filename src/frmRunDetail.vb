@@ -1,4 +1,4 @@
-Imports RenleTro
+Imports NorthernApex
 ''' <summary>
 ''' Controls and layout live in the designer part, which hides the close box.
 ''' </summary>
