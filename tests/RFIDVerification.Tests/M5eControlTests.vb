@@ -81,7 +81,7 @@ Public Class M5eControlReadingTests
             Assert.Contains(rig.TagFile, info.ToString())
             Assert.True(ReaderRig.Take(rig.Connections))
             Assert.True(rig.Control.IsConnected)
-            Assert.True(SpinWait.SpinUntil(Function() rig.Control.IsIdle, 2000))
+            Assert.True(System.Threading.SpinWait.SpinUntil(Function() rig.Control.IsIdle, 2000))
             Assert.True(rig.Control.Shutdown(3000))
             Assert.False(rig.Connections.Last())
             Assert.Equal({M5eControl.CtrlState.Initializing, M5eControl.CtrlState.Idle, M5eControl.CtrlState.Stopped}, rig.States.ToArray())
