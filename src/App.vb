@@ -498,7 +498,7 @@ Public Class AppConfig
         Me.StationName = "Verification Station 1"
 
         Me.LiveMode = False
-        Me.AutoStartAntenna = True
+        Me.AutoStartAntenna = False
         Me.AdministratorPassword = Security.EncryptStringSHA256("admin")
         Me.RFIDNearZoneTransitionFrequency = String.Empty
         Me.RFIDFarZoneTransitionFrequency = String.Empty

@@ -339,6 +339,12 @@ Public Class M5eControl
 
   End Property
 
+  ''' <summary>True also logs the reader's debug messages.</summary>
+  Public Property UseDebugMode As Boolean
+
+  ''' <summary>True starts reading tags as soon as the reader has connected.</summary>
+  Public Property AutoStartAntenna As Boolean
+
   Public ReadOnly Property IsIdle As Boolean
     Get
       Return mIsIdle
@@ -784,6 +790,7 @@ Public Class M5eControl
         RaiseEvent ReaderInformationChange(Me, mMercuryComm.ReaderInformation)
         mIsIdle = True
         SetState(CtrlState.Idle)
+        If AutoStartAntenna Then StartReadTag(mProcessTimeOut_ms)
         Return
       Else ' Connect
         If mMercuryComm.IsConnected Then
@@ -1102,7 +1109,7 @@ Public Class M5eControl
   Private Sub GetReaderInfo()
     'connect (checks health)
     If (Not mMercuryComm.Connect()) Then
-      logDebug("GetReaderStatus Canceled ... not connected")
+      If UseDebugMode Then logDebug("GetReaderStatus Canceled ... not connected")
       SetState(CtrlState.Faulted)
       Return
     End If

@@ -14,7 +14,7 @@ Partial Public Class frmRFIDVerification
     ''' The whole load runs inside one Try, so an exception at any step skips everything after it,
     ''' including reader startup and the timers, and is only logged.
     ''' </summary>
-    Private Sub HandleFormLoad(sender As Object, e As EventArgs)
+    Private Sub HandleFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Globals.ReadSettings()
             Globals.InitializeDatabase()

@@ -28,12 +28,12 @@ Partial Public Class frmRFIDVerification
 
         _usbHostMode = USBHostMode.SNAPI
         _barcodeEngine.Connect(_scanner.ScannerID, _usbHostMode, True, False)
-        Dim connected As Boolean = _barcodeEngine.isConnected(_scanner.ScannerID)
+        Dim connected As Boolean = _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
       Else
         ' Detaches the handlers attached above, so the closed engine holds no references to this
         ' form.
         SubscribeScannerEventsLegacy()
-        _barcodeEngine.Close()
+        _barcodeEngine.Disconnect()
       End If
 
     Catch ex As Exception

@@ -1393,6 +1393,7 @@ Partial Class frmRFIDVerification
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.msRFIDVerification
         Me.Name = "frmRFIDVerification"
+        Me.Text = "RFID Verification"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.msRFIDVerification.ResumeLayout(False)
         Me.msRFIDVerification.PerformLayout()

@@ -108,7 +108,7 @@ Namespace Global.App.Singletons
         ''' <remarks></remarks>
         Protected Overrides Function OnInitialize(ByVal commandLineArgs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)) As Boolean
             'Set the module name
-            Application.MODULE_NAME = My.Resources.RS_MODULE_NAME
+            Application.MODULE_NAME = Global.RFIDVerification.My.Resources.RS_MODULE_NAME
             Application.Revit.RevitHandle = New IntPtr(0)
             ' The base call must still run, because it applies visual styles and shows the splash
             ' screen.
