@@ -10,7 +10,7 @@ Partial Public Class frmOptions
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
 
-        For Each ctrl As Control In Me.pnlNavigation.Controls
+        For Each ctrl As Control In Me.tlpMenu.Controls
             ' Navigation buttons are usable only while the dialog is not locked.
             ctrl.Enabled = (_controlsLocked = False)
         Next
@@ -21,7 +21,7 @@ Partial Public Class frmOptions
         Call SelectTab(Me.btnGeneral)
 
         ' Populate Scale drop-down list with FTDI devices
-        Me.cboScaleSerialPort.Items.Clear()
+        Me.cboRG900SerialNumber.Items.Clear()
         Dim ftdiDevices As List(Of FTDI.DeviceInfo) = Nothing
         Dim ftdiStatus As FTDI.StatusCode = FTDI.StatusCode.DeviceNotFound
         ' If the device query fails, the scale list stays empty.
@@ -30,20 +30,20 @@ Partial Public Class frmOptions
                 If ftdiDevice.ID = FTDI.Device.FT232 Then
                     ' Only FT232 devices are listed, and each one added is selected, so the last
                     ' one found stays selected.
-                    Me.cboScaleSerialPort.SelectedIndex = Me.cboScaleSerialPort.Items.Add(ftdiDevice.SerialNumber)
+                    Me.cboRG900SerialNumber.SelectedIndex = Me.cboRG900SerialNumber.Items.Add(ftdiDevice.SerialNumber)
                 End If
             Next
         End If
 
         ' Populate filter drop-downs
-        Me.cbxFilter.Items.Clear()
+        Me.cboFilterValue.Items.Clear()
         For Each FilterVal As FilterValues In [Enum].GetValues(GetType(FilterValues))
             ' The PasswordDecrypt value is never offered as a filter choice.
             If Not FilterVal.ToString.Equals("PasswordDecrypt") Then
-                Me.cbxFilter.Items.Add(String.Format("", FilterVal))
+                Me.cboFilterValue.Items.Add(String.Format("", FilterVal))
             End If
         Next
-        Me.cbxDefaultFilter.SelectedIndex = 0
+        Me.cboFilterValue.SelectedIndex = 0
 
         ' Validation
         _formValidator = New FormValidator
@@ -53,21 +53,21 @@ Partial Public Class frmOptions
 
         ' The label text is a format string filled with major, minor and build. For example,
         ' "Version {0}.{1}.{2}" with 2.3.41 gives "Version 2.3.41".
-        Me.lblVersion.Text = String.Format(Trim(Me.lblVersion.Text), My.Application.Info.Version.Major.ToString, My.Application.Info.Version.Minor.ToString, My.Application.Info.Version.Build.ToString)
+        Me.lblCurVersion.Text = String.Format(Trim(Me.lblCurVersion.Text), My.Application.Info.Version.Major.ToString, My.Application.Info.Version.Minor.ToString, My.Application.Info.Version.Build.ToString)
     End Sub
 
     ''' <summary>
     ''' Asks per connection when its built string differs from the stored one and no test result was
     ''' recorded. "No" keeps the form open. Any exception is swallowed, so closing goes ahead.
     ''' </summary>
-    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.FormClosing
         Try
-            If Globals.BuildSqlConnectionString(Me.txtServerName.Text.Trim, Me.txtDatabaseName.Text.Trim, Me.chkTrustedConnection.Checked, Me.txtUserId.Text.Trim, Me.txtUserPassword.Text.Trim) <> _draftText1 And _draftText3 = "" Then
+            If Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim) <> _draftText1 And _draftText3 = "" Then
                 If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                     e.Cancel = True
                 End If
             End If
-            If Globals.BuildSqlConnectionString(Me.txtServerName2.Text.Trim, Me.txtDatabaseName2.Text.Trim, Me.chkTrustedConnection2.Checked, Me.txtUserId2.Text.Trim, Me.txtUserPassword2.Text.Trim) <> _draftText2 And _draftText4 = "" Then
+            If Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim) <> _draftText2 And _draftText4 = "" Then
                 If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                     e.Cancel = True
                 End If
@@ -76,17 +76,17 @@ Partial Public Class frmOptions
         End Try
     End Sub
 
-    Private Sub HandleSaveClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleSaveClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetNewPassword.Click
         ' Only hashes are compared and stored. The new password must match its confirmation
         ' exactly.
-        If Crypto.HashPassword(Me.txtCurrentPassword.Text) = App.Configuration.OptionsPassword Then
-            If Me.txtNewPassword.Text = Me.txtConfirmPassword.Text Then
-                App.Configuration.OptionsPassword = Crypto.HashPassword(Me.txtNewPassword.Text)
-                My.Settings.Save()
+        If Security.EncryptStringSHA256(Me.txtCurrentPassword.Text) = App.Configuration.AdministratorPassword Then
+            If Me.txtNewPassword1.Text = Me.txtNewPassword2.Text Then
+                App.Configuration.AdministratorPassword = Security.EncryptStringSHA256(Me.txtNewPassword1.Text)
+                App.Configuration.Write()
                 ' Cleared so the entered passwords do not stay in the form.
                 Me.txtCurrentPassword.Text = Nothing
-                Me.txtNewPassword.Text = Nothing
-                Me.txtConfirmPassword.Text = Nothing
+                Me.txtNewPassword1.Text = Nothing
+                Me.txtNewPassword2.Text = Nothing
                 Return
             End If
             Dim mismatchResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
@@ -95,20 +95,20 @@ Partial Public Class frmOptions
         Dim invalidResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
     End Sub
 
-    Private Sub HandleFirstCheckChanged(ByVal sender As Object, ByVal e As EventArgs)
-        Me.btnTestConnection.Enabled = False
+    Private Sub HandleFirstCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCabineTRACKConnection.Click
+        Me.btnTestCabineTRACKConnection.Enabled = False
         ' _draftText3 is passed to the test and read again by the closing check.
-        Dim connected As Boolean = DatabaseUtils.TestConnection(Globals.BuildSqlConnectionString(Me.txtServerName.Text.Trim, Me.txtDatabaseName.Text.Trim, Me.chkTrustedConnection.Checked, Me.txtUserId.Text.Trim, Me.txtUserPassword.Text.Trim), _draftText3)
-        Me.btnTestConnection.Enabled = True
+        Dim connected As Boolean = Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim), _draftText3)
+        Me.btnTestCabineTRACKConnection.Enabled = True
     End Sub
 
-    Private Sub HandleSecondCheckChanged(ByVal sender As Object, ByVal e As EventArgs)
-        Me.btnTestConnection2.Enabled = False
-        DatabaseUtils.TestConnection(Globals.BuildSqlConnectionString(Me.txtServerName2.Text.Trim, Me.txtDatabaseName2.Text.Trim, Me.chkTrustedConnection2.Checked, Me.txtUserId2.Text.Trim, Me.txtUserPassword2.Text.Trim), _draftText4)
-        Me.btnTestConnection2.Enabled = True
+    Private Sub HandleSecondCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles btnSQLTest.Click
+        Me.btnSQLTest.Enabled = False
+        Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim), _draftText4)
+        Me.btnSQLTest.Enabled = True
     End Sub
 
-    Private Sub HandleOkClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleOkClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         ' Settings are applied only when validation passes; otherwise the dialog stays open.
         If ValidateInputs() Then
             Call LoadSettings2()
@@ -116,7 +116,7 @@ Partial Public Class frmOptions
         End If
     End Sub
 
-    Private Sub HandleCancelClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleCancelClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         Me.DialogResult = DialogResult.Cancel
     End Sub
 

@@ -19,7 +19,7 @@ Partial Class frmOptions
         NorthernApex.Serialization.DataBind(Me, App.Configuration)
         NorthernApex.Serialization.DataBind(_formValidator, Me, App.Configuration)
 
-        NorthernApex.Serialization.DataBind(_formValidator, tpRfidReader, App.Configuration)
+        NorthernApex.Serialization.DataBind(_formValidator, tabRG900RFID, App.Configuration)
 
         ' FTDI Controller
         NorthernApex.Serialization.DataBind(gbFtdiController, App.Configuration)
@@ -41,7 +41,7 @@ Partial Class frmOptions
         NorthernApex.Serialization.DataBind(_formValidator, gbScale, App.Configuration, EmbeddedResourceReader.ReadDouble(18004), EmbeddedResourceReader.ReadDouble(18012), EmbeddedResourceReader.ReadInt32(18020), EmbeddedResourceReader.ReadInt32(18024) <> 0, EmbeddedResourceReader.ReadInt32(18028) <> 0)
 
         ' Servers
-        NorthernApex.Serialization.DataBind(_formValidator, gbMasterServerConnectivity, App.Configuration)
+        NorthernApex.Serialization.DataBind(_formValidator, grpCabinetTrack, App.Configuration)
         NorthernApex.Serialization.DataBind(_formValidator, gbSlaveServerConnectivity, App.Configuration)
 
         ' Proxy settings are loaded only when this station is not the master server.
@@ -53,7 +53,7 @@ Partial Class frmOptions
         _draftText1 = Globals.GetSecondaryConnectionString()
 
         ' Database
-        NorthernApex.Serialization.DataBind(_formValidator, gbMasterDb, App.Configuration)
+        NorthernApex.Serialization.DataBind(_formValidator, gbSnapShot, App.Configuration)
         NorthernApex.Serialization.DataBind(_formValidator, gbSlaveDb, App.Configuration)
 
         ' Remote database settings are loaded only when the database is not local.

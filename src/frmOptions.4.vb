@@ -1,4 +1,4 @@
-Imports RenleTro
+Imports NorthernApex
 
 Partial Public Class frmOptions
     Inherits Form
@@ -19,35 +19,35 @@ Partial Public Class frmOptions
             MessageBox.Show(My.Resources.MsgValidateLibrarySysIDError, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             ' ErrorMessage is read straight after the failing Validate call, before any later
             ' field is checked.
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
             ' Each branch's tab must be the tab that holds its field. Moving a control to another
             ' tab means changing this call.
-            tabOptions.SelectTab(tpWMSSettings)
+            tbcOptions.SelectTab(tabGeneral)
             Return False
         ElseIf Not _formValidator.Validate(tbxLibraryName) Then
             MessageBox.Show(My.Resources.MsgValidateLibraryNameError, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
-            tabOptions.SelectTab(tpWMSSettings)
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            tbcOptions.SelectTab(tabGeneral)
             Return False
         ElseIf Not _formValidator.Validate(tbxLibraryLine1) Then
             MessageBox.Show(My.Resources.MsgValidateLibraryLine1Error, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
-            tabOptions.SelectTab(tpWMSSettings)
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            tbcOptions.SelectTab(tabGeneral)
             Return False
         ElseIf Not _formValidator.Validate(tbxRFIDDBPath) Then
             MessageBox.Show(My.Resources.MsgValidateRFIDDB_PathError, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
-            tabOptions.SelectTab(tpDatabase)
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            tbcOptions.SelectTab(tabDatabase)
             Return False
         ElseIf Not _formValidator.Validate(tbxRFIDDB_BackupPath) Then
             MessageBox.Show(My.Resources.MsgValidateRFIDDB_BackupPathError, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
-            tabOptions.SelectTab(tpDatabase)
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            tbcOptions.SelectTab(tabDatabase)
             Return False
         ElseIf Not _formValidator.Validate(cbxReadCycleCount) Then
             MessageBox.Show(My.Resources.MsgValidateReadCycleCountError, My.Resources.MsgValidationHeader, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            Utility.UpdateErrorProvider(errProvider, RenleTro.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
-            tabOptions.SelectTab(tpRFIDSettings)
+            Utility.UpdateErrorProvider(errProvider, NorthernApex.Windows.Forms.FormatErrorHandler.BuildFormattedErrorMessage(_formValidator.ErrorMessage))
+            tbcOptions.SelectTab(tabRG900RFID)
             Return False
         End If
 

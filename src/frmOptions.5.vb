@@ -150,7 +150,7 @@ Partial Public Class frmOptions
 
     End Function
 
-    Private Sub OnTabButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnTabButtonClick(sender As Object, e As EventArgs) Handles btnGeneral.Click, btnDatabase.Click, btnSecurity.Click, btnRG900RFID.Click, btnShifts.Click, btnTagData.Click
 
         ' A sender that is not a Button gives Nothing. Every highlight is then cleared and no tab
         ' changes.

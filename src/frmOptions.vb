@@ -16,7 +16,7 @@ Partial Public Class frmOptions
     ''' Field initializers run before the constructor body, so New always replaces this value with
     ''' ViewOnly. The registry Debug read here only sets the flag until that point.
     ''' </summary>
-    Dim _controlsLocked As Boolean = cVB6.GetSetting(cCabineTRACKObj.RegAppName, cFrmMain.sRegDebugSN, "Debug", 0) = 1
+    Dim _controlsLocked As Boolean = GetSetting(AppConfig.ApplicationName, cFrmMain.sRegDebugSN, "Debug", 0) = 1
 
     Dim _formValidator As FormValidator
     Dim _draftText1 As String = ""
@@ -51,7 +51,7 @@ Partial Public Class frmOptions
         _controlsLocked = ViewOnly  'TextBoxes Set to Read Only - ViewOnly (mReaderCtrl Not Identified, Show Help and Not Versions, etc)
 
         'Sets Menu Button State (HelpContextID used as a Flag on Button InitPunch Value.
-        SetMenuButtonsState(btnGeneral.HelpContextID, (GetSetting(cCabineTRACKObj.RegAppName, cFrmMain.sRegDebugSN, "Debug", 0) = 1))
+        SetMenuButtonsState(btnGeneral.HelpContextID, (GetSetting(AppConfig.ApplicationName, cFrmMain.sRegDebugSN, "Debug", 0) = 1))
 
 
     End Sub
@@ -75,6 +75,16 @@ Partial Public Class frmOptions
 
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' A side-menu button shows when the registry Debug flag is on or its HelpContextID is not
+    ''' above State, so buttons flagged higher than the General button are for debugging only.
+    ''' </summary>
+    Private Sub SetMenuButtonsState(ByVal State As Integer, ByVal DebugMode As Boolean)
+        For Each menuButton As Button In tlpMenu.Controls.OfType(Of Button)()
+            menuButton.Visible = DebugMode OrElse menuButton.HelpContextID <= State
+        Next
+    End Sub
 
 
 End Class    'Class frmOptions
