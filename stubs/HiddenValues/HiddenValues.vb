@@ -4,7 +4,8 @@
 ' SettingWriterA..C, ControlAccessor..., ErrorTargetLocator, DateBoundReader and the like. The values
 ' and operations they stand for are hidden from this source and are not part of it. This file holds
 ' no data and decodes nothing: every call answers the empty value of its type (0, "", False,
-' Nothing) or does nothing, so the code around each call compiles and runs.
+' Nothing; an empty list or a control with no children where the caller walks through the answer)
+' or does nothing, so the code around each call compiles and runs.
 ' It is compiled into the program (linked from src/RFIDVerification.vbproj), in the namespace the
 ' callers import: App.Singletons.
 
@@ -77,6 +78,17 @@ Namespace Global.App.Singletons
         End Property
     End Class
 
+    ''' <summary>
+    ''' One hidden operation whose answer the caller walks through (For Each, .Controls): it does
+    ''' nothing and answers an empty T, a list with no items or a control with no children, so the
+    ''' walk finds nothing.
+    ''' </summary>
+    Friend NotInheritable Class HiddenEmpty(Of T As New)
+        Public Function Invoke(ByVal ParamArray args() As Object) As T
+            Return New T()
+        End Function
+    End Class
+
     ''' <summary>The hidden proxy names the source uses, each an empty operation.</summary>
     Friend Module HiddenProxies
         Friend ReadOnly AlderSlot As New HiddenOperation(Of Object)()
@@ -96,7 +108,7 @@ Namespace Global.App.Singletons
         Friend ReadOnly DefaultInstanceHolder134 As New HiddenOperation(Of Object)()
         Friend ReadOnly DeltaHolder As New HiddenOperation(Of Object)()
         Friend ReadOnly DualInstanceHolder050 As New HiddenOperation(Of Object)()
-        Friend ReadOnly ErrorTargetLocator As New HiddenOperation(Of Object)()
+        Friend ReadOnly ErrorTargetLocator As New HiddenEmpty(Of System.Windows.Forms.Control)()
         Friend ReadOnly FathomHolder As New HiddenOperation(Of Object)()
         Friend ReadOnly FlintSlot As New HiddenOperation(Of Object)()
         Friend ReadOnly GingerSlot As New HiddenOperation(Of Object)()
@@ -122,7 +134,7 @@ Namespace Global.App.Singletons
         Friend ReadOnly InstanceHolder122 As New HiddenOperation(Of Object)()
         Friend ReadOnly InstanceHolder1253 As New HiddenOperation(Of Object)()
         Friend ReadOnly InstanceHolder135 As New HiddenOperation(Of Object)()
-        Friend ReadOnly InstanceHolder137 As New HiddenOperation(Of Object)()
+        Friend ReadOnly InstanceHolder137 As New HiddenEmpty(Of List(Of System.Windows.Forms.Button))()
         Friend ReadOnly InstanceHolder1412 As New HiddenOperation(Of Object)()
         Friend ReadOnly InstanceHolder1422 As New HiddenOperation(Of Object)()
         Friend ReadOnly InstanceHolder17 As New HiddenOperation(Of Object)()
