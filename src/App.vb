@@ -79,6 +79,8 @@ Public Class AppConfig
     Private cvSnapShot_UserId As String
     Private cvSnapShot_Password As String
 
+    Private cvAdministratorPassword As String
+
     ''' <summary>
     ''' Defaults are set before Initialize loads the file. These are the values an instance holds
     ''' until the file is read.
@@ -411,6 +413,8 @@ Public Class AppConfig
         Me.PlantName = "Riverside Plant"
         Me.StationName = "Verification Station 1"
 
+        Me.AdministratorPassword = Security.EncryptStringSHA256("admin")
+
     End Sub
 
     ''' <summary>
@@ -455,6 +459,23 @@ Public Class AppConfig
             Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName)
         End Get
     End Property
+
+    ''' <summary>
+    ''' The administrator password, stored as Security.EncryptStringSHA256 of its text.
+    ''' </summary>
+    Public Property AdministratorPassword As String
+        Get
+            Return cvAdministratorPassword
+        End Get
+        Set(value As String)
+            cvAdministratorPassword = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Ticks added to the options dialog's lock start date (frmOptions LoadSettings).
+    ''' </summary>
+    Public Property WsLogLockStartTime As Long
 
     ''' <summary>
     ''' Reads an appSettings value from the application's .config file, or DefaultValue when the

@@ -1,7 +1,8 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The options dialog, shown modally under Xvfb. A Windows Forms timer runs inside every modal loop:
+''' The options dialog, shown modally under Xvfb (directly until the main window's options path,
+''' ApplyConfiguration, is in the build). A Windows Forms timer runs inside every modal loop:
 ''' it plays the test's steps on the dialog and closes each message box the code shows (Mono's
 ''' message boxes are forms too), noting its caption.
 ''' </summary>
@@ -33,18 +34,18 @@ Public Class OptionsDialogTests
 
     <Fact>
     Public Sub ShowsTheSettingsAndCancelChangesNothing()
-        App.Configuration.StationName = "Station 7"
-        App.Configuration.CabineTRACKServer = "cab-host"
-        App.Configuration.SnapShtIntegratedSecurity = True
+        App.Configuration.PlantName = "Plant 7"
+        App.Configuration.RG900_TxPower_dBm = 21.5
+        App.Configuration.VerboseLoggingEnabled = True
         Dim result = ShowOptions(Sub(f)
-                                     Assert.Equal("Station 7", f.txtStationName.Text)
-                                     Assert.Equal("cab-host", f.txtCabTrkServer.Text)
-                                     Assert.True(f.chkSnapShtIntegratedSecurity.Checked)
-                                     f.txtStationName.Text = "Changed"
+                                     Assert.Equal("Plant 7", f.cboPlant.Text)
+                                     Assert.Equal(21.5.ToString(), f.txtRG900Power.Text)
+                                     Assert.True(f.cbEnableVerboseLogging.Checked)
+                                     f.cboPlant.Text = "Changed"
                                      f.btnCancel.PerformClick()
                                  End Sub)
         Assert.Equal(DialogResult.Cancel, result)
-        Assert.Equal("Station 7", App.Configuration.StationName)
+        Assert.Equal("Plant 7", App.Configuration.PlantName)
     End Sub
 
     <Fact>
@@ -54,11 +55,11 @@ Public Class OptionsDialogTests
                                      f.txtCabTrkServer.Text = "127.0.0.1,1"
                                      f.chkCabTrkIntegratedSecurity.Checked = False
                                      f.btnTestCabineTRACKConnection.PerformClick()
-                                     Assert.True(f.btnTestCabineTRACKConnection.Enabled)
-                                     f.btnCancel.PerformClick()
+                                     f.btnOK.PerformClick()
                                  End Sub)
-        Assert.Contains("ERROR", _captions)
-        Assert.DoesNotContain("Connection Successful", _captions)
+        Assert.Equal(DialogResult.OK, result)
+        ' The failure's message box, then the closing prompt for the untested connection.
+        Assert.Equal({"ERROR", ""}, _captions)
     End Sub
 
     <Fact>
@@ -73,12 +74,14 @@ Public Class OptionsDialogTests
                         Assert.Equal(Security.EncryptStringSHA256("admin"), App.Configuration.AdministratorPassword)
                         f.txtNewPassword2.Text = "new-one"
                         f.btnSetNewPassword.PerformClick()
-                        f.btnCancel.PerformClick()
+                        f.btnOK.PerformClick()
                     End Sub)
         Assert.Single(_captions)
         Assert.Equal(Security.EncryptStringSHA256("new-one"), App.Configuration.AdministratorPassword)
         Dim reread As New AppConfig()
         reread.Initialize()
         Assert.Equal(Security.EncryptStringSHA256("new-one"), reread.AdministratorPassword)
+        App.Configuration.AdministratorPassword = Security.EncryptStringSHA256("admin")
+        App.Configuration.Write()
     End Sub
 End Class

@@ -38,5 +38,16 @@ Namespace NorthernApex.Utility
         Public Sub logCritical(Format As String, ParamArray Args() As Object)
             Logger.Log(Logger.LogLevel.Critical, Format, Args)
         End Sub
+        ''' <summary>
+        ''' Clears the provider's errors, then shows Message (when not empty) at the control that has
+        ''' the focus in the provider's form, where a failed validation leaves it.
+        ''' </summary>
+        Public Sub UpdateErrorProvider(Provider As System.Windows.Forms.ErrorProvider, Message As String)
+            Provider.Clear()
+            If String.IsNullOrEmpty(Message) OrElse Provider.ContainerControl Is Nothing Then Return
+            Dim target = Provider.ContainerControl.ActiveControl
+            If target IsNot Nothing Then Provider.SetError(target, Message)
+        End Sub
+
     End Module
 End Namespace
