@@ -403,18 +403,6 @@ Public Class AppConfig
         End Set
     End Property
 
-    ''' <summary>
-    ''' The administrator password, stored as Security.EncryptStringSHA256 of its text.
-    ''' </summary>
-    Public Property AdministratorPassword As String
-        Get
-            Return cvAdministratorPassword
-        End Get
-        Set(value As String)
-            cvAdministratorPassword = value
-        End Set
-    End Property
-
     Public Property RFIDNearZoneTransitionFrequency As String
         Get
             Return cvRFIDNearZoneTransitionFrequency
@@ -549,6 +537,23 @@ Public Class AppConfig
             Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName)
         End Get
     End Property
+
+    ''' <summary>
+    ''' The administrator password, stored as Security.EncryptStringSHA256 of its text.
+    ''' </summary>
+    Public Property AdministratorPassword As String
+        Get
+            Return cvAdministratorPassword
+        End Get
+        Set(value As String)
+            cvAdministratorPassword = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Ticks added to the options dialog's lock start date (frmOptions LoadSettings).
+    ''' </summary>
+    Public Property WsLogLockStartTime As Long
 
     ''' <summary>
     ''' Reads an appSettings value from the application's .config file, or DefaultValue when the

@@ -88,5 +88,47 @@ Namespace My.Resources
                 Return ResourceManager.GetString("RS_MODULE_NAME", resourceCulture)
             End Get
         End Property
+
+        Friend ReadOnly Property MsgValidationHeader() As String
+            Get
+                Return ResourceManager.GetString("MsgValidationHeader", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateLibrarySysIDError() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateLibrarySysIDError", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateLibraryNameError() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateLibraryNameError", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateLibraryLine1Error() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateLibraryLine1Error", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateRFIDDB_PathError() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateRFIDDB_PathError", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateRFIDDB_BackupPathError() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateRFIDDB_BackupPathError", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MsgValidateReadCycleCountError() As String
+            Get
+                Return ResourceManager.GetString("MsgValidateReadCycleCountError", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace
