@@ -104,7 +104,7 @@ Partial Public Class frmRFIDVerification
     Try
       Using fPassword As New frmEnterPassword
         If (fPassword.ShowDialog() = DialogResult.OK) Then
-          If fPassword.txtPassword.Text = cPWRequired Then
+          If Security.EncryptStringSHA256(fPassword.txtPassword.Text) = cPWRequired Then
             passwordCorrect = True
           Else
             Dim answer As DialogResult = MessageBox.Show("The password entered is incorrect. Please try again or see your supervisor.", "Incorrect Password.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
