@@ -4,11 +4,11 @@
 # ~/.local/share/RFIDVerification/northernapex.log); its settings live under $XDG_CONFIG_HOME
 # (default ~/.config/RFIDVerification/RFIDVerification.xml).
 # First it starts the SQL Server stand-in (stubs/SqlServerStandIn) on 127.0.0.1, on a port of its
-# choosing, and points the program's database settings at it (tools/UseSqlServerStandIn); the
+# choosing, and points the program's database settings at it (stubs/UseSqlServerStandIn); the
 # stand-in stops when the program exits.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build tools/UseSqlServerStandIn -nologo -v q
+dotnet build stubs/UseSqlServerStandIn -nologo -v q
 dotnet build stubs/SqlServerStandIn -nologo -v q
 export MONO_IOMAP=all
 export NORTHERNAPEX_LOG="${NORTHERNAPEX_LOG:-$HOME/.local/share/RFIDVerification/northernapex.log}"
@@ -29,7 +29,7 @@ for _ in $(seq 100); do
 done
 [ -n "${port:-}" ] || { echo "The SQL Server stand-in did not start; see $standin_log" >&2; exit 1; }
 echo "SQL Server stand-in on 127.0.0.1,$port (user $db_user, database $db_name)"
-mono tools/UseSqlServerStandIn/bin/Debug/net48/UseSqlServerStandIn.exe "127.0.0.1,$port" "$db_name" "$db_user" \
+mono stubs/UseSqlServerStandIn/bin/Debug/net48/UseSqlServerStandIn.exe "127.0.0.1,$port" "$db_name" "$db_user" \
     "$db_password" src/bin/Debug/net48/RFIDVerification.exe
 
 run=(mono src/bin/Debug/net48/RFIDVerification.exe "$@")

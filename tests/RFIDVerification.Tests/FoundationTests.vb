@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' The tests share App.Configuration, the settings file and the program's main window, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class RFIDTagManagerTests
 
     Private Shared Sub Purge(manager As RFIDTagManager)
