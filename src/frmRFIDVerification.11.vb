@@ -145,7 +145,7 @@ Partial Public Class frmRFIDVerification
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub OnAndonErrorSelected(ByVal sender As Object,
-                                    ByVal e As EventArgs)
+                                    ByVal e As EventArgs) Handles lstAndonErrors.SelectedIndexChanged
 
         Try
             pnlAndon.Visible = False

@@ -120,7 +120,7 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     Private Sub OnReaderEnabledChanged(sender As Object,
-                                       e As EventArgs)
+                                       e As EventArgs) Handles btnReaderEnable.Click
         Try
             _autoResetEnabled = True
             'Update our status bar
@@ -135,7 +135,7 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     Private Sub CheckSessionTimeout(sender As Object,
-                                    e As EventArgs)
+                                    e As EventArgs) Handles tmrInactive.Tick
         Try
             Dim tIdleTime As TimeSpan = GetIdleTimeSpan()
             Dim tTimeout As TimeSpan = App.Configuration.InactivityTimeout
@@ -157,7 +157,7 @@ Partial Public Class frmRFIDVerification
         End Try
     End Sub
 
-    Private Sub HandleKeyShortcuts(sender As Object, e As KeyEventArgs)
+    Private Sub HandleKeyShortcuts(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         ' A shortcut fires only while its button is enabled, so keys cannot run an action the
         ' screen has disabled. Handlers receive Nothing for sender and args and must not depend on

@@ -20,6 +20,13 @@ Partial Public Class frmRFIDVerification
     End Property
 
     ''' <summary>
+    ''' The menu's Exit closes the main window, which ends the program.
+    ''' </summary>
+    Private Sub ExitProgram(sender As Object, e As EventArgs) Handles mnuExit.Click
+        Close()
+    End Sub
+
+    ''' <summary>
     ''' Shows the loaded run: run number, item, and the verified count against the quantity needed.
     ''' </summary>
     Private Sub ProcessVerification()

@@ -136,7 +136,7 @@ Partial Public Class frmRFIDVerification
 
 #Region "Form Close"
 
-    Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' The current run is saved offline only when it has a run number and the record count
             ' for it is zero.

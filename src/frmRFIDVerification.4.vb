@@ -14,7 +14,7 @@ Partial Public Class frmRFIDVerification
     ''' <summary>
     ''' Centers the options menu on the logo and opens it below and to the left of that point.
     ''' </summary>
-    Private Sub ShowDropDownMenu(sender As Object, e As EventArgs)
+    Private Sub ShowDropDownMenu(sender As Object, e As EventArgs) Handles btnMenu.Click
         Me.cmsMenu.Show(Me.CabineTrackLogo.PointToScreen(New Point(Me.CabineTrackLogo.Width \ 2, Me.CabineTrackLogo.Height \ 2)), ToolStripDropDownDirection.BelowLeft)
     End Sub
 
@@ -22,7 +22,7 @@ Partial Public Class frmRFIDVerification
     ''' Prompts for the administrator password, snapshots the current settings, shows the options
     ''' dialog, then restarts only the parts whose settings changed.
     ''' </summary>
-    Private Sub ApplyConfiguration(sender As Object, e As EventArgs)
+    Private Sub ApplyConfiguration(sender As Object, e As EventArgs) Handles mnuOptions.Click, cmdAdministration.Click
         Try
             If Not PromptPassword(App.Configuration.AdministratorPassword) Then Return
 
@@ -97,7 +97,7 @@ Partial Public Class frmRFIDVerification
         End Try
     End Sub
 
-    Private Sub ShowOpenRuns(sender As Object, e As EventArgs)
+    Private Sub ShowOpenRuns(sender As Object, e As EventArgs) Handles mnuOpenRuns.Click
         Try
             Using selectFrom As New frmOpenRuns
 
@@ -116,7 +116,7 @@ Partial Public Class frmRFIDVerification
     ''' <summary>
     ''' Timer tick handler. Nothing runs while the reader is disconnected.
     ''' </summary>
-    Private Sub DispatchRunMode(sender As Object, e As EventArgs)
+    Private Sub DispatchRunMode(sender As Object, e As EventArgs) Handles heartbeatTimer.Tick, btnRun.Click
         Try
             If Not IsReaderConnected Then Return
 

@@ -66,7 +66,7 @@ Partial Public Class frmRFIDVerification
     ''' <summary>
     ''' Each call swaps the indicator between red and yellow, so repeated calls make it blink.
     ''' </summary>
-    Private Sub UpdateControlStates(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UpdateControlStates(ByVal sender As Object, ByVal e As EventArgs) Handles tmrInventoryColorUpdate.Tick
         If lblReadIndicator.BackColor = Color.Red Then
             lblReadIndicator.BackColor = Color.Yellow
             lblReadIndicator.ForeColor = Color.Black
@@ -76,18 +76,19 @@ Partial Public Class frmRFIDVerification
         lblReadIndicator.ForeColor = Color.White
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles tmrReadBadge.Tick
+        tmrReadBadge.Stop()
         ReadEmployeeBadge()
     End Sub
 
-    Private Sub PromptForEmployeeNumber(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PromptForEmployeeNumber(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSignInOut.Click, mnuSignOut.Click, btnLogout.Click
         mEmployeeNbr = ""
         mnutxtEmployee.Text = String.Format(mnutxtEmployee.Tag, mEmployeeNbr)
         UpdateControlStates()
         ReadEmployeeBadge()
     End Sub
 
-    Private Sub OnReadBadgeClick(sender As Object, e As EventArgs)
+    Private Sub OnReadBadgeClick(sender As Object, e As EventArgs) Handles btnReadBadge.Click
         Dim scan As String = ""
         Try
             ' The check uses ToUpper, so verify mode is matched whatever the case.
@@ -168,7 +169,7 @@ Partial Public Class frmRFIDVerification
     ''' dialog opens. With 12 and 10 the warning dialog opens. When they are equal the run is
     ''' submitted directly.
     ''' </summary>
-    Private Sub DispatchByScanCount(sender As Object, e As EventArgs)
+    Private Sub DispatchByScanCount(sender As Object, e As EventArgs) Handles btnScanCount.Click
         Call RunReadTags()
         ' Nothing is decided when no run is loaded.
         If _currentMasterRow IsNot Nothing Then

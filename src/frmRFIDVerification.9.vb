@@ -6,7 +6,7 @@ Partial Public Class frmRFIDVerification
 
     ' CWS DATA
 
-    Private Sub VerifyButtonClick(sender As System.Object, e As System.EventArgs)
+    Private Sub VerifyButtonClick(sender As System.Object, e As System.EventArgs) Handles btnVerify.Click
         Try
             ' Tags are read again first so the check sees the latest result.
             RunReadTags()

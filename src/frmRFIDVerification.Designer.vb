@@ -1334,9 +1334,13 @@ Partial Class frmRFIDVerification
         '
         'tmrInactive
         '
+        Me.tmrInactive.Enabled = True
+        Me.tmrInactive.Interval = 60000
         '
         'tmrInventoryColorUpdate
         '
+        Me.tmrInventoryColorUpdate.Enabled = True
+        Me.tmrInventoryColorUpdate.Interval = 500
         '
         'frmRFIDVerification
         '
@@ -1391,6 +1395,7 @@ Partial Class frmRFIDVerification
         Me.Controls.Add(Me.lblMessages)
         Me.Controls.Add(Me.lblErrorMessage)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MainMenuStrip = Me.msRFIDVerification
         Me.Name = "frmRFIDVerification"
         Me.Text = "RFID Verification"
