@@ -77,6 +77,8 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles tmrReadBadge.Tick
+        ' One prompt each time the timer is started; left running it would open another badge
+        ' dialog on every tick, over the one still open.
         tmrReadBadge.Stop()
         ReadEmployeeBadge()
     End Sub

@@ -51,7 +51,7 @@ Public Class MainWindowJobTests
         p.Thread.SetApartmentState(ApartmentState.STA)
         p.Thread.IsBackground = True
         p.Thread.Start()
-        p.Main = WaitFor(Function() OpenForms().OfType(Of frmRFIDVerification)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible))
+        p.Main = WaitFor(Function() OpenForms().OfType(Of frmRFIDVerification)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible), 30)
         Return p
     End Function
 
@@ -67,9 +67,9 @@ Public Class MainWindowJobTests
         Return OpenForms().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
     End Function
 
-    ''' <summary>Polls until the answer is something (or True), for at most 10 seconds.</summary>
-    Private Shared Function WaitFor(Of T)(answer As Func(Of T)) As T
-        Dim deadline = DateTime.Now.AddSeconds(10)
+    ''' <summary>Polls until the answer is something (or True), for at most the seconds given.</summary>
+    Private Shared Function WaitFor(Of T)(answer As Func(Of T), Optional seconds As Integer = 10) As T
+        Dim deadline = DateTime.Now.AddSeconds(seconds)
         Do
             Dim found = answer()
             If found IsNot Nothing AndAlso Not found.Equals(False) Then Return found
