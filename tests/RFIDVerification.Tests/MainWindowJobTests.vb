@@ -29,6 +29,10 @@ Public Class MainWindowJobTests
             Next
             If Thread.IsAlive AndAlso Not Main.IsDisposed Then
                 Try
+                    ' Mono's ContextMenuStrip does not join the form's components, so the form does
+                    ' not dispose the menu; once shown, its text box would be finalized off the
+                    ' window's thread, after the display may be gone.
+                    Main.Invoke(New MethodInvoker(AddressOf Main.cmsMenu.Dispose))
                     Main.BeginInvoke(New MethodInvoker(AddressOf Main.Close))
                 Catch ex As Exception
                 End Try
@@ -67,12 +71,12 @@ Public Class MainWindowJobTests
         Return OpenForms().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
     End Function
 
-    ''' <summary>Polls until the answer is something (or True), for at most the seconds given.</summary>
+    ''' <summary>Polls until the answer is something (True, not empty), for at most the seconds given.</summary>
     Private Shared Function WaitFor(Of T)(answer As Func(Of T), Optional seconds As Integer = 10) As T
         Dim deadline = DateTime.Now.AddSeconds(seconds)
         Do
             Dim found = answer()
-            If found IsNot Nothing AndAlso Not found.Equals(False) Then Return found
+            If found IsNot Nothing AndAlso Not found.Equals(False) AndAlso Not found.Equals("") Then Return found
             If DateTime.Now > deadline Then Throw New TimeoutException("waited in vain for " & GetType(T).Name)
             Thread.Sleep(50)
         Loop
@@ -229,7 +233,7 @@ Public Class MainWindowJobTests
                 ' Open Runs shows its dialog; the list itself stops on the hidden query.
                 Post(main, Sub() main.mnuOpenRuns.PerformClick())
                 Dim runs = Dialog(Of frmOpenRuns)()
-                Assert.StartsWith("The open runs could not be read", Ui(runs, Function() runs.lblInfo.Text))
+                Assert.StartsWith("The open runs could not be read", WaitFor(Function() Ui(runs, Function() runs.lblInfo.Text)))
                 Run(runs, AddressOf runs.Close)
                 Assert.Empty(Boxes())
             End Using
