@@ -27,6 +27,39 @@ Partial Public Class frmRFIDVerification
     End Sub
 
     ''' <summary>
+    ''' A tag read's result stays on screen until its timer runs out: then the error labels take
+    ''' their normal colours again and the error is forgotten. Each start of a timer shows one
+    ''' result, so the timer stops itself.
+    ''' </summary>
+    Private Sub ClearResultDisplay(sender As Object, e As EventArgs) Handles tmrResultDisplay.Tick, tmrResetAndon.Tick, tmrAutoReset.Tick, tmrReadTimeout.Tick
+        CType(sender, Timer).Stop()
+        For Each errorLabel As Label In {lblIncorrectDoor, lblTagPreviouslyRead, lblMultipleTags, lblTagError, lblBlankTag}
+            errorLabel.BackColor = SystemColors.Control
+            errorLabel.ForeColor = SystemColors.ControlText
+        Next
+        lblApresTagRead.Text = String.Empty
+        lblVerificationStatus.Text = String.Empty
+        _andonError = AndonError.None
+    End Sub
+
+    ''' <summary>
+    ''' The list of tags read is emptied each time its timer runs out.
+    ''' </summary>
+    Private Sub ClearTagList(sender As Object, e As EventArgs) Handles tmrResetList.Tick
+        lvMultiTags.Items.Clear()
+        _lastListItem = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Logs the reader's and the Core client's connection at the interval the options set.
+    ''' </summary>
+    Private Sub LogConnectionStatus(sender As Object, e As EventArgs) Handles tmrConnectionStatusLogger.Tick
+        Log(LogLevel.Info, "Reader connected: {0}; Core connected: {1}",
+            _readerControl IsNot Nothing AndAlso _readerControl.IsConnected,
+            _coreClient IsNot Nothing AndAlso _coreClient.IsConnected)
+    End Sub
+
+    ''' <summary>
     ''' Shows the loaded run: run number, item, and the verified count against the quantity needed.
     ''' </summary>
     Private Sub ProcessVerification()

@@ -1322,15 +1322,18 @@ Partial Class frmRFIDVerification
         '
         'tmrReadTimeout
         '
+        Me.tmrReadTimeout.Interval = 7000
         '
         'tmrAutoReset
         '
+        Me.tmrAutoReset.Interval = 7000
         '
         'tmrReadBadge
         '
         '
         'tmrResetAndon
         '
+        Me.tmrResetAndon.Interval = 7000
         '
         'tmrInactive
         '

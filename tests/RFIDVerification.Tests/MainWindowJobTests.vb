@@ -269,6 +269,27 @@ Public Class MainWindowJobTests
     End Sub
 
     <Fact>
+    Public Sub ATagErrorStaysShownUntilItsTimerRunsOut()
+        Using p = Start()
+            Dim main = p.Main
+            Dim tags As New List(Of NorthernApex.RFID.ThingMagic.C1G2.RFIDTag) From {
+                New NorthernApex.RFID.ThingMagic.C1G2.RFIDTag(New UShort() {&H3008, 1, 2}),
+                New NorthernApex.RFID.ThingMagic.C1G2.RFIDTag(New UShort() {&H3008, 1, 3})}
+            Run(main, Sub()
+                          main.tmrAutoReset.Interval = 700
+                          Dim mode = GetType(frmRFIDVerification).GetField("_runMode", BindingFlags.NonPublic Or BindingFlags.Instance)
+                          mode.SetValue(main, [Enum].Parse(mode.FieldType, "Verify"))
+                          GetType(frmRFIDVerification).GetMethod("OnRfidTagsRead", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {Nothing, tags})
+                      End Sub)
+            Assert.Equal(Color.Black, Ui(main, Function() main.lblMultipleTags.BackColor))
+            Assert.Equal(2, Ui(main, Function() main.lvMultiTags.Items.Count))
+            WaitFor(Function() Ui(main, Function() main.lblMultipleTags.BackColor = SystemColors.Control), 5)
+            Assert.False(Ui(main, Function() main.tmrAutoReset.Enabled))
+            Assert.Equal("", Ui(main, Function() main.lblVerificationStatus.Text))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExitAndVerifyWithNoRunCloseTheProgram()
         For Each close As Action(Of frmRFIDVerification) In {
                 Sub(main As frmRFIDVerification) Post(main, Sub() main.mnuExit.PerformClick()),
