@@ -8,7 +8,7 @@ Public Class frmReadBadge
     Dim _hostMode As NorthernApex.Zebra.BarcodeEngine.USBHostMode
     Dim _BarcodeScannerConnected As Boolean = False
     Public ReadBadgeResult As ReadBadgeStatus
-    Public mParentForm As Form
+    Public mParentForm As frmRFIDVerification
     Private _strRequestType As String
     Public mRunNbr As String = String.Empty
     Public Enum ReadBadgeStatus
