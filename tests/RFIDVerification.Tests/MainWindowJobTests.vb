@@ -269,7 +269,7 @@ Public Class MainWindowJobTests
     End Sub
 
     <Fact>
-    Public Sub ATagErrorStaysShownUntilItsTimerRunsOut()
+    Public Sub ATagErrorStaysUntilItsTimerRunsOutAndAnAndonUntilPicked()
         Using p = Start()
             Dim main = p.Main
             Dim tags As New List(Of NorthernApex.RFID.ThingMagic.C1G2.RFIDTag) From {
@@ -286,6 +286,18 @@ Public Class MainWindowJobTests
             WaitFor(Function() Ui(main, Function() main.lblMultipleTags.BackColor = SystemColors.Control), 5)
             Assert.False(Ui(main, Function() main.tmrAutoReset.Enabled))
             Assert.Equal("", Ui(main, Function() main.lblVerificationStatus.Text))
+
+            ' An operator's andon is cleared by picking it in the andon list.
+            Run(main, Sub()
+                          Dim andon = GetType(frmRFIDVerification).GetField("_andonError", BindingFlags.NonPublic Or BindingFlags.Instance)
+                          andon.SetValue(main, [Enum].Parse(andon.FieldType, "Quality_Hold"))
+                          main.lblAndonQualityHold.BackColor = Color.Red
+                          main.pnlAndon.Visible = True
+                          main.lstAndonErrors.Items.Add("Quality Hold")
+                          main.lstAndonErrors.SelectedIndex = 0
+                      End Sub)
+            Assert.Equal(SystemColors.Control, Ui(main, Function() main.lblAndonQualityHold.BackColor))
+            Assert.False(Ui(main, Function() main.pnlAndon.Visible))
         End Using
     End Sub
 
