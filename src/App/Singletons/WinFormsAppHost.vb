@@ -159,14 +159,6 @@ Namespace Global.App.Singletons
             Public Shared MODULE_NAME As String = String.Empty
             Public Shared ReadOnly Revit As New RevitHost()
         End Class
-
-        ''' <summary>
-        ''' Stand-in for the CAD host program (Revit) the program can run inside: only the handle of
-        ''' its main window, which owns the program's windows there.
-        ''' </summary>
-        Friend NotInheritable Class RevitHost
-            Public RevitHandle As IntPtr = IntPtr.Zero
-        End Class
     End Class
 
 End Namespace
