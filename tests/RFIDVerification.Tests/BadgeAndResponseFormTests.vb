@@ -54,14 +54,6 @@ Public Class BadgeAndResponseFormTests
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Posts a key press (WM_KEYDOWN) to the control through Mono's window system.</summary>
-    Private Shared Sub Press(target As Control, key As Keys)
-        Dim xplat = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
-        Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        Dim post = xplat.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-        post.Invoke(Nothing, {target.Handle, [Enum].ToObject(msgType, &H100), New IntPtr(CInt(key)), IntPtr.Zero})
-    End Sub
-
     Private Shared Function Badge(requestType As String) As frmReadBadge
         Return New frmReadBadge With {.RequestType = requestType}
     End Function

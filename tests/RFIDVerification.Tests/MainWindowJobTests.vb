@@ -59,14 +59,6 @@ Public Class MainWindowJobTests
         Return p
     End Function
 
-    Private Shared Function OpenForms() As List(Of Form)
-        Try
-            Return Application.OpenForms.Cast(Of Form)().ToList()
-        Catch ex As InvalidOperationException
-            Return New List(Of Form)
-        End Try
-    End Function
-
     Private Shared Function Boxes() As List(Of Form)
         Return OpenForms().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
     End Function
@@ -108,14 +100,6 @@ Public Class MainWindowJobTests
     ''' <summary>Starts the step on the window's thread without waiting: it may open a dialog.</summary>
     Private Shared Sub Post(c As Control, [step] As Action)
         c.BeginInvoke([step])
-    End Sub
-
-    ''' <summary>Posts a key press (WM_KEYDOWN) to the control through Mono's window system.</summary>
-    Private Shared Sub Press(target As Control, key As Keys)
-        Dim xplat = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
-        Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        Dim postMessage = xplat.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-        target.Invoke(New MethodInvoker(Sub() postMessage.Invoke(Nothing, {target.Handle, [Enum].ToObject(msgType, &H100), New IntPtr(CInt(key)), IntPtr.Zero})))
     End Sub
 
     ''' <summary>

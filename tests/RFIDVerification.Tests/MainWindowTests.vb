@@ -12,15 +12,6 @@ End Class
 <Collection("Main window")>
 Public Class MainWindowTests
 
-    ''' <summary>The open windows, read from this thread while the program's thread runs.</summary>
-    Private Shared Function OpenForms() As List(Of Form)
-        Try
-            Return Application.OpenForms.Cast(Of Form)().ToList()
-        Catch ex As InvalidOperationException
-            Return New List(Of Form)
-        End Try
-    End Function
-
     <Fact>
     Public Sub ProgramOpensTheMainWindow()
         ' The splash screen runs a message loop on a thread of its own, which a test process shared
