@@ -584,25 +584,30 @@ Public Class App
         Try
             Configuration.Initialize()
         Catch ex As Exception
-            ' This cast holds because OnCreateDefaultProvider always returns a
-            ' ConfigurationFileConfigurationProvider(Of AppConfig). It needs Initialize to have
-            ' created the provider before it threw.
-            With CType(Configuration.Provider, Westwind.Utilities.Configuration.ConfigurationFileConfigurationProvider(Of AppConfig))
-                Dim configFile = .ConfigurationFile
-                ' The backup keeps the full original path and adds ".fault_" plus the date and a
-                ' 12-hour time with an AM/PM marker. The provider only reads ConfigurationFile, so
-                ' the backup is never loaded.
-                Dim newFile = String.Concat(Path.GetFullPath(configFile), String.Concat(".fault", "_", DateTime.Now.ToString("yyyy-MM-dd_hh-mm-ss-tt")))
-                ' The damaged file has to be moved before the second Initialize. Otherwise that
-                ' call reads the same file, throws again, and the exception escapes the shared
-                ' constructor. App then stays unusable for the life of the process.
-                File.Move(configFile, newFile)
-            End With
+            Try
+                ' This cast holds because OnCreateDefaultProvider always returns a
+                ' ConfigurationFileConfigurationProvider(Of AppConfig), once Initialize has
+                ' created the provider.
+                With CType(Configuration.Provider, Westwind.Utilities.Configuration.ConfigurationFileConfigurationProvider(Of AppConfig))
+                    Dim configFile = .ConfigurationFile
+                    ' The backup keeps the full original path and adds ".fault_" plus the date and
+                    ' a 12-hour time with an AM/PM marker. The provider only reads
+                    ' ConfigurationFile, so the backup is never loaded.
+                    Dim newFile = String.Concat(Path.GetFullPath(configFile), String.Concat(".fault", "_", DateTime.Now.ToString("yyyy-MM-dd_hh-mm-ss-tt")))
+                    ' The damaged file has to be moved before the second Initialize. Otherwise that
+                    ' call reads the same file and throws again.
+                    File.Move(configFile, newFile)
+                End With
 
-            ' A fresh instance starts again from SetDefaults, so nothing left half-read by the
-            ' failed load carries over.
-            Configuration = New AppConfig()
-            Configuration.Initialize()
+                ' A fresh instance starts again from SetDefaults, so nothing left half-read by the
+                ' failed load carries over.
+                Configuration = New AppConfig()
+                Configuration.Initialize()
+            Catch resetEx As Exception
+                ' No provider, or no file to move aside or read: the defaults stay in use, so the
+                ' exception does not escape the shared constructor and leave App unusable.
+                Configuration = New AppConfig()
+            End Try
 
             Log(LogLevel.Critical, "An error resulted in a reset of your AppConfiguration.
 Your original configuration file has been created with a .fault extension as a backup to your current settings.

@@ -40,10 +40,11 @@ Public Module Globals
 
         ' If the call fails, the span stays zero, so callers see the operator as just active.
         If GetLastInputInfo(LastInputInfo) Then
-            ' Both values count milliseconds since system start. Integer minus UInteger widens to
-            ' Long in Visual Basic, so the subtraction itself cannot overflow. Example: TickCount
-            ' 125000 and dwTime 120000 give 5000 ms, which is 5 seconds idle.
-            Returnedts = TimeSpan.FromMilliseconds(Environment.TickCount - LastInputInfo.dwTime)
+            ' Both values count milliseconds since system start and wrap at 32 bits (TickCount goes
+            ' negative after 24.9 days). Integer minus UInteger widens to Long in Visual Basic; the
+            ' mask keeps the 32-bit difference. Example: TickCount 125000 and dwTime 120000 give
+            ' 5000 ms, which is 5 seconds idle.
+            Returnedts = TimeSpan.FromMilliseconds((Environment.TickCount - LastInputInfo.dwTime) And &HFFFFFFFFL)
         End If
 
         Return Returnedts
@@ -59,7 +60,7 @@ Public Module Globals
         Dim lipi As New LASTINPUTINFO
         lipi.cbSize = Marshal.SizeOf(lipi)
         If GetLastInputInfo(lipi) Then
-            Return Date.Now.Subtract(TimeSpan.FromMilliseconds(Environment.TickCount - lipi.dwTime))
+            Return Date.Now.Subtract(TimeSpan.FromMilliseconds((Environment.TickCount - lipi.dwTime) And &HFFFFFFFFL))
         Else
             ' Nothing for a Date is Date.MinValue (year 1), so callers must test for that value
             ' rather than for a missing date.
@@ -161,9 +162,9 @@ Public Module Globals
 
         Dim mTableName As String = "CWS_TAG_INFORMATION" 'Default table name
 
-        ' The test table is used only when the setting compares equal to True. Any other value
-        ' keeps the live table.
-        If ((App.Configuration.AppSetting("UseTestTable", True)) = True) Then
+        ' The test table is used only when the setting compares equal to True. Any other value,
+        ' or no setting, keeps the live table.
+        If ((App.Configuration.AppSetting("UseTestTable", False)) = True) Then
             mTableName = "TEST_CWS_TAG_INFORMATION" 'Test table name
         End If
 

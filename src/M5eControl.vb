@@ -675,9 +675,8 @@ Public Class M5eControl
         Dim AckRecode As Boolean = mRecodeTagEvent.Reset()
         Dim AckFinishRecode As Boolean = mFinishRecodeTagEvent.Reset()
         ' The poll event is set only while continuous reading is active. In that case the state
-        ' returns to ReadingTag; otherwise this blocks the worker thread for up to 1.5 s and then
-        ' goes idle.
-        If (Not mPollReaderEvent.WaitOne(1500, False)) Then
+        ' returns to ReadingTag; otherwise it goes idle at once.
+        If (Not mPollReaderEvent.WaitOne(0, False)) Then
           mIsIdle = True
           SetState(CtrlState.Idle)
         Else
@@ -689,7 +688,7 @@ Public Class M5eControl
       Case CtrlEventId.KillTagStop
         Dim Timer As Boolean = mProcessTimeOutTimer.Change(Timeout.Infinite, Timeout.Infinite)
         Dim Ack As Boolean = mKillTagEvent.Reset()
-        If (Not mPollReaderEvent.WaitOne(1500, False)) Then
+        If (Not mPollReaderEvent.WaitOne(0, False)) Then
           mIsIdle = True
           SetState(CtrlState.Idle)
         Else
@@ -737,7 +736,7 @@ Public Class M5eControl
     ElseIf Not String.IsNullOrEmpty(mComPort) Then
       ErrorMsg = ConnectByComPort(mComPort, BaudRate)
     Else
-      ErrorMsg = ""
+      ErrorMsg = "No reader port or serial number is set"
     End If ' mComPort.isEmpty
 
     If Not String.IsNullOrEmpty(ErrorMsg) Then

@@ -55,9 +55,11 @@ Public Class RFIDTagManager
     Dim IsRemoved As Boolean = False
 
     Try
-      IsRemoved = _TagDictionary.Remove(TagId)
+      SyncLock _SyncObject
+        IsRemoved = _TagDictionary.Remove(TagId)
+      End SyncLock
     Catch ex As Exception
-      LogEvent(LogLevel.Warning, "Exception removing TagId [{0}].  Exception: {1}", ex.Message)
+      LogEvent(LogLevel.Warning, "Exception removing TagId [{0}].  Exception: {1}", TagId, ex.Message)
     End Try
 
     Return IsRemoved

@@ -25,9 +25,8 @@ Partial Public Class frmRFIDVerification
             lPrevVerifyDetailTable.Clear()
             _detailTableAdapter.FillByMstrIdent(lPrevVerifyDetailTable, RunID)
 
-            ' This succeeds only when the row count is greater than DEFAULT_ENABLE_VALUE, not
-            ' simply when it is above zero.
-            If lPrevVerifyDetailTable.Rows.Count > DBConstants.DEFAULT_ENABLE_VALUE Then
+            ' One detail row or more counts as a run with detail records.
+            If lPrevVerifyDetailTable.Rows.Count > DBConstants.DEFAULT_DISABLE_VALUE Then
                 lReturn = DBConstants.DEFAULT_SUCCEEDED
             End If
 

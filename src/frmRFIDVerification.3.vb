@@ -177,6 +177,7 @@ Partial Public Class frmRFIDVerification
           btnReadTagsStartStop.Enabled = False
         End If
 
+        btnPrint.Enabled = False
         If Not String.IsNullOrEmpty(_currentMasterRow.R1RN11) Then
           If Trim(_currentMasterRow.Status.ToString()) = "Complete" Then
             btnPrint.Enabled = True

@@ -67,12 +67,12 @@ Partial Public Class frmRFIDVerification
                     _coreClient.Start()
                 End If
 
-                ' A running reader that is disconnected or on a different port is given up to 5
-                ' seconds to stop. If it is still running after that, the port change below is not
-                ' applied.
+                ' A running reader that is disconnected or on a different port is stopped and given up
+                ' to 5 seconds to end. If it is still running after that, the port change below is
+                ' not applied.
                 If _readerControl.IsRunning Then
                     If Not IsReaderConnected OrElse _readerControl.SerialNumber <> App.Configuration.RG900_SerialNumber Then
-                        Dim readerStopped As Boolean = _readerControl.WaitForStop(5000)
+                        Dim readerStopped As Boolean = _readerControl.Shutdown(5000)
                     End If
                 End If
 
@@ -207,10 +207,10 @@ Partial Public Class frmRFIDVerification
                 Me.lblConnectionStatus.ForeColor = Color.White
                 If connected Then
                     state = M5eControl.CtrlState.Idle
-                    ShowReaderState(state)
                     Me.lblConnectionStatus.BackColor = Color.LimeGreen
                     Me.lblConnectionStatus.ForeColor = Color.Black
                 End If
+                ShowReaderState(state)
             End If
         Catch ex As Exception
             Logger.Log(Logger.LogLevel.Warn, "Failed to handle reader connection status change on {0}; {1}", Me.Name, ex.Message)

@@ -95,7 +95,7 @@ Partial Class frmRFIDVerification
 
             End If
         Catch ex As Exception
-            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {0}: {1}", Me.Name, ex.Message)
         End Try
     End Function
 
@@ -109,7 +109,7 @@ Partial Class frmRFIDVerification
                 HasDetailRecords = True
             End If
         Catch ex As Exception
-            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {0}: {1}", Me.Name, ex.Message)
         End Try
 
     End Function
@@ -119,7 +119,7 @@ Partial Class frmRFIDVerification
         Try
             Dim detailRows As Integer = _detailTableAdapter.FillByUniqueID(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
         Catch ex As Exception
-            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {1}: {0}", Me.Name, ex.Message)
+            NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {0}: {1}", Me.Name, ex.Message)
         End Try
 
     End Sub

@@ -9,8 +9,8 @@ Partial Public Class frmRFIDVerification
 
     ''' <summary>
     ''' Returns True only when the badge's detail row is deleted in the database and the master
-    ''' balance is written back. If no detail row has this RFID, rowDetail stays Nothing, the call
-    ''' below throws, and the Catch logs it and returns False.
+    ''' balance is written back. If no detail row has this RFID, nothing is deleted and the
+    ''' operator is told to quarantine the badge.
     ''' </summary>
     Private Function VerifyRunBadge(ByVal rfid As Long) As Boolean
         Dim bln As Boolean = False
@@ -26,9 +26,11 @@ Partial Public Class frmRFIDVerification
                 End If
             Next
 
-            rowDetail.BeginEdit()
-            rowDetail.Delete()
-            rowDetail.EndEdit()
+            If rowDetail IsNot Nothing Then
+                rowDetail.BeginEdit()
+                rowDetail.Delete()
+                rowDetail.EndEdit()
+            End If
 
             ' Update returns the number of rows written, so exactly one deleted row counts as a
             ' match. Any other count shows the "not on the order" message.
@@ -37,7 +39,7 @@ Partial Public Class frmRFIDVerification
                 ' {1} is the run's expected quantity.
                 lblStatus.Text = String.Format(lblStatus.Tag, DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _currentMasterRow.QtyNeeded)
 
-                My.Computer.Audio.Play(My.Resources.audError, AudioPlayMode.BackgroundLoop)
+                My.Computer.Audio.Play(My.Resources.Pass, AudioPlayMode.Background)
 
                 _currentMasterRow.BeginEdit()
                 ' Each matched badge lowers the balance by one, for example from 10 to 9.

@@ -198,9 +198,7 @@ Partial Class frmRFIDVerification
         Me.spRFIDVerification.Margin = New System.Windows.Forms.Padding(0, 0, 10, 0)
         Me.spRFIDVerification.Name = "spRFIDVerification"
         Me.spRFIDVerification.Size = New System.Drawing.Size(300, 31)
-        Me.spRFIDVerification.BorderStyle = CType((((System.Windows.Forms.Border3DStyle.Etched Or System.Windows.Forms.Border3DStyle.RaisedInner) _
-            Or System.Windows.Forms.Border3DStyle.SunkenOuter) _
-            Or System.Windows.Forms.Border3DStyle.Bump), System.Windows.Forms.Border3DStyle)
+        Me.spRFIDVerification.BorderStyle = System.Windows.Forms.Border3DStyle.Etched
         '
         'tsbLeft
         '

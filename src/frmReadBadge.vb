@@ -86,7 +86,12 @@ Public Class frmReadBadge
     Private Sub ReconnectScanner()
         Try
             ' Each call replaces _BadgeScanner with a fresh connection, and the handlers are
-            ' attached to that new instance.
+            ' attached to that new instance. A connection an earlier activation kept is dropped
+            ' first.
+            If _MiscScanner IsNot Nothing Then
+                UnregisterEventHandlers()
+                _BadgeScanner.Disconnect()
+            End If
             _BadgeScanner = ConnectBCScanner()
             RegisterEventHandlers()
 

@@ -73,7 +73,7 @@ Public Class frmUserResponse
         Try
             ' A blank or whitespace-only message leaves the label at its designer text, which is
             ' empty.
-            If Not String.IsNullOrEmpty(mMessage.Trim()) Then
+            If Not String.IsNullOrWhiteSpace(mMessage) Then
                 lblMessage.Text = mMessage
             End If
 

@@ -44,14 +44,15 @@ Namespace dsCWSSnapshotTableAdapters
             Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[RFIDP1L1] ([RFIDTagId], [Status], [OperatorId], [TestingOperat"& _ 
                 "orId], [SealingOperatorId], [WorkingActivityId], [StateChecked], [Reason], [Comme"& _ 
                 "nt], [Verified], [VerificationOperator], [VerificationMachine], [FreeIssueStatus"& _ 
-                "], [CWSRefNumber], [MachineId], [VerificationMandatory]) VALUES (@RFIDTagId, @St"& _ 
+                "], [CWSRefNumber], [MachineId], [VerificationMandatory]) OUTPUT INSERTED.ID, INS"& _ 
+                "ERTED.RFIDTagId, INSERTED.Status, INSERTED.OperatorId, INSERTED.TestingOperatorI"& _ 
+                "d, INSERTED.SealingOperatorId, INSERTED.WorkingActivityId, INSERTED.StateChecked"& _ 
+                ", INSERTED.Reason, INSERTED.Comment, INSERTED.Verified, INSERTED.VerificationOpe"& _ 
+                "rator, INSERTED.VerificationMachine, INSERTED.FreeIssueStatus, INSERTED.CWSRefNu"& _ 
+                "mber, INSERTED.MachineId, INSERTED.VerificationMandatory VALUES (@RFIDTagId, @St"& _ 
                 "atus, @OperatorId, @TestingOperatorId, @SealingOperatorId, @WorkingActivityId, @"& _ 
                 "StateChecked, @Reason, @Comment, @Verified, @VerificationOperator, @Verification"& _ 
-                "Machine, @FreeIssueStatus, @CWSRefNumber, @MachineId, @VerificationMandatory); S"& _ 
-                "ELECT ID, RFIDTagId, Status, OperatorId, TestingOperatorId, SealingOperatorId, W"& _ 
-                "orkingActivityId, StateChecked, Reason, Comment, Verified, VerificationOperator,"& _ 
-                " VerificationMachine, FreeIssueStatus, CWSRefNumber, MachineId, VerificationMand"& _ 
-                "atory FROM RFIDP1L1 WHERE (ID = @@IDENTITY)"
+                "Machine, @FreeIssueStatus, @CWSRefNumber, @MachineId, @VerificationMandatory)"
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RFIDTagId", Global.System.Data.SqlDbType.UniqueIdentifier, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "RFIDTagId", Global.System.Data.DataRowVersion.Current, False, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, False, Nothing, "", "", ""))

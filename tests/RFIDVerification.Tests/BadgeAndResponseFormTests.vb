@@ -164,11 +164,15 @@ Public Class BadgeAndResponseFormTests
         Environment.SetEnvironmentVariable("NORTHERNAPEX_SCANNER", scans)
         Globals.mEmployeeNbr = ""
         Try
+            Dim first As NorthernApex.Zebra.BarcodeEngine.BarcodeEngine = Nothing
             Using f = Badge("IDU_LOGON")
-                Dim boxes = Play(f, Sub() Activate(f), Sub() File.AppendAllText(scans, "654321" & vbLf))
+                ' Activated again, the form drops the connection it made before.
+                Dim boxes = Play(f, Sub() Activate(f), Sub() first = f.BCScanner, Sub() Activate(f),
+                                 Sub() File.AppendAllText(scans, "654321" & vbLf))
                 Assert.Empty(boxes)
                 Assert.Equal("654321", f.txtBadgeNumber.Text)
             End Using
+            Assert.False(first.IsScannerConnected(1))
             Assert.Equal("654321", Globals.mEmployeeNbr)
         Finally
             Environment.SetEnvironmentVariable("NORTHERNAPEX_SCANNER", Nothing)

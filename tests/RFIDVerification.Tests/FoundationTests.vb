@@ -68,6 +68,11 @@ Public Class ConfigurationTests
             IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace("""77""", """not a number"""))
             Return App.Configuration.StationName & "|" & file
         End Function
+
+        Public Function LoadWithoutASettingsFolder(Blocked As String) As String
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Blocked)
+            Return App.Configuration.StationName
+        End Function
     End Class
 
     <Fact>
@@ -81,6 +86,21 @@ Public Class ConfigurationTests
             Assert.NotEmpty(IO.Directory.GetFiles(folder, "RFIDVerification.xml.fault_*"))
         Finally
             AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DefaultsAreLoadedWhenTheSettingsFolderCannotBeMade()
+        Dim configHome = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Dim notAFolder = IO.Path.GetTempFileName()
+        Dim domain = AppDomain.CreateDomain("no-folder", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            Dim probe = CType(domain.CreateInstanceAndUnwrap(GetType(RecoveryProbe).Assembly.FullName, GetType(RecoveryProbe).FullName), RecoveryProbe)
+            Assert.Equal("Verification Station 1", probe.LoadWithoutASettingsFolder(IO.Path.Combine(notAFolder, "config")))
+        Finally
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", configHome)
+            AppDomain.Unload(domain)
+            IO.File.Delete(notAFolder)
         End Try
     End Sub
 End Class
@@ -106,6 +126,11 @@ Public Class ConnectionStringTests
         Assert.Equal("CabDb", secondary.InitialCatalog)
         Assert.True(secondary.IntegratedSecurity)
         Assert.Equal("", secondary.UserID)
+    End Sub
+
+    <Fact>
+    Public Sub WithNoTestTableSettingTheLiveTableIsUsed()
+        Assert.Equal("CWS_TAG_INFORMATION", Globals.GetTableName())
     End Sub
 
     <Fact>

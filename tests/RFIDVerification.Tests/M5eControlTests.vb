@@ -86,6 +86,12 @@ Public Class M5eControlReadingTests
             Assert.False(rig.Connections.Last())
             Assert.Equal({M5eControl.CtrlState.Initializing, M5eControl.CtrlState.Idle, M5eControl.CtrlState.Stopped}, rig.States.ToArray())
         End Using
+        ' With neither a port nor a serial number the reader is reported faulted.
+        Using rig As New ReaderRig()
+            rig.Control.Start()
+            Assert.Equal(M5eControl.CtrlState.Initializing, ReaderRig.Take(rig.States))
+            Assert.Equal(M5eControl.CtrlState.Faulted, ReaderRig.Take(rig.States))
+        End Using
     End Sub
 
     <Fact>
@@ -129,6 +135,8 @@ Public Class M5eControlWriteTests
     Public Sub WritesAndRewritesTheOneTagInTheField()
         Using rig As New ReaderRig("300833B2DDD9014000000001", "300833B2DDD9014000000002")
             rig.Connect(BySerialNumber:=True)
+            ' A stop while not reading is acknowledged within the caller's wait.
+            Assert.True(rig.Control.StopWriteTagWithWait())
             Dim written As UShort() = {&HAC03, &H120, &H1234, &H304, &H0, &H65}
 
             rig.Control.StartWriteTag(3000, written)
@@ -160,6 +168,7 @@ Public Class M5eControlKillTests
         Const TAG As String = "E2000017221101441890ABCD"
         Using rig As New ReaderRig(TAG)
             rig.Connect()
+            Assert.True(rig.Control.StopKillTagWithWait())
 
             rig.Control.StartKillTag(3000, "E200001722110144189000FF")
             Dim refused = ReaderRig.Take(rig.Kills)

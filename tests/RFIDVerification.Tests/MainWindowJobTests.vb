@@ -149,6 +149,19 @@ Public Class MainWindowJobTests
                 WaitFor(Function() Ui(main, Function() main.tsOperator.Text) = "Operator: 123456")
                 Assert.True(Ui(main, Function() main.btnLogout.Enabled))
 
+                ' Print is offered for a complete run only, and withdrawn for the next run.
+                Dim printFor = Function(status As String) Ui(main,
+                    Function()
+                        Dim row = main.DsCWSSnapshot1.RunVerifyMaster.NewRunVerifyMasterRow()
+                        row.R1RN11 = "R1001" : row.Status = status
+                        GetType(frmRFIDVerification).GetField("_currentMasterRow", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, row)
+                        GetType(frmRFIDVerification).GetMethod("UpdateControlStates", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, Type.EmptyTypes, Nothing).Invoke(main, Nothing)
+                        Return main.btnPrint.Enabled
+                    End Function)
+                Assert.True(printFor("Complete"))
+                Assert.False(printFor("OPEN"))
+                Run(main, Sub() GetType(frmRFIDVerification).GetField("_currentMasterRow", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, Nothing))
+
                 ' Logout signs the operator out and asks for the next one.
                 Post(main, Sub() main.btnLogout.PerformClick())
                 badge = BadgeDialog()

@@ -5,8 +5,8 @@ Imports System.Threading
 Namespace NorthernApex.Threading
 
     ''' <summary>
-    ''' Runs ThreadMain on a background thread. Shutdown and WaitForStop set ThreadKillEvent and
-    ''' wait for the thread to end; Start may be called again after it has stopped.
+    ''' Runs ThreadMain on a background thread. Shutdown sets ThreadKillEvent and waits for the
+    ''' thread to end; WaitForStop only waits. Start may be called again after it has stopped.
     ''' </summary>
     Public MustInherit Class ThreadManager
         Protected ReadOnly ThreadKillEvent As New ManualResetEvent(False)
@@ -43,13 +43,14 @@ Namespace NorthernApex.Threading
         ''' <summary>Asks the thread to stop and waits up to Timeout_ms; True once it has ended.</summary>
         Public Function Shutdown(Optional Timeout_ms As Integer = Timeout.Infinite) As Boolean
             ThreadKillEvent.Set()
+            Return WaitForStop(Timeout_ms)
+        End Function
+
+        ''' <summary>Waits up to Timeout_ms for the thread to end; True once it has ended.</summary>
+        Public Function WaitForStop(Timeout_ms As Integer) As Boolean
             Dim worker = _thread
             If worker Is Nothing OrElse worker Is Thread.CurrentThread Then Return True
             Return worker.Join(Timeout_ms)
-        End Function
-
-        Public Function WaitForStop(Timeout_ms As Integer) As Boolean
-            Return Shutdown(Timeout_ms)
         End Function
 
         Private Sub Run()
