@@ -67,9 +67,9 @@ Partial Public Class frmRFIDVerification
                     _coreClient.Start()
                 End If
 
-                ' A running reader that is disconnected or on a different port is stopped and given up
-                ' to 5 seconds to end. If it is still running after that, the port change below is
-                ' not applied.
+                ' A running reader that is disconnected or on a different port is stopped and
+                ' given up to 5 seconds to end. If it is still running after that, the port change
+                ' below is not applied.
                 If _readerControl.IsRunning Then
                     If Not IsReaderConnected OrElse _readerControl.SerialNumber <> App.Configuration.RG900_SerialNumber Then
                         Dim readerStopped As Boolean = _readerControl.Shutdown(5000)
