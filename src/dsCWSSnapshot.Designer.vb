@@ -233,7 +233,7 @@ Partial Public Class dsCWSSnapshot
         Me.tableRFIDP1L1 = CType(MyBase.Tables("RFIDP1L1"),RFIDP1L1DataTable)
         If (initTable = true) Then
             If (Not (Me.tableRFIDP1L1) Is Nothing) Then
-                Me.tableRFIDP1L1.InitializeColumns2
+                Me.tableRFIDP1L1.InitVars
             End If
         End If
         Me.tableRunVerifyMaster = CType(MyBase.Tables("RunVerifyMaster"),RunVerifyMasterDataTable)
@@ -251,7 +251,7 @@ Partial Public Class dsCWSSnapshot
         Me.tableRFIDP3L1 = CType(MyBase.Tables("RFIDP3L1"),RFIDP3L1DataTable)
         If (initTable = true) Then
             If (Not (Me.tableRFIDP3L1) Is Nothing) Then
-                Me.tableRFIDP3L1.InitColumns
+                Me.tableRFIDP3L1.InitVars
             End If
         End If
     End Sub

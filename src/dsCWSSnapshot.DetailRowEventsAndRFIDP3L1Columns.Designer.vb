@@ -164,7 +164,7 @@ Partial Public Class dsCWSSnapshot
             MyBase.New
             Me.TableName = "RFIDP3L1"
             Me.BeginInit
-            Me.InitSchema
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -190,7 +190,7 @@ Partial Public Class dsCWSSnapshot
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

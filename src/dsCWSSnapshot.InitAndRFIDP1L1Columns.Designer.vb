@@ -156,7 +156,7 @@ Partial Public Class dsCWSSnapshot
             MyBase.New
             Me.TableName = "RFIDP1L1"
             Me.BeginInit
-            Me.InitializeColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -182,7 +182,7 @@ Partial Public Class dsCWSSnapshot
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitializeColumns2
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -9,7 +9,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitializeColumns()
+        Private Sub InitClass()
             Me.columnR1WH = New Global.System.Data.DataColumn("R1WH", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnR1WH)
             Me.columnR1RN11 = New Global.System.Data.DataColumn("R1RN11", GetType(String), Nothing, Global.System.Data.MappingType.Element)

@@ -52,7 +52,7 @@ Partial Public Class dsCWSSnapshot
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As RFIDP1L1DataTable = CType(MyBase.Clone,RFIDP1L1DataTable)
-            cln.InitializeColumns2
+            cln.InitVars
             Return cln
         End Function
         
@@ -64,7 +64,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitializeColumns2()
+        Friend Sub InitVars()
             Me.columnR1WH = MyBase.Columns("R1WH")
             Me.columnR1RN11 = MyBase.Columns("R1RN11")
             Me.columnR1ONLL = MyBase.Columns("R1ONLL")

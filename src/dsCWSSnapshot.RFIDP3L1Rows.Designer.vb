@@ -36,7 +36,7 @@ Partial Public Class dsCWSSnapshot
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As RFIDP3L1DataTable = CType(MyBase.Clone,RFIDP3L1DataTable)
-            cln.InitColumns
+            cln.InitVars
             Return cln
         End Function
         
@@ -48,7 +48,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitColumns()
+        Friend Sub InitVars()
             Me.columnWH = MyBase.Columns("WH")
             Me.columnRunNumber = MyBase.Columns("RunNumber")
             Me.columnCreateDate = MyBase.Columns("CreateDate")
@@ -61,7 +61,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitSchema()
+        Private Sub InitClass()
             Me.columnWH = New Global.System.Data.DataColumn("WH", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnWH)
             Me.columnRunNumber = New Global.System.Data.DataColumn("RunNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)

@@ -33,7 +33,7 @@ Namespace dsCWSSnapshotTableAdapters
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
-                    Me.InitializeCommand
+                    Me.InitAdapter
                 End If
                 Return Me._adapter
             End Get
@@ -102,7 +102,7 @@ Namespace dsCWSSnapshotTableAdapters
         Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
             Get
                 If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommands
+                    Me.InitCommandCollection
                 End If
                 Return Me._commandCollection
             End Get

@@ -17,7 +17,7 @@ Namespace dsCWSSnapshotTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitCommands()
+        Private Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(EmbeddedResourceReader.ReadInt32(3344) - 1) {}
             Me._commandCollection(EmbeddedResourceReader.ReadInt32(3348)) = SingletonHolder0382.Resolve()
             DefaultInstanceHolder013.Invoke(Me._commandCollection(EmbeddedResourceReader.ReadInt32(3352)), Me.Connection)

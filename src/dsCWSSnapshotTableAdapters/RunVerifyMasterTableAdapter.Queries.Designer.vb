@@ -17,7 +17,7 @@ Namespace dsCWSSnapshotTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitCommands()
+        Private Sub InitCommandCollection()
             Me._commands = New Global.System.Data.SqlClient.SqlCommand(EmbeddedResourceReader.ReadInt32(6764) - 1) {}
             Me._commands(EmbeddedResourceReader.ReadInt32(6768)) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commands(EmbeddedResourceReader.ReadInt32(6772)).Connection = Me.Connection
