@@ -53,7 +53,7 @@ Partial Public Class frmRFIDVerification
             End If
 
             ' -- Setup New SQL Connection
-            Dim sqlConn As SqlClient.SqlConnection = Globals.GetConnection(Globals.GetPrimaryConnectionString())
+            Globals.GetConnection(Globals.GetPrimaryConnectionString())
 
             '-- Load Launch Window Size 
             RestoreWindowState()
@@ -141,8 +141,8 @@ Partial Public Class frmRFIDVerification
             ' The current run is saved offline only when it has a run number and the record count
             ' for it is zero.
             If _currentMasterRow IsNot Nothing Then
-                If Not DataAdapterFunctions.IsBlank(_currentMasterRow.R1RN11.ToString) Then
-                    If CWSSnapshotFunctions.RunVerifyMaster_GetRecordCount(Trim(_currentMasterRow.R1RN11.ToString), CompressedStringTable.ReadString(36832), EmbeddedResourceReader.ReadInt32(18912) <> 0) = 0 Then
+                If Not DataAdapterFunctions.IsBlank(_currentMasterRow.R1RN11) Then
+                    If CWSSnapshotFunctions.RunVerifyMaster_GetRecordCount(Trim(_currentMasterRow.R1RN11), CompressedStringTable.ReadString(36832), EmbeddedResourceReader.ReadInt32(18912) <> 0) = 0 Then
                         SaveVerificationOffline()
                     End If
                 End If
@@ -150,9 +150,9 @@ Partial Public Class frmRFIDVerification
 
             ' The scanner is closed and disposed only when it was connected at start.
             If _connectOnStart Then
-                Dim closed As Boolean = _barcodeEngine.CloseScanner(_scanner.ScannerID)
+                _barcodeEngine.CloseScanner(_scanner.ScannerID)
                 _barcodeEngine.Dispose()
-                SubscribeScannerEventsLegacy()
+                UnsubscribeScannerEvents()
                 _barcodeEngine = Nothing
                 _scanner = Nothing
             End If

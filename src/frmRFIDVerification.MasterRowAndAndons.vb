@@ -59,8 +59,8 @@ Partial Public Class frmRFIDVerification
                 If _currentMasterRow.IsBadScansNull Then
                     _currentMasterRow.BadScans = DBConstants.DEFAULT_ENABLE_VALUE
                 Else
-                    _currentMasterRow.BadScans = CInt(_currentMasterRow.BadScans +
-                        DBConstants.DEFAULT_ENABLE_VALUE)
+                    _currentMasterRow.BadScans = _currentMasterRow.BadScans +
+                        DBConstants.DEFAULT_ENABLE_VALUE
                 End If
 
 #If DEBUG Then
@@ -90,11 +90,11 @@ Partial Public Class frmRFIDVerification
 
     Private Sub ReadEmployeeBadge()
         Try
-            ' Pending work orders are flushed, with the legacy handlers attached, before the badge
+            ' Pending work orders are flushed, with the scanner's handlers detached, before the badge
             ' dialog uses the scanner.
             If Not _barcodeEngine Is Nothing Then
                 If _barcodeEngine.WorkOrderQueue.Count > DBConstants.DEFAULT_DISABLE_VALUE Then
-                    SubscribeScannerEventsLegacy()
+                    UnsubscribeScannerEvents()
                     _barcodeEngine.Flush()
                 End If
             End If
@@ -194,9 +194,9 @@ Partial Public Class frmRFIDVerification
     Private Sub ResetControlStates()
         lblStatus.Text = ""
         ' The serial, work order and part labels keep their trimmed text instead of being cleared.
-        lblSerialNbr.Text = lblSerialNbr.Text.Trim() & ""
-        lblWorkOrder.Text = lblWorkOrder.Text.Trim() & ""
-        lblPartNbr.Text = lblPartNbr.Text.Trim() & "" & ""
+        lblSerialNbr.Text = lblSerialNbr.Text.Trim()
+        lblWorkOrder.Text = lblWorkOrder.Text.Trim()
+        lblPartNbr.Text = lblPartNbr.Text.Trim()
         lblErrorMessage.Text = String.Empty
 
         lblAndonNoShipDocs.ForeColor = SystemColors.ControlText

@@ -35,7 +35,7 @@ Partial Public Class frmRFIDVerification
             Dim loggingInterval As Integer = App.Configuration.InputLevelLoggingInterval
             Using theFrmOptions As New frmOptions(_readerControl, _runMode <> RunModes.Idle)
                 Dim previousDisplayMode As Boolean = App.Configuration.UseAlternateToolUI
-                Dim res As DialogResult = theFrmOptions.ShowDialog()
+                theFrmOptions.ShowDialog()
 
                 If previousDisplayMode <> App.Configuration.UseAlternateToolUI Then
                     SetApplicationMode()
@@ -59,7 +59,7 @@ Partial Public Class frmRFIDVerification
                             _coreClient.StopClient(True, True, True)
                             ' Waits up to 5 seconds for the old client to stop before it is
                             ' replaced.
-                            Dim clientStopped As Boolean = _coreClient.WaitForStop(5000)
+                            _coreClient.WaitForStop(5000)
                         End If
                     End If
                     _coreClient = Nothing
@@ -72,7 +72,7 @@ Partial Public Class frmRFIDVerification
                 ' below is not applied.
                 If _readerControl.IsRunning Then
                     If Not IsReaderConnected OrElse _readerControl.SerialNumber <> App.Configuration.RG900_SerialNumber Then
-                        Dim readerStopped As Boolean = _readerControl.Shutdown(5000)
+                        _readerControl.Shutdown(5000)
                     End If
                 End If
 
@@ -100,9 +100,7 @@ Partial Public Class frmRFIDVerification
     Private Sub ShowOpenRuns(sender As Object, e As EventArgs) Handles mnuOpenRuns.Click
         Try
             Using selectFrom As New frmOpenRuns
-
-                Dim dialogRes As DialogResult = selectFrom.ShowDialog()
-
+                selectFrom.ShowDialog()
             End Using
         Catch ex As Exception
             Logger.Log(Logger.LogLevel.Error, "Failed to handle open runs button click event; {0}; {1}", Me.Name, ex.Message)
@@ -195,7 +193,7 @@ Partial Public Class frmRFIDVerification
             ' Reader events can arrive off the UI thread, so the call is re-posted to the UI
             ' thread with the same argument.
             If Me.InvokeRequired Then
-                Dim result As IAsyncResult = Me.BeginInvoke(New M5eControl.ConnectionStatusChangedDelegate(AddressOf OnConnectionStatusChanged), New Object() {connected})
+                Me.BeginInvoke(New M5eControl.ConnectionStatusChangedDelegate(AddressOf OnConnectionStatusChanged), New Object() {connected})
             Else
                 UpdateControlStates()
                 UpdateStatusDisplay()

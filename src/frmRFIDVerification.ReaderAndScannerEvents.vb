@@ -95,7 +95,7 @@ Partial Public Class frmRFIDVerification
                 ' Scanner Change
                 _connectOnStart = blConnected
 
-                Dim blScannerConnected As Boolean = _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
+                _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
 
                 ' RefreshScannerStatus reads _connectOnStart, so it must be set before this call.
                 Me.UpdateControlStates()

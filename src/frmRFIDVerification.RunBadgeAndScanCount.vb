@@ -13,7 +13,7 @@ Partial Public Class frmRFIDVerification
     ''' operator is told to quarantine the badge.
     ''' </summary>
     Private Function VerifyRunBadge(ByVal rfid As Long) As Boolean
-        Dim bln As Boolean = False
+        Dim verified As Boolean = False
         Dim rowDetail As dsCWSSnapshot.RunVerifyDetailRow
         Try
             rowDetail = Nothing
@@ -49,26 +49,26 @@ Partial Public Class frmRFIDVerification
                 ' The balance change is accepted locally only after the database reports one row
                 ' written. On failure the edited row stays modified.
                 If _masterTableAdapter.Update(_currentMasterRow) <> 1 Then
-                    Dim dr1 As MsgBoxResult = MsgBox("Balance Update Failure!", MsgBoxStyle.Critical, "RFID Verification")
+                    MsgBox("Balance Update Failure!", MsgBoxStyle.Critical, "RFID Verification")
                 Else
                     DsCWSSnapshot1.RunVerifyMaster.AcceptChanges()
-                    bln = True
+                    verified = True
                 End If
             Else
-                Dim dr As MsgBoxResult = MsgBox("This item is not on the order." & vbCrLf &
-                                                "Please place this badge in the quarantine rack and notify your supervisor.",
-                                                MsgBoxStyle.Critical, "RFID Verification")
+                MsgBox("This item is not on the order." & vbCrLf &
+                       "Please place this badge in the quarantine rack and notify your supervisor.",
+                       MsgBoxStyle.Critical, "RFID Verification")
             End If
         Catch ex As Exception
             Logger.Log(Logger.LogLevel.Error, "{0}.VerifyRunBadge ex: {1}", Me.Name, ex.Message)
         End Try
-        Return bln
+        Return verified
     End Function
 
     ''' <summary>
     ''' Each call swaps the indicator between red and yellow, so repeated calls make it blink.
     ''' </summary>
-    Private Sub UpdateControlStates(ByVal sender As Object, ByVal e As EventArgs) Handles tmrInventoryColorUpdate.Tick
+    Private Sub BlinkReadIndicator(ByVal sender As Object, ByVal e As EventArgs) Handles tmrInventoryColorUpdate.Tick
         If lblReadIndicator.BackColor = Color.Red Then
             lblReadIndicator.BackColor = Color.Yellow
             lblReadIndicator.ForeColor = Color.Black
@@ -78,7 +78,7 @@ Partial Public Class frmRFIDVerification
         lblReadIndicator.ForeColor = Color.White
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles tmrReadBadge.Tick
+    Private Sub OnReadBadgeTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrReadBadge.Tick
         ' One prompt each time the timer is started; left running it would open another badge
         ' dialog on every tick, over the one still open.
         tmrReadBadge.Stop()
@@ -107,7 +107,7 @@ Partial Public Class frmRFIDVerification
                 If _barcodeEngine.Scanners.Count > 1 Then
                     _barcodeEngine.ResetScanner(_scanner.ScannerId)
                     _barcodeEngine.prepareForScanning()
-                    SubscribeScannerEventsLegacy()
+                    UnsubscribeScannerEvents()
                 End If
             End If
 

@@ -90,12 +90,12 @@ Partial Public Class frmRFIDVerification
                     Next
 
                     .EndEdit()
-                    ' Detail rows are written before the master row, and the count returned here
-                    ' is replaced by the master update count without being checked.
-                    Dim iUpdateCount As Integer = Me._detailTableAdapter.Update(Me.DsCWSSnapshot1.RunVerifyDetail)
+                    ' Detail rows are written before the master row, and neither count returned
+                    ' is checked.
+                    Me._detailTableAdapter.Update(Me.DsCWSSnapshot1.RunVerifyDetail)
 
                     'save using the data adaptor
-                    iUpdateCount = Me._masterTableAdapter.Update(_currentMasterRow)
+                    Me._masterTableAdapter.Update(_currentMasterRow)
 
                     'reload the saved master record
                     Me._masterTableAdapter.FillByIdent(Me.DsCWSSnapshot1.RunVerifyMaster, _currentMasterRow.Ident)
@@ -119,7 +119,7 @@ Partial Public Class frmRFIDVerification
 
     End Sub
 
-    Private Sub OnReaderEnabledChanged(sender As Object,
+    Private Sub OnReaderEnableClick(sender As Object,
                                        e As EventArgs) Handles btnReaderEnable.Click
         Try
             _autoResetEnabled = True
@@ -178,7 +178,7 @@ Partial Public Class frmRFIDVerification
             If Me.btnMenu.Enabled Then ShowDropDownMenu(Nothing, Nothing)
         End If
         If e.KeyCode = Keys.F10 Then
-            If Me.btnReaderEnable.Enabled Then OnReaderEnabledChanged(Nothing, Nothing)
+            If Me.btnReaderEnable.Enabled Then OnReaderEnableClick(Nothing, Nothing)
         End If
     End Sub
 

@@ -21,18 +21,18 @@ Partial Public Class frmRFIDVerification
       ' when none is found.
       SubscribeScannerEvents()
 
-      Dim scIndex As Integer = _barcodeEngine.getScannerCount()
+      _barcodeEngine.getScannerCount()
 
       If _barcodeEngine.Scanners.Count >= 1 Then
         _scanner = _barcodeEngine.Scanners(0)
 
         _usbHostMode = USBHostMode.SNAPI
         _barcodeEngine.Connect(_scanner.ScannerID, _usbHostMode, True, False)
-        Dim connected As Boolean = _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
+        _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
       Else
         ' Detaches the handlers attached above, so the closed engine holds no references to this
         ' form.
-        SubscribeScannerEventsLegacy()
+        UnsubscribeScannerEvents()
         _barcodeEngine.Disconnect()
       End If
 
@@ -46,7 +46,7 @@ Partial Public Class frmRFIDVerification
     AddHandler _barcodeEngine.BarcodeRead, AddressOf OnBarcodeRead
   End Sub
 
-  Private Sub SubscribeScannerEventsLegacy()
+  Private Sub UnsubscribeScannerEvents()
     RemoveHandler _barcodeEngine.ScannerConnectionChange, AddressOf OnScannerConnectionChanged
     RemoveHandler _barcodeEngine.BarcodeRead, AddressOf OnBarcodeRead
   End Sub
@@ -65,9 +65,9 @@ Partial Public Class frmRFIDVerification
   Protected Sub SaveWindowState()
     Try
       If (Me.WindowState = FormWindowState.Normal) Then
-        App.Configuration.Location = (Me.Location)
+        App.Configuration.Location = Me.Location
       Else
-        App.Configuration.Location = (Me.RestoreBounds.Location)
+        App.Configuration.Location = Me.RestoreBounds.Location
       End If
 
       App.Configuration.WindowState = Me.WindowState
@@ -107,7 +107,7 @@ Partial Public Class frmRFIDVerification
           If Security.EncryptStringSHA256(fPassword.txtPassword.Text) = cPWRequired Then
             passwordCorrect = True
           Else
-            Dim answer As DialogResult = MessageBox.Show("The password entered is incorrect. Please try again or see your supervisor.", "Incorrect Password.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("The password entered is incorrect. Please try again or see your supervisor.", "Incorrect Password.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
           End If
         End If
       End Using
@@ -179,7 +179,7 @@ Partial Public Class frmRFIDVerification
 
         btnPrint.Enabled = False
         If Not String.IsNullOrEmpty(_currentMasterRow.R1RN11) Then
-          If Trim(_currentMasterRow.Status.ToString()) = "Complete" Then
+          If Trim(_currentMasterRow.Status) = "Complete" Then
             btnPrint.Enabled = True
           End If
         End If

@@ -28,7 +28,7 @@ Partial Class frmRFIDVerification
                 lblTagPreviouslyRead.BackColor = Color.Red
                 lblTagPreviouslyRead.ForeColor = Color.White
 
-                Dim ReturnPass As Boolean = VerifyMasterRow()
+                VerifyMasterRow()
 
                 _andonError = AndonError.TagReRead
 
@@ -51,7 +51,7 @@ Partial Class frmRFIDVerification
                 EpcDetailRow.MstrIdent = _currentMasterRow.Ident
                 EpcDetailRow.ReturnNote = _currentMasterRow.R1RN11
                 EpcDetailRow.ItemNumber = _currentMasterRow.R1BTPN
-                EpcDetailRow.StationID = CByte(tag.Antenna)
+                EpcDetailRow.StationID = tag.Antenna
                 EpcDetailRow.TagID = tag.EPC.Trim
                 EpcDetailRow.ProcCode = CByte(tag.Status)
                 EpcDetailRow.PlantCode = tag.Plant
@@ -75,7 +75,7 @@ Partial Class frmRFIDVerification
 
                     ' lblCount.Tag holds the format string. With 5 loaded detail rows and a
                     ' TagCount of 20, {0} becomes "5" and {1} becomes "20".
-                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count.ToString, _currentMasterRow.QtyNeeded.ToString)
+                    lblCount.Text = String.Format(lblCount.Tag, Me.DsCWSSnapshot1.RunVerifyDetail.Rows.Count, _currentMasterRow.QtyNeeded)
 
                     ' Background playback keeps the chime from blocking the next scan.
                     My.Computer.Audio.Play(My.Resources.Pass, AudioPlayMode.Background)
@@ -87,7 +87,7 @@ Partial Class frmRFIDVerification
                     _currentMasterRow.EndEdit()
 
                     If _masterTableAdapter.Update(_currentMasterRow) <> 1 Then
-                        Dim result As MsgBoxResult = MsgBox("Error updating verification run", MsgBoxStyle.Critical, "Error")
+                        MsgBox("Error updating verification run", MsgBoxStyle.Critical, "Error")
                     Else
                         VerifyTagRecord = True
                     End If
@@ -117,7 +117,7 @@ Partial Class frmRFIDVerification
 
     Private Sub FillDetailRows(ByVal tag As NorthernApex.CabineTRACK.AWC.IAWCTag)
         Try
-            Dim detailRows As Integer = _detailTableAdapter.FillByUniqueID(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
+            _detailTableAdapter.FillByUniqueID(Me.DsCWSSnapshot1.RunVerifyDetail, CLng(tag.SerialNumber))
         Catch ex As Exception
             NorthernApex.Logger.Write(NorthernApex.Logger.LogLevel.Error, "Error in {0}: {1}", Me.Name, ex.Message)
         End Try

@@ -13,7 +13,7 @@ Partial Public Class frmRFIDVerification
 
             ' With no master row loaded, the check is skipped and the result is still saved.
             If (Not _currentMasterRow Is Nothing) AndAlso Not ValidResultIsAcceptable(_currentMasterRow) Then
-                Dim lngResult As MsgBoxResult = MsgBox(My.Resources.MessageNoVerification, MsgBoxStyle.Exclamation)
+                MsgBox(My.Resources.MessageNoVerification, MsgBoxStyle.Exclamation)
                 ' Nothing is saved and the window stays open.
                 Exit Sub
             End If

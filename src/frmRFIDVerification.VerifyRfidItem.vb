@@ -40,18 +40,18 @@ Partial Public Class frmRFIDVerification
                 ' untouched.
                 If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                     _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)
-                    Dim tempStr As String = ""
+                    Dim operatorNumber As String = ""
 
                     ' Empty when there is no reader or no logged-in user. After Trim this matches
                     ' only a run whose UserID is blank.
                     If _readerControl IsNot Nothing AndAlso Not String.IsNullOrEmpty(Globals.mEmployeeNbr) Then
-                        tempStr = Globals.mEmployeeNbr
+                        operatorNumber = Globals.mEmployeeNbr
                     End If
 
                     If UCase(Trim(_currentMasterRow.Status)) = "OPEN" Then
                         ' An OPEN run with a null UserID is not moved to VERIFYING here.
                         If Not _currentMasterRow.IsOpenedByNull() Then
-                            If Trim(tempStr) <> Trim(_currentMasterRow.OpenedBy) Then
+                            If Trim(operatorNumber) <> Trim(_currentMasterRow.OpenedBy) Then
                                 ' the run is already being verified by another user
                                 DsCWSSnapshot1.RunVerifyMaster.Clear()
                                 _currentMasterRow = Nothing

@@ -24,7 +24,7 @@ Partial Public Class frmRFIDVerification
 
             If tags.Count > 1 Then
 
-                lblApresTagRead.Text = "Total: " & tags.Count.ToString()
+                lblApresTagRead.Text = "Total: " & tags.Count
                 lblVerificationStatus.Text = "Multiple Tags in Field"
                 lblMultipleTags.BackColor = Color.Black
                 lblMultipleTags.ForeColor = Color.White
@@ -35,7 +35,7 @@ Partial Public Class frmRFIDVerification
 
                     ' TryCast gives Nothing for non-AWC data. Such tags are listed by their EPC
                     ' text in the first column only.
-                    Dim zebraTag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(pTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
+                    Dim awcTag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(pTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
 
                     If Me._lastListItem IsNot Nothing Then
 
@@ -43,9 +43,9 @@ Partial Public Class frmRFIDVerification
 
                     End If
 
-                    If zebraTag IsNot Nothing Then
+                    If awcTag IsNot Nothing Then
 
-                        Me._lastListItem = New ListViewItem(New String() {zebraTag.EPC_WMNumber, "", zebraTag.AWC})
+                        Me._lastListItem = New ListViewItem(New String() {awcTag.EPC_WMNumber, "", awcTag.AWC})
 
                     Else
 
@@ -56,7 +56,7 @@ Partial Public Class frmRFIDVerification
                     If Me._lastListItem IsNot Nothing Then
 
                         ' add listview item
-                        Dim addedItem As ListViewItem = lvMultiTags.Items.Add(Me._lastListItem)
+                        lvMultiTags.Items.Add(Me._lastListItem)
 
                     End If
 
@@ -65,10 +65,10 @@ Partial Public Class frmRFIDVerification
                     Dim tObs As TagObservation = TagObservation.CreateObservation(advantIDHelper.registerManager(), pTag.EPCData.ToString(), App.Configuration.StationName, 1, 0, TagObservation.ObservationType.RAILCAR)
 
                     If tObs IsNot Nothing Then
-                        Dim sent As Boolean = Me._coreClient.SendSecureObservation(tObs)
+                        Me._coreClient.SendSecureObservation(tObs)
                     End If
 
-                    Dim verified As Boolean = VerifyMasterRow()
+                    VerifyMasterRow()
 
                 Next
 
@@ -81,9 +81,9 @@ Partial Public Class frmRFIDVerification
                 tmrReadTimeout.Enabled = False
                 tmrReadTimeout.Enabled = True
 
-                Dim tmpTag As NorthernApex.RFID.ThingMagic.C1G2.RFIDTag = tags(0)
+                Dim rfidTag As NorthernApex.RFID.ThingMagic.C1G2.RFIDTag = tags(0)
 
-                Dim tag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(tmpTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
+                Dim tag As NorthernApex.CabineTRACK.AWC.IAWCTag = TryCast(rfidTag.EPCData, NorthernApex.CabineTRACK.AWC.IAWCTag)
 
                 If tag Is Nothing Then
 
@@ -149,17 +149,17 @@ Partial Public Class frmRFIDVerification
                         If Me._lastListItem IsNot Nothing Then
 
                             ' add listview item
-                            Dim addedItem As ListViewItem = lvMultiTags.Items.Add(Me._lastListItem)
+                            lvMultiTags.Items.Add(Me._lastListItem)
 
                         End If
 
                         RunReadTags()
 
-                        Dim tObs As TagObservation = TagObservation.CreateObservation(advantIDHelper.registerManager(), tmpTag.EPCData.ToString(), App.Configuration.StationName, 1, 0, TagObservation.ObservationType.RAILCAR)
+                        Dim tObs As TagObservation = TagObservation.CreateObservation(advantIDHelper.registerManager(), rfidTag.EPCData.ToString(), App.Configuration.StationName, 1, 0, TagObservation.ObservationType.RAILCAR)
 
                         If tObs IsNot Nothing Then
 
-                            Dim sent As Boolean = Me._coreClient.SendSecureObservation(tObs)
+                            Me._coreClient.SendSecureObservation(tObs)
 
                         End If
 
@@ -167,7 +167,7 @@ Partial Public Class frmRFIDVerification
 
                         ' For example, Quantity 3 and ExpectedQuantity 4 show "EOT Mismatch: RFID
                         ' read 3 of 4 - please verify".
-                        lblVerificationStatus.Text = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity.ToString(), tag.ExpectedQuantity.ToString()) & " - please verify"
+                        lblVerificationStatus.Text = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity, tag.ExpectedQuantity) & " - please verify"
                         lblTagError.BackColor = Color.Black
                         lblTagError.ForeColor = Color.White
 
@@ -177,7 +177,7 @@ Partial Public Class frmRFIDVerification
 
                         ' The observation is sent before the dialog opens, so reporting does not
                         ' wait for the operator.
-                        Dim tObs As TagObservation = TagObservation.CreateObservation(advantIDHelper.registerManager(), tmpTag.EPCData.ToString(), App.Configuration.StationName, 1, 0, TagObservation.ObservationType.RAILCAR)
+                        Dim tObs As TagObservation = TagObservation.CreateObservation(advantIDHelper.registerManager(), rfidTag.EPCData.ToString(), App.Configuration.StationName, 1, 0, TagObservation.ObservationType.RAILCAR)
 
                         If tObs IsNot Nothing Then
 
@@ -188,10 +188,10 @@ Partial Public Class frmRFIDVerification
                         ' ShowDialog blocks until the operator answers. The answer is not used
                         ' afterwards.
                         Using uRes As New frmUserResponse
-                            uRes.Message = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity.ToString(), tag.ExpectedQuantity.ToString()) & " - please verify"
+                            uRes.Message = String.Format("EOT Mismatch: RFID read {0} of {1}", tag.Quantity, tag.ExpectedQuantity) & " - please verify"
                             uRes.MessageLevel = frmUserResponse.MessageType.Critical
                             uRes.ScreenType = frmUserResponse.ResponseType.YesNo
-                            Dim oResponse As DialogResult = uRes.ShowDialog()
+                            uRes.ShowDialog()
                         End Using
 
                         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -211,11 +211,11 @@ Partial Public Class frmRFIDVerification
 
                         End If
 
-                    ElseIf Me._tagManager.UpsertTag(CStr(tag.SerialNumber)) <> TagManagerRetCode.DupOrError Then
+                    ElseIf Me._tagManager.UpsertTag(tag.SerialNumber) <> TagManagerRetCode.DupOrError Then
 
                         ' The record is only checked when the tag manager counts this serial (a new
                         ' tag or a re-read after its timeout). Otherwise a matching tag changes nothing.
-                        Dim verified As Boolean = VerifyTagRecord(tag)
+                        VerifyTagRecord(tag)
 
                     End If
 
