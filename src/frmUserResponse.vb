@@ -143,9 +143,9 @@ Public Class frmUserResponse
     End Sub
 
     Private Sub frmUserResponse_Click(sender As Object, e As EventArgs) Handles Me.Click
-        CursorKinds.Current.Reset()
+        Cursor.Current = Cursors.Default
         ShowStatus("")
-        CursorKinds.Current.Reset()
+        Cursor.Current = Cursors.Default
     End Sub
 
     ''' <summary>

@@ -1,7 +1,6 @@
 ' Stand-in for the root namespace of the NorthernApex company library (NorthernApex), which no
-' registry serves: error text, the status-line hook, the station colours and the cursor reset.
+' registry serves: error text, the status-line hook, and the station colours.
 Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace NorthernApex
 
@@ -32,15 +31,6 @@ Namespace NorthernApex
     Public Class AwcSettings
         Public Shared Property GoodColor As Color = Color.LimeGreen
         Public Shared Property BadColor As Color = Color.Red
-    End Class
-
-    ''' <summary>The application's cursor; Reset puts the default cursor back.</summary>
-    Public Class CursorKinds
-        Public Shared ReadOnly Current As New CursorKinds
-
-        Public Sub Reset()
-            Cursor.Current = Cursors.Default
-        End Sub
     End Class
 
 End Namespace

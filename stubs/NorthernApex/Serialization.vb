@@ -32,8 +32,7 @@ Namespace NorthernApex
             DataBind(Ctrl, Settings)
             If Validator Is Nothing OrElse Ctrl Is Nothing OrElse Settings Is Nothing Then Return
             For Each bound In BoundControls(Ctrl, Settings)
-                Dim kind = bound.Value.PropertyType
-                If IsNumber(kind) AndAlso Not TypeOf bound.Key Is CheckBox Then
+                If IsNumber(bound.Value.PropertyType) AndAlso Not TypeOf bound.Key Is CheckBox Then
                     Dim name = bound.Value.Name
                     Validator.AddRule(bound.Key, Function(c) If(Double.TryParse(c.Text.Trim(), NumberStyles.Float, CultureInfo.CurrentCulture, Nothing), Nothing, String.Format("{0} must be a number.", name)))
                 End If

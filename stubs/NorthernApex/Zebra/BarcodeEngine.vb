@@ -199,7 +199,7 @@ Namespace NorthernApex.Zebra.BarcodeEngine
                     Dim lastNewLine = Array.LastIndexOf(buffer, CByte(10), count - 1)
                     If lastNewLine < 0 Then Return
                     _offset += lastNewLine + 1
-                    For Each line In Encoding.UTF8.GetString(buffer, 0, lastNewLine).Split(ChrW(10))
+                    For Each line In Encoding.UTF8.GetString(buffer, 0, lastNewLine).Split(ControlChars.Lf)
                         If line.Trim() <> "" Then lines.Add(line.Trim())
                     Next
                 End Using

@@ -191,7 +191,7 @@ Namespace NorthernApex.RFID.ThingMagic
             Count = 0
             If Not _inventoryStarted Then Return Fail(ERROR_NOT_CONNECTED)
             _inventoryStarted = False
-            Thread.Sleep(If(Timeout_ms = 0, DEFAULT_INVENTORY_MS, CInt(Timeout_ms)))
+            Thread.Sleep(If(Timeout_ms = 0, DEFAULT_INVENTORY_MS, Timeout_ms))
             Dim lines As List(Of TagLine) = Nothing
             If Not ReadField(lines) Then Return False
             _inventory = lines.Select(Function(t) t.ToTag(_rxAntenna)).ToList()
