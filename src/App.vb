@@ -447,8 +447,8 @@ Public Class AppConfig
 
     ''' <summary>
     ''' Most values here are literals, not the constants above. Changing a constant does not change
-    ''' the default, except InactivityTimeout and Location, which use INACTIVITY_TIMEOUT and
-    ''' DEFAULT_LOCATION.
+    ''' the default, except the inactivity and andon times, the location and the RG900 antenna and
+    ''' power, which use their constants.
     ''' </summary>
     Public Sub SetDefaults()
 
@@ -460,14 +460,14 @@ Public Class AppConfig
         ' InactivityTimeout and InactiveTimer_Minutes both mean 30 minutes here but are stored
         ' separately. Setting one does not update the other.
         Me.InactivityTimeout = INACTIVITY_TIMEOUT
-        Me.InactiveTimer_Minutes = 30
-        Me.AndonTimer_Seconds = 7
+        Me.InactiveTimer_Minutes = INACTIVITY_TIMEOUT_MINUTES
+        Me.AndonTimer_Seconds = ANDON_TIMER_SECONDS
         ' Point.Empty is (0, 0).
         Me.Location = DEFAULT_LOCATION
         Me.WindowState = FormWindowState.Maximized
         Me.RG900_SerialNumber = "XXX"
-        Me.RG900_Antenna = 1
-        Me.RG900_TxPower_dBm = 20
+        Me.RG900_Antenna = DEFAULT_RG900_ANTENNA
+        Me.RG900_TxPower_dBm = DEFAULT_RG900_TXPOWER_DBM
 
         Me.CabineTRACKServer = "CabineTRACK"
         Me.CabineTRACKDatabase = "CabineTRACK"
@@ -505,7 +505,7 @@ Public Class AppConfig
         ' The file provider writes into this folder, so it is created first and the first save
         ' does not fail on a missing directory.
         If Not Directory.Exists(UserAppFolder) Then
-            Dim Appdir = Directory.CreateDirectory(UserAppFolder)
+            Directory.CreateDirectory(UserAppFolder)
         End If
 
         ' The section name passed in becomes the provider's ConfigurationSection.

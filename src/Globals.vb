@@ -255,22 +255,21 @@ Public Module Globals
     Public Function TestSQLConnectionString(ByVal ConnectionString As String, ByRef TestedConnectionString As String) As Boolean
 
         Dim blnStatus As Boolean = False
-        Dim mConnectionString = ConnectionString
 
         Try
             ' Using disposes the connection even when Open throws.
             Using Connection As New SqlConnection
-                Connection.ConnectionString = mConnectionString
+                Connection.ConnectionString = ConnectionString
                 Connection.Open()
                 Connection.Close()
             End Using
-            TestedConnectionString = mConnectionString
+            TestedConnectionString = ConnectionString
             blnStatus = True
             MessageBox.Show("Connection was successful.", "Connection Successful", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As SqlException
-            Dim result As DialogResult = MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception
-            Dim result As DialogResult = MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
         Return blnStatus

@@ -78,7 +78,7 @@ Public Class M5eControl
   Protected mGen2Session As C1G2.Session
   Protected mGen2Target As C1G2.Target
 
-  Protected mTagToWrite As String
+  Protected mTagToKill As String
   Protected mTagDataToWrite As UShort()
   Protected mTagRewrite As Boolean
 
@@ -251,7 +251,7 @@ Public Class M5eControl
     End Function
 
     Public Sub SetComplete()
-      Dim Status As Boolean = mRecodeCompleteEvent.Set()
+      mRecodeCompleteEvent.Set()
     End Sub
 
   End Class
@@ -292,7 +292,7 @@ Public Class M5eControl
     mReadTagStopped = New AutoResetEvent(False)
     mWriteTagStopped = New AutoResetEvent(False)
     mKillTagStopped = New AutoResetEvent(False)
-    mProcessTimeOutTimer = New System.Threading.Timer(AddressOf tmrWakeup_Elapsed, Nothing,
+    mProcessTimeOutTimer = New System.Threading.Timer(AddressOf ProcessTimeOutTimer_Elapsed, Nothing,
                                                       Timeout.Infinite, Timeout.Infinite)
     ' InitComm switches a reader found at any other rate to 115200, so that rate is tried first.
     BaudRateList = New List(Of Integer) From {115200, 9600, 19200, 38400, 57600, 230400, 460800, 921600}
@@ -535,7 +535,7 @@ Public Class M5eControl
         ' Shutdown is checked first with a zero wait, so it takes priority over any pending work.
         If (ThreadKillEvent.WaitOne(0, False)) Then
           IsDone = True
-          Dim Status As Boolean = mWriteTagEvent.Reset()
+          mWriteTagEvent.Reset()
           mPollReaderEvent.Reset()
         ElseIf (IsConnected) Then
           Do While (Not mEventQueue.IsEmpty())
@@ -567,7 +567,7 @@ Public Class M5eControl
               Else
                 mEventQueue.enqueue(New CtrlEvent(CtrlEventId.TagWriteFailed, ErrorMsg))
               End If
-              Dim Status As Boolean = mWriteTagEvent.Reset()
+              mWriteTagEvent.Reset()
 
             ' mKillTagEvent is not reset here. The queued TagKilled or TagKillFailed leads
             ' Dispatch to enqueue KillTagStop, which the same drain loop handles on the next pass,
@@ -575,7 +575,7 @@ Public Class M5eControl
             Case 5 ' KillTag
               Dim ErrorMsg As String = Nothing
               Dim KilledData As UShort() = Nothing
-              If (KillTag(mTagToWrite, KilledData, ErrorMsg)) Then
+              If (KillTag(mTagToKill, KilledData, ErrorMsg)) Then
                 mEventQueue.enqueue(New CtrlEvent(CtrlEventId.TagKilled, KilledData))
               Else
                 mEventQueue.enqueue(New CtrlEvent(CtrlEventId.TagKillFailed, ErrorMsg))
@@ -611,7 +611,7 @@ Public Class M5eControl
         InitGen2Inventory()
 
         ' Set to process loop
-        Dim Value As Boolean = mPollReaderEvent.Set()
+        mPollReaderEvent.Set()
         mIsIdle = False
         SetState(CtrlState.ReadingTag)
         ' The timer is one-shot (period Infinite). If it expires before a stop, ProcessTimeout
@@ -627,7 +627,7 @@ Public Class M5eControl
         mPollReaderEvent.Reset()
         SetState(CtrlState.Idle)
         mIsIdle = True
-        Dim Status As Boolean = mReadTagStopped.Set()
+        mReadTagStopped.Set()
 
       Case CtrlEventId.WriteTagStart, CtrlEventId.ReWriteTagStart
         mTagDataToWrite = CType(Evt.Data, UShort())
@@ -638,13 +638,13 @@ Public Class M5eControl
         InitGen2Inventory()
 
         ' Set into process loop
-        Dim Status As Boolean = mWriteTagEvent.Set()
+        mWriteTagEvent.Set()
 
         ' Start timer
         mProcessTimeOutTimer.Change(mProcessTimeOut_ms, Timeout.Infinite)
 
       Case CtrlEventId.KillTagStart
-        mTagToWrite = DirectCast(Evt.Data, String)
+        mTagToKill = DirectCast(Evt.Data, String)
         mIsIdle = False
         SetState(CtrlState.KillingTag)
 
@@ -653,7 +653,7 @@ Public Class M5eControl
         ' Begin processing in the loop.
         mKillTagEvent.Set()
         ' Start timer
-        Dim Timer As Boolean = mProcessTimeOutTimer.Change(mProcessTimeOut_ms, Timeout.Infinite)
+        mProcessTimeOutTimer.Change(mProcessTimeOut_ms, Timeout.Infinite)
 
       Case CtrlEventId.TagKilled
         StopKillTag()
@@ -670,10 +670,10 @@ Public Class M5eControl
 
       Case CtrlEventId.FinishRecodeStop, CtrlEventId.RecodeTagStop,
            CtrlEventId.WriteTagStop, CtrlEventId.ReWriteTagStop
-        Dim Timer As Boolean = mProcessTimeOutTimer.Change(Timeout.Infinite, Timeout.Infinite)
-        Dim AckWrite As Boolean = mWriteTagEvent.Reset()
-        Dim AckRecode As Boolean = mRecodeTagEvent.Reset()
-        Dim AckFinishRecode As Boolean = mFinishRecodeTagEvent.Reset()
+        mProcessTimeOutTimer.Change(Timeout.Infinite, Timeout.Infinite)
+        mWriteTagEvent.Reset()
+        mRecodeTagEvent.Reset()
+        mFinishRecodeTagEvent.Reset()
         ' The poll event is set only while continuous reading is active. In that case the state
         ' returns to ReadingTag; otherwise it goes idle at once.
         If (Not mPollReaderEvent.WaitOne(0, False)) Then
@@ -684,26 +684,26 @@ Public Class M5eControl
         End If
         ' The stopped event is also signalled when a write finishes on its own, because TagWritten
         ' and TagWriteFailed enqueue WriteTagStop.
-        Dim Status As Boolean = mWriteTagStopped.Set()
+        mWriteTagStopped.Set()
       Case CtrlEventId.KillTagStop
-        Dim Timer As Boolean = mProcessTimeOutTimer.Change(Timeout.Infinite, Timeout.Infinite)
-        Dim Ack As Boolean = mKillTagEvent.Reset()
+        mProcessTimeOutTimer.Change(Timeout.Infinite, Timeout.Infinite)
+        mKillTagEvent.Reset()
         If (Not mPollReaderEvent.WaitOne(0, False)) Then
           mIsIdle = True
           SetState(CtrlState.Idle)
         Else
           SetState(CtrlState.ReadingTag)
         End If
-        Dim Status As Boolean = mKillTagStopped.Set()
+        mKillTagStopped.Set()
 
       ' This covers read, write and recode; mIsIdle is set before the state so IsIdle is already
       ' true when StatusChange fires.
       Case CtrlEventId.ProcessTimeout
         ' Timeout the process, which will drop down to the idle state
         mIsIdle = True
-        Dim AckRead As Boolean = mPollReaderEvent.Reset()
-        Dim AckWrite As Boolean = mWriteTagEvent.Reset()
-        Dim AckRecode As Boolean = mRecodeTagEvent.Reset()
+        mPollReaderEvent.Reset()
+        mWriteTagEvent.Reset()
+        mRecodeTagEvent.Reset()
         SetState(CtrlState.Idle)
         RaiseEvent RFIDProcessTimeout(Me)
     End Select
@@ -762,7 +762,7 @@ Public Class M5eControl
 
       ' Each configuration step runs only if the previous one succeeded. Any failure closes the
       ' port, so the next pass retries the whole sequence.
-      Dim Opened As Boolean = mMercuryComm.Open()
+      mMercuryComm.Open()
       Connect = mMercuryComm.bootFirmware()
 
       If Connect Then
@@ -909,7 +909,7 @@ Public Class M5eControl
     Dim Count As Byte
     Dim ReadStatus As Boolean = True
     Try
-      ReadStatus = mMercuryComm.tagInventory()
+      mMercuryComm.tagInventory()
       ReadStatus = mMercuryComm.getTagCountImmediate(Timeout_ms, Count)
       If (ReadStatus) Then
         If (Count > 0) Then
@@ -946,7 +946,7 @@ Public Class M5eControl
       ReDim NewData(WriteData.Length - 1)
       ErrorMsg = Nothing
 
-      Dim Status As Boolean = mMercuryComm.tagInventory()
+      mMercuryComm.tagInventory()
       If (Not mMercuryComm.getTagCountImmediate(500, Count)) Then
         ErrorMsg = "Failed to get the TagopAntenna"
         Return False
@@ -1027,7 +1027,7 @@ Public Class M5eControl
     Try
       KilledData = Nothing
       ErrorMsg = Nothing
-      Dim Status As Boolean = mMercuryComm.tagInventory()
+      mMercuryComm.tagInventory()
 
       If (Not mMercuryComm.getTagCountImmediate(500, Count)) Then
         ErrorMsg = "Failed to get the TagopAntenna"
@@ -1120,7 +1120,7 @@ Public Class M5eControl
   ''' This only queues the event, so the state change happens on the worker thread and not on the
   ''' calling thread.
   ''' </summary>
-  Private Sub tmrWakeup_Elapsed(state As Object)
+  Private Sub ProcessTimeOutTimer_Elapsed(state As Object)
     mEventQueue.enqueue(New CtrlEvent(CtrlEventId.ProcessTimeout))
 
   End Sub

@@ -165,7 +165,7 @@ Public Class RFIDTagManager
 
     Catch ex As Exception
       LogEvent(LogLevel.Warning, "EnqueTag Exception: {0}", ex.Message)
-      Return 0
+      Return TagManagerRetCode.DupOrError
     End Try
 
   End Function

@@ -109,7 +109,7 @@ Namespace Global.App.Singletons
         Protected Overrides Function OnInitialize(ByVal commandLineArgs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)) As Boolean
             'Set the module name
             Application.MODULE_NAME = Global.RFIDVerification.My.Resources.RS_MODULE_NAME
-            Application.Revit.RevitHandle = New IntPtr(0)
+            Application.Revit.RevitHandle = IntPtr.Zero
             ' The base call must still run, because it applies visual styles and shows the splash
             ' screen.
             Return MyBase.OnInitialize(commandLineArgs)
@@ -142,7 +142,7 @@ Namespace Global.App.Singletons
         ''' <returns></returns>
         ''' <remarks></remarks>
         Protected Overrides Function OnUnhandledException(e As Global.Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) As Boolean
-            Dim unhandledResponse As DialogResult = MessageBox.Show(Logger.LogMessage("Unhandled Exception.", e.Exception.ToString), "RFID Verification", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+            MessageBox.Show(Logger.LogMessage("Unhandled Exception.", e.Exception.ToString), "RFID Verification", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
             ' The base call raises the UnhandledException event, and its result is returned
             ' unchanged.
             Return MyBase.OnUnhandledException(e)
