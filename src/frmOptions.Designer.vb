@@ -63,8 +63,9 @@ Partial Class frmOptions
     Friend WithEvents txtPassword2New1 As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
 
-    ' The fields the validation and loading code (frmOptions.3.vb, .4.vb) names and no designer piece
-    ' declares under another name. No setting stands behind them, so they are created but not laid out.
+    ' The fields the validation and loading code (frmOptions.LoadSettings.vb, .Validation.vb) names
+    ' and no designer piece declares under another name. No setting stands behind them, so they are
+    ' created but not laid out.
     Friend WithEvents gbFtdiController As System.Windows.Forms.GroupBox
     Friend WithEvents gbBarcodeReader As System.Windows.Forms.GroupBox
     Friend WithEvents gbScale As System.Windows.Forms.GroupBox

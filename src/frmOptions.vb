@@ -19,8 +19,8 @@ Partial Public Class frmOptions
     Dim _controlsLocked As Boolean = GetSetting(AppConfig.ApplicationName, cFrmMain.sRegDebugSN, "Debug", 0) = 1
 
     Dim _formValidator As FormValidator
-    Dim _draftText1 As String = ""
-    Dim _draftText2 As String = ""
+    Dim _storedCabineTRACKConnectionString As String = ""
+    Dim _storedSnapshotConnectionString As String = ""
     'Shared Variables
     Protected mReaderCtrl As M5eControl
     ''' <summary>
@@ -30,8 +30,8 @@ Partial Public Class frmOptions
     Protected mProcCodes As SortedList(Of Integer, ProcessCodes)
     '2016-10-25 (Application Front End Migration to VB.net and MSSQL)
     '.  Localized User ID and Password for ConfigManager Form.
-    Dim _draftText3 As String = ""
-    Dim _draftText4 As String = ""
+    Dim _testedCabineTRACKConnectionString As String = ""
+    Dim _testedSnapshotConnectionString As String = ""
 
     ''' <summary>
     ''' InitializeComponent must come first. Until it runs, designer fields such as btnGeneral are

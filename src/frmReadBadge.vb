@@ -95,7 +95,7 @@ Public Class frmReadBadge
             _BadgeScanner = ConnectBCScanner()
             RegisterEventHandlers()
 
-            Dim iInputs As Integer = _BadgeScanner.ExternalInputCount()
+            _BadgeScanner.ExternalInputCount()
 
             ' Hands-free scanning starts only when an external input exists. Otherwise the
             ' handlers are detached and the connection is dropped, leaving typed entry.
@@ -214,8 +214,8 @@ Public Class frmReadBadge
                 Exit Sub
             End If
 
-            ' Run numbers are returned without Validate_Run. Only badge entries get the length and
-            ' TestRunNumber checks.
+            ' Run numbers are returned without ValidateBadgeNumber. Only badge entries get the length and
+            ' TestBadgeNumber checks.
             If _strRequestType = "IDU_GETRUN" Then
                 If _BadgeScanner IsNot Nothing Then
                     If _BadgeScanner.ExternalInputs.Count > 0 Then
@@ -224,7 +224,7 @@ Public Class frmReadBadge
                 End If
                 mRunNbr = Trim(Me.txtBadgeNumber.Text)
                 Me.Close()
-            ElseIf Validate_Run() Then
+            ElseIf ValidateBadgeNumber() Then
                 If _BadgeScanner IsNot Nothing Then
                     If _BadgeScanner.ExternalInputs.Count > 0 Then
                         _BadgeScanner.StopHandsFreeScan(_MiscScanner.ScannerID)
@@ -246,7 +246,7 @@ Public Class frmReadBadge
     End Sub
 
 
-    Private Function Validate_Run() As Boolean
+    Private Function ValidateBadgeNumber() As Boolean
         Dim bReturnValue As Boolean = False
 
         Try
@@ -256,7 +256,7 @@ Public Class frmReadBadge
                 Return bReturnValue
             End If
 
-            If Not TestRunNumber(Me.txtBadgeNumber.Text) Then
+            If Not TestBadgeNumber(Me.txtBadgeNumber.Text) Then
                 MsgBox("The number is not valid.", MsgBoxStyle.Critical, "Invalid Run")
                 Return bReturnValue
             End If
@@ -268,21 +268,21 @@ Public Class frmReadBadge
             Log(LogLevel.Error, "Error validating Badge", Me.Name, NorthernApex.GetError(ex))
         End Try
 
-        Validate_Run = bReturnValue
+        ValidateBadgeNumber = bReturnValue
 
     End Function
 
     ''' <summary>
     ''' The rule is not given anywhere in the program; this one (digits only) was chosen for it.
     ''' </summary>
-    Private Function TestRunNumber(ByVal strNumber As String) As Boolean
+    Private Function TestBadgeNumber(ByVal strNumber As String) As Boolean
         Return strNumber <> "" AndAlso strNumber.All(AddressOf Char.IsDigit)
     End Function
 
     Private Sub txtBadgeNumber_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBadgeNumber.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter submits through OK, the same path a scanner read takes.
-            Dim bR As Boolean = Me.btnOK.Focus()
+            Me.btnOK.Focus()
             Me.btnOK.PerformClick()
         End If
     End Sub

@@ -154,24 +154,24 @@ Public Class frmUserResponse
     ''' </summary>
     Private Sub frmUserResponse_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If mScreenType = ResponseType.YesNo Then
-            If CType(e, KeyEventArgs).KeyCode = Keys.Y Then
+            If e.KeyCode = Keys.Y Then
                 ' The click handlers do not use sender or e, so passing Nothing is fine.
                 btnHoldYes_Click(Nothing, Nothing)
-            ElseIf CType(e, KeyEventArgs).KeyCode = Keys.N Then
+            ElseIf e.KeyCode = Keys.N Then
                 btnShipNo_Click(Nothing, Nothing)
             End If
         ElseIf mScreenType = ResponseType.Cancel Then
-            If CType(e, KeyEventArgs).KeyCode = Keys.C Then
+            If e.KeyCode = Keys.C Then
                 btnCancel_Click(Nothing, Nothing)
             End If
         ElseIf mScreenType = ResponseType.OKOnly Then
-            If CType(e, KeyEventArgs).KeyCode = Keys.O Then
+            If e.KeyCode = Keys.O Then
                 btnOKOnly_Click(Nothing, Nothing)
             End If
         ElseIf mScreenType = ResponseType.ShipHold Then
-            If CType(e, KeyEventArgs).KeyCode = Keys.S Then
+            If e.KeyCode = Keys.S Then
                 btnShipNo_Click(Nothing, Nothing)
-            ElseIf CType(e, KeyEventArgs).KeyCode = Keys.H Then
+            ElseIf e.KeyCode = Keys.H Then
                 btnHoldYes_Click(Nothing, Nothing)
             End If
         End If

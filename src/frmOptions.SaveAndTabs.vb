@@ -14,7 +14,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Copies each control's value into the shared configuration, one setting per line.
     ''' </summary>
-    Private Sub LoadSettings2()
+    Private Sub SaveSettings()
 
         DeltaHolder.Invoke(App.Configuration, InstanceHolder042.Invoke(SingletonHolder073.Invoke(Me)))
 
@@ -244,7 +244,7 @@ Partial Public Class frmOptions
 
         ' Limits from the configuration apply to these two fields only while the checkbox is
         ' clear. Otherwise both go to the other validator call. This checkbox and the two fields
-        ' are among the values LoadSettings2 saves.
+        ' are among the values SaveSettings saves.
         If Not DahliaSlot.Invoke(InstanceHolder1253.Invoke(Me)) Then
 
             DefaultInstanceHolder075.Invoke(_formValidator, DefaultInstanceHolder097.Invoke(Me), InstanceHolder081.Invoke(App.Configuration))

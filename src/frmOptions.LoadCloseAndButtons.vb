@@ -62,12 +62,12 @@ Partial Public Class frmOptions
     ''' </summary>
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.FormClosing
         Try
-            If Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim) <> _draftText1 And _draftText3 = "" Then
+            If Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim) <> _storedCabineTRACKConnectionString And _testedCabineTRACKConnectionString = "" Then
                 If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                     e.Cancel = True
                 End If
             End If
-            If Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim) <> _draftText2 And _draftText4 = "" Then
+            If Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim) <> _storedSnapshotConnectionString And _testedSnapshotConnectionString = "" Then
                 If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                     e.Cancel = True
                 End If
@@ -76,7 +76,7 @@ Partial Public Class frmOptions
         End Try
     End Sub
 
-    Private Sub HandleSaveClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetNewPassword.Click
+    Private Sub HandleSetNewPasswordClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetNewPassword.Click
         ' Only hashes are compared and stored. The new password must match its confirmation
         ' exactly.
         If Security.EncryptStringSHA256(Me.txtCurrentPassword.Text) = App.Configuration.AdministratorPassword Then
@@ -89,29 +89,29 @@ Partial Public Class frmOptions
                 Me.txtNewPassword2.Text = Nothing
                 Return
             End If
-            Dim mismatchResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+            MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
             Return
         End If
-        Dim invalidResult As DialogResult = MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+        MessageBox.Show("", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
     End Sub
 
-    Private Sub HandleFirstCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCabineTRACKConnection.Click
+    Private Sub HandleTestCabineTRACKConnectionClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCabineTRACKConnection.Click
         Me.btnTestCabineTRACKConnection.Enabled = False
-        ' _draftText3 is passed to the test and read again by the closing check.
-        Dim connected As Boolean = Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim), _draftText3)
+        ' _testedCabineTRACKConnectionString is passed to the test and read again by the closing check.
+        Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtCabTrkServer.Text.Trim, Me.txtCabTrkCatalog.Text.Trim, Me.chkCabTrkIntegratedSecurity.Checked, Me.txtCabTrkUserID.Text.Trim, Me.txtCabTrkPassword.Text.Trim), _testedCabineTRACKConnectionString)
         Me.btnTestCabineTRACKConnection.Enabled = True
     End Sub
 
-    Private Sub HandleSecondCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles btnSQLTest.Click
+    Private Sub HandleSQLTestClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnSQLTest.Click
         Me.btnSQLTest.Enabled = False
-        Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim), _draftText4)
+        Globals.TestSQLConnectionString(Globals.BuildSqlConnectionString(Me.txtSnapShtServer.Text.Trim, Me.txtSnapShtCatalog.Text.Trim, Me.chkSnapShtIntegratedSecurity.Checked, Me.txtSnapShtUserID.Text.Trim, Me.txtSnapShtPassword.Text.Trim), _testedSnapshotConnectionString)
         Me.btnSQLTest.Enabled = True
     End Sub
 
     Private Sub HandleOkClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         ' Settings are applied only when validation passes; otherwise the dialog stays open.
         If ValidateInputs() Then
-            Call LoadSettings2()
+            Call SaveSettings()
             Me.DialogResult = DialogResult.OK
         End If
     End Sub

@@ -50,7 +50,7 @@ Partial Class frmOptions
             NorthernApex.Serialization.DataBind(_formValidator, gbProxyDb, App.Configuration)
         End If
 
-        _draftText1 = Globals.GetSecondaryConnectionString()
+        _storedCabineTRACKConnectionString = Globals.GetSecondaryConnectionString()
 
         ' Database
         NorthernApex.Serialization.DataBind(_formValidator, gbSnapShot, App.Configuration)
@@ -62,7 +62,7 @@ Partial Class frmOptions
             NorthernApex.Serialization.DataBind(_formValidator, gbRemoteDb, App.Configuration)
         End If
 
-        _draftText2 = Globals.GetPrimaryConnectionString()
+        _storedSnapshotConnectionString = Globals.GetPrimaryConnectionString()
     End Sub
 
     ''' <summary>
