@@ -148,8 +148,8 @@ Partial Public Class frmRFIDVerification
                 End If
             End If
 
-            ' The scanner is closed and disposed only when it was connected at start.
-            If _connectOnStart Then
+            ' The scanner is closed and disposed only while it is connected.
+            If _scannerConnected Then
                 _barcodeEngine.CloseScanner(_scanner.ScannerID)
                 _barcodeEngine.Dispose()
                 UnsubscribeScannerEvents()

@@ -93,11 +93,11 @@ Partial Public Class frmRFIDVerification
                 BeginInvoke(New NorthernApex.Zebra.BarcodeEngine.BarcodeEngine.ScannerConnectionChangeDelegate(AddressOf OnScannerConnectionChanged), New Object() {scanner, blConnected})
             Else
                 ' Scanner Change
-                _connectOnStart = blConnected
+                _scannerConnected = blConnected
 
                 _barcodeEngine.IsScannerConnected(_scanner.ScannerID)
 
-                ' RefreshScannerStatus reads _connectOnStart, so it must be set before this call.
+                ' RefreshScannerStatus reads _scannerConnected, so it must be set before this call.
                 Me.UpdateControlStates()
 
                 Me.RefreshScannerStatus()
@@ -117,10 +117,10 @@ Partial Public Class frmRFIDVerification
             Dim sScanner As String = "None"
 
             ' With no engine or no listed scanners, the label shows "Scanner: None" in red
-            ' whatever _connectOnStart holds.
+            ' whatever _scannerConnected holds.
             If _barcodeEngine IsNot Nothing Then
                 If _barcodeEngine.Scanners.Count > 0 Then
-                    blConnected = _connectOnStart
+                    blConnected = _scannerConnected
                     ' Only the first listed scanner is named, even when several are present.
                     sScanner = _barcodeEngine.Scanners(0).ToString()
                 End If

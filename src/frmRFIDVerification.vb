@@ -19,9 +19,10 @@ Partial Public Class frmRFIDVerification
     Private _barcodeEngine As BarcodeEngine = New BarcodeEngine
     Private _scanner As scanner
     ''' <summary>
-    ''' Any nonzero stored value turns on connecting at start; zero leaves it off.
+    ''' Whether the barcode scanner is connected; it starts from a stored value, any nonzero value
+    ''' meaning connected.
     ''' </summary>
-    Private _connectOnStart As Boolean = (EmbeddedResourceReader.ReadInt32(21888) <> 0)
+    Private _scannerConnected As Boolean = (EmbeddedResourceReader.ReadInt32(21888) <> 0)
     Private _usbHostMode As USBHostMode
     Private _coreClient As CoreClientControl
     Private _hostAddress As String = String.Empty
