@@ -91,7 +91,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property WarehouseCode As String
+        Public Property R1WH As String
             Get
                 Return CType(Me(Me._parentTable.R1WHColumn),String)
             End Get
@@ -102,7 +102,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ReelNumber As String
+        Public Property R1RN11 As String
             Get
                 Return CType(Me(Me._parentTable.R1RN11Column),String)
             End Get
@@ -128,7 +128,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property OnHighLevel As Decimal
+        Public Property R1ONHL As Decimal
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1ONHLColumn),Decimal)
@@ -188,7 +188,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property BatchPartNumber As String
+        Public Property R1BTPN As String
             Get
                 Return CType(Me(Me._parentTable.R1BTPNColumn),String)
             End Get
@@ -214,7 +214,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PartWidth As Decimal
+        Public Property R1PNWD As Decimal
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1PNWDColumn),Decimal)
@@ -229,7 +229,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PartLength As Decimal
+        Public Property R1PNLN As Decimal
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1PNLNColumn),Decimal)
@@ -244,7 +244,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PartWidthAlt As String
+        Public Property R1PNWA As String
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1PNWAColumn),String)
@@ -259,7 +259,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PartLengthAlt As String
+        Public Property R1PNLA As String
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1PNLAColumn),String)
@@ -274,7 +274,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property DrawingWidth As Decimal
+        Public Property R1DRWD As Decimal
             Get
                 Try 
                     Return CType(Me(Me._parentTable.R1DRWDColumn),Decimal)

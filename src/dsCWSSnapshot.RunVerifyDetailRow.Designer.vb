@@ -28,7 +28,7 @@ Partial Public Class dsCWSSnapshot
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ReturnNote() As String
+        Public Property R1RN11() As String
             Get
                 Return CType(Me(Me._detailTable.R1RN11Column),String)
             End Get

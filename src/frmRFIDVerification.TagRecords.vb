@@ -49,7 +49,7 @@ Partial Class frmRFIDVerification
                 Dim EpcDetailRow As dsCWSSnapshot.RunVerifyDetailRow = Me.DsCWSSnapshot1.RunVerifyDetail.NewRunVerifyDetailRow()
                 EpcDetailRow.BeginEdit()
                 EpcDetailRow.MstrIdent = _currentMasterRow.Ident
-                EpcDetailRow.ReturnNote = _currentMasterRow.R1RN11
+                EpcDetailRow.R1RN11 = _currentMasterRow.R1RN11
                 EpcDetailRow.ItemNumber = _currentMasterRow.R1BTPN
                 EpcDetailRow.StationID = tag.Antenna
                 EpcDetailRow.TagID = tag.EPC.Trim

@@ -26,15 +26,15 @@ Partial Public Class frmRFIDVerification
             If (cvtCWSToRFIDPacket(_coreClient, RFIDBuffer, rfidPkt, RFIDExpired, RFIDLifeCycle)) Then
                 _rfidP1L1Row = DsCWSSnapshot1.RFIDP1L1.NewRFIDP1L1Row()
                 _rfidP1L1Row.BeginEdit()
-                _rfidP1L1Row.ReelNumber = rfidPkt.MasterRunNumber
-                _rfidP1L1Row.BatchPartNumber = rfidPkt.ItemNumber
+                _rfidP1L1Row.R1RN11 = rfidPkt.MasterRunNumber
+                _rfidP1L1Row.R1BTPN = rfidPkt.ItemNumber
                 _rfidP1L1Row.R1QTY = CDec(rfidPkt.Quantity)
-                _rfidP1L1Row.WarehouseCode = rfidPkt.WareHouse
+                _rfidP1L1Row.R1WH = rfidPkt.WareHouse
                 _rfidP1L1Row.EndEdit()
 
                 SetRunMode(RunModes.Verify)
 
-                _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
+                _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.R1RN11)
 
                 ' Only exactly one or zero rows are handled. Any other count leaves the master
                 ' untouched.
@@ -56,7 +56,7 @@ Partial Public Class frmRFIDVerification
                                 DsCWSSnapshot1.RunVerifyMaster.Clear()
                                 _currentMasterRow = Nothing
                                 ResetControlStates()
-                                lblStatus.Text = String.Concat("Run is being verified by another user: ", _rfidP1L1Row.ReelNumber)
+                                lblStatus.Text = String.Concat("Run is being verified by another user: ", _rfidP1L1Row.R1RN11)
                                 Return
                             End If
 
@@ -66,7 +66,7 @@ Partial Public Class frmRFIDVerification
                             _masterTableAdapter.Update(_currentMasterRow)
                             ' Reloaded after the save so the current row reflects the stored
                             ' record.
-                            _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
+                            _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.R1RN11)
 
                             If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                                 _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)
@@ -127,13 +127,13 @@ Partial Public Class frmRFIDVerification
                     ' no master record for this run yet, so create one
                     Dim newRow As dsCWSSnapshot.RunVerifyMasterRow = DsCWSSnapshot1.RunVerifyMaster.NewRunVerifyMasterRow()
                     newRow.BeginEdit()
-                    newRow.R1RN11 = _rfidP1L1Row.ReelNumber
-                    newRow.R1BTPN = _rfidP1L1Row.BatchPartNumber
+                    newRow.R1RN11 = _rfidP1L1Row.R1RN11
+                    newRow.R1BTPN = _rfidP1L1Row.R1BTPN
                     ' CInt rounds to even, so a quantity of 2.5 is stored as 2.
                     newRow.QtyNeeded = CInt(_rfidP1L1Row.R1QTY)
                     newRow.GoodScans = 0
                     newRow.BadScans = 0
-                    newRow.R1WH = _rfidP1L1Row.WarehouseCode
+                    newRow.R1WH = _rfidP1L1Row.R1WH
                     newRow.Status = "OPEN"
                     newRow.SetOpenedByNull()
                     newRow.OpenDateTime = Now
@@ -156,7 +156,7 @@ Partial Public Class frmRFIDVerification
 
                     ' Reloaded so the current row carries the stored values, including the
                     ' RunVerifyID used for detail lookups.
-                    _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.ReelNumber)
+                    _masterTableAdapter.FillByR1RN11(DsCWSSnapshot1.RunVerifyMaster, _rfidP1L1Row.R1RN11)
 
                     If DsCWSSnapshot1.RunVerifyMaster.Rows.Count = 1 Then
                         _currentMasterRow = CType(DsCWSSnapshot1.RunVerifyMaster.Rows(0), dsCWSSnapshot.RunVerifyMasterRow)

@@ -126,7 +126,7 @@ Partial Public Class frmRFIDVerification
 
                     ' The match ignores case and surrounding spaces. _rfidP1L1Row must already be
                     ' set. If it is Nothing, the batch ends in the catch below.
-                    If tag.EPC_WMNumber.Trim().ToUpper() <> Me._rfidP1L1Row.BatchPartNumber.Trim().ToUpper() Then
+                    If tag.EPC_WMNumber.Trim().ToUpper() <> Me._rfidP1L1Row.R1BTPN.Trim().ToUpper() Then
 
                         lblVerificationStatus.Text = "Item does not belong to the current run"
                         lblIncorrectDoor.BackColor = Color.Black
